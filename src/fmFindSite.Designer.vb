@@ -1,0 +1,192 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class fmFindSite
+    Inherits System.Windows.Forms.Form
+
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+
+    '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
+    '수정하려면 Windows Form 디자이너를 사용하십시오.  
+    '코드 편집기를 사용하여 수정하지 마십시오.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(fmFindSite))
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.fGrid = New C1.Win.C1FlexGrid.C1FlexGrid()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.btnSelect = New System.Windows.Forms.Button()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btnFind = New System.Windows.Forms.Button()
+        Me.txtFindName = New C1.Win.C1Input.C1TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel3.SuspendLayout()
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel2.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        CType(Me.txtFindName, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.fGrid)
+        Me.Panel3.Controls.Add(Me.Panel2)
+        Me.Panel3.Controls.Add(Me.Panel1)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel3.Location = New System.Drawing.Point(0, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(656, 429)
+        Me.Panel3.TabIndex = 4
+        '
+        'fGrid
+        '
+        Me.fGrid.AllowEditing = False
+        Me.fGrid.ColumnInfo = resources.GetString("fGrid.ColumnInfo")
+        Me.fGrid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fGrid.Location = New System.Drawing.Point(0, 49)
+        Me.fGrid.Name = "fGrid"
+        Me.fGrid.Rows.Count = 1
+        Me.fGrid.Rows.DefaultSize = 20
+        Me.fGrid.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
+        Me.fGrid.Size = New System.Drawing.Size(656, 333)
+        Me.fGrid.TabIndex = 7
+        Me.fGrid.VisualStyle = C1.Win.C1FlexGrid.VisualStyle.Office2010Silver
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.btnExit)
+        Me.Panel2.Controls.Add(Me.btnSelect)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel2.Location = New System.Drawing.Point(0, 382)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(656, 47)
+        Me.Panel2.TabIndex = 6
+        '
+        'btnExit
+        '
+        Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnExit.Location = New System.Drawing.Point(445, 8)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(98, 30)
+        Me.btnExit.TabIndex = 1
+        Me.btnExit.Text = "닫기(Esc)"
+        Me.btnExit.UseVisualStyleBackColor = True
+        '
+        'btnSelect
+        '
+        Me.btnSelect.Location = New System.Drawing.Point(51, 8)
+        Me.btnSelect.Name = "btnSelect"
+        Me.btnSelect.Size = New System.Drawing.Size(142, 30)
+        Me.btnSelect.TabIndex = 0
+        Me.btnSelect.Text = "선택"
+        Me.btnSelect.UseVisualStyleBackColor = True
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Label2)
+        Me.Panel1.Controls.Add(Me.btnFind)
+        Me.Panel1.Controls.Add(Me.txtFindName)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(656, 49)
+        Me.Panel1.TabIndex = 4
+        '
+        'Label2
+        '
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label2.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label2.Font = New System.Drawing.Font("굴림", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.Label2.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.Label2.Location = New System.Drawing.Point(459, 14)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(109, 23)
+        Me.Label2.TabIndex = 6
+        Me.Label2.Text = "추가(F3)"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label2.Visible = False
+        '
+        'btnFind
+        '
+        Me.btnFind.Location = New System.Drawing.Point(355, 11)
+        Me.btnFind.Name = "btnFind"
+        Me.btnFind.Size = New System.Drawing.Size(98, 30)
+        Me.btnFind.TabIndex = 1
+        Me.btnFind.Text = "검색"
+        Me.btnFind.UseVisualStyleBackColor = True
+        '
+        'txtFindName
+        '
+        Me.txtFindName.AutoSize = False
+        Me.txtFindName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtFindName.DateTimeInput = False
+        Me.txtFindName.DisplayFormat.Inherit = CType(212, C1.Win.C1Input.FormatInfoInheritFlags)
+        Me.txtFindName.EditFormat.Inherit = CType(212, C1.Win.C1Input.FormatInfoInheritFlags)
+        Me.txtFindName.Font = New System.Drawing.Font("굴림", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.txtFindName.ImeMode = System.Windows.Forms.ImeMode.Hangul
+        Me.txtFindName.Location = New System.Drawing.Point(125, 16)
+        Me.txtFindName.MaxLength = 50
+        Me.txtFindName.Name = "txtFindName"
+        Me.txtFindName.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.txtFindName.Size = New System.Drawing.Size(224, 21)
+        Me.txtFindName.TabIndex = 0
+        Me.txtFindName.Tag = Nothing
+        Me.txtFindName.VerticalAlign = C1.Win.C1Input.VerticalAlignEnum.Middle
+        Me.txtFindName.VisualStyle = C1.Win.C1Input.VisualStyle.Office2010Blue
+        Me.txtFindName.VisualStyleBaseStyle = C1.Win.C1Input.VisualStyle.Office2010Blue
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 20)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(97, 12)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "현장명 또는 코드"
+        '
+        'fmFindSite
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.btnExit
+        Me.ClientSize = New System.Drawing.Size(656, 429)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Panel3)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "fmFindSite"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "현장 검색"
+        Me.Panel3.ResumeLayout(False)
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        CType(Me.txtFindName, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSelect As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnFind As System.Windows.Forms.Button
+    Friend WithEvents txtFindName As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents fGrid As C1.Win.C1FlexGrid.C1FlexGrid
+End Class

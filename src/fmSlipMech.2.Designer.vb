@@ -1,0 +1,55 @@
+Partial Class fmSlipMech
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnNextDay As System.Windows.Forms.Button
+    Friend WithEvents btnNextMonth As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnToDay As System.Windows.Forms.Button
+    Friend WithEvents btnPrevDay As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnPrevMonth As System.Windows.Forms.Button
+    Friend WithEvents txtClientName As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lblSlipCode As System.Windows.Forms.Label
+    Friend WithEvents lblClientCode As System.Windows.Forms.Label
+    Friend WithEvents dtSlipDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtSlipMemo1 As C1.Win.C1Input.C1TextBox
+    Friend WithEvents gbDayList As System.Windows.Forms.GroupBox
+    Friend WithEvents fGridDayList As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnNew As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblOption As System.Windows.Forms.Label
+    Friend WithEvents btnSlipPrint As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblSlipStatus As System.Windows.Forms.Label
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnProductionRequestLoad As System.Windows.Forms.Button
+    Friend WithEvents txtProductionRequest As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents 일매출리스트BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents LightERPDataSet As LightERP.LightERPDataSet
+    Friend WithEvents 일매출리스트TableAdapter As LightERP.LightERPDataSetTableAdapters.일매출리스트TableAdapter
+    Friend WithEvents c1lblSlipTotal As C1.Win.C1Input.C1Label
+    Friend WithEvents c1lblCurrentMisu As C1.Win.C1Input.C1Label
+    Friend WithEvents fGrid As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents lblDcRate As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cboSite As C1.Win.C1List.C1Combo
+    Friend WithEvents cboLogis As C1.Win.C1List.C1Combo
+    Friend WithEvents c1lblSlipGrandTotal As C1.Win.C1Input.C1Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents c1lblSlipTax As C1.Win.C1Input.C1Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents btnSlipMove As System.Windows.Forms.Button
+End Class

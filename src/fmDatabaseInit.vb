@@ -126,7 +126,6 @@ CloseOut:
         QryStr += "DELETE FROM TBL_SLIP_MECH_MAIN                 ;          " & vbCrLf
         QryStr += "UPDATE TBL_GDS_PRICELIST_OUT SET GDS_PRICE = 0 ;          " & vbCrLf
         QryStr += "UPDATE TBL_CURRENT_MISU      SET MISU      = 0 ;          " & vbCrLf
-        QryStr += "UPDATE TBL_CURRENT_MISU      SET MISU      = FROM TBL_GDS_PRICELIST_OUT  ;          " & vbCrLf
         QryStr += "DELETE FROM TBL_GDS_PRICELIST_OUT  ;          " & vbCrLf
 
         Try

@@ -394,8 +394,8 @@ Namespace LightERPDataSetTableAdapters
                 "IP_출고_DEL AS 출고삭제, P_SLIP_입금_VIEW AS 입금보기, P_SLIP_입금_ADD AS 입금추가, P_SLIP_"& _ 
                 "입금_MOD AS 입금수정, P_SLIP_입금_DEL AS 입금삭제, P_SLIP_출금_VIEW AS 출금보기, P_SLIP_출금"& _ 
                 "_ADD AS 출금추가, P_SLIP_출금_MOD AS 출금수정, P_SLIP_출금_DEL AS 출금삭제, P_BASE_INFO_VI"& _ 
-                "EW AS 기초자료보기, P_BASE_INFO_ADD AS 기초자료추가, P_BASE_MECH_INFO_ADD AS 매출처추가수정, P_BASE_M"& _ 
-                "EIP_INFO_ADD AS 매입처추가수정, P_REPORTVIEW AS 보고서보기, P_REPORTPRINT AS 보고서인쇄, P_EXPO"& _ 
+                "EW AS 기초자료보기, P_BASE_INFO_ADD AS 기초자료추가, P_BASE_MECH_INFO_ADD AS 매출처추가수정, P_BASE_N"& _ 
+                "ORRAVIA_INFO_ADD AS 매입처추가수정, P_REPORTVIEW AS 보고서보기, P_REPORTPRINT AS 보고서인쇄, P_EXPO"& _ 
                 "RT AS 내보내기, P_IMPORT AS 가져오기, P_MOBILE AS 모바일 FROM TBL_EMP_PERMISSION WHERE (EM"& _ 
                 "P_ID = @EMP_ID)"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text

@@ -1,0 +1,15 @@
+#!/bin/bash
+# Builds the program and its tests, starts the services (scripts/services.sh) and runs every test under Mono.
+ROOT=$(cd "$(dirname "$0")/.." && pwd)
+source "$ROOT/scripts/services.sh" || exit 1
+dotnet build -v q -nologo "$ROOT/tests/LightERP.Tests.vbproj" || exit 1
+OUT="$ROOT/tests/bin/Debug/net48"
+RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+cd "$OUT" && mono "$RUNNER" LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
+rc=$?
+python3 - "$OUT/results.xml" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find('assembly')
+print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {int(a.get('skipped'))} skipped")
+PY
+exit $rc

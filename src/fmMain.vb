@@ -20,8 +20,11 @@ Public Class fmMain
         AddHandler Application.Idle, AddressOf Application_Idle
         ' fmLogin disposes itself; LoginTryResult tells whether a user logged in.
         fmLogin.ShowDialog()
+        ' Enabled at once, not at idle (see Application_Idle): Mono ignores Close on a disabled
+        ' form, and a Close inside Load leaves it showing a disposed form, hence the posted Close.
+        Me.Enabled = True
         If LoginTryResult = False Then
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             Exit Sub
         End If
 
@@ -160,6 +163,7 @@ Public Class fmMain
     Private Function ChkViewPermission(ByVal bPermission As Boolean) As Boolean
         If bPermission = False Then
             MessageBox.Show("권한이 부족합니다. 관리자에게 문의하세요.", "권한 부족", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            InitSendValue()
             InitFormSendValue()
         End If
         Return bPermission
@@ -238,16 +242,16 @@ Public Class fmMain
         fmSlipMoneyOut.MenuCalled(sender, e)
     End Sub
 
-    ' 견적서 and 전표 삭제요청 have no close button or handler of their own; as MDI children they
-    ' close with the main window.
     Private Sub mnuSlipJob_Estimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSlipJob_Estimate.Click
-        ShowMdiChildForm(fmSlipEstimate)
+        fmSlipEstimate.ShowDialog()
     End Sub
 
     Private Sub mnuSlipJob_TaxInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSlipJob_TaxInvoice.Click
         fmSlipTaxInvoiceNormal.ShowDialog()
     End Sub
 
+    ' 전표 삭제요청 has neither a control box nor a close handler; as an MDI child it closes with
+    ' the main window.
     Private Sub mnuSlipJob_DeleteRequest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSlipJob_DeleteRequest.Click
         ShowMdiChildForm(fmSlipDeleteRequest)
     End Sub
@@ -279,7 +283,7 @@ Public Class fmMain
     End Sub
 
     Private Sub mnuBaseInfo_ClientMech_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBaseInfo_ClientMech.Click
-        ShowMdiChildForm(fmInfoClientMech)
+        fmInfoClientMech.ShowDialog()
     End Sub
 
     Private Sub mnuBaseInfo_ClientNorravia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBaseInfo_ClientNorravia.Click

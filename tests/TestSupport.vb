@@ -1,0 +1,76 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's forms on one UI thread, as the program does, and answers the message boxes they show
+''' (Mono's MessageBoxForm) so that no test hangs on a modal box. Each box's text is kept in Messages.
+''' </summary>
+Public Module UI
+    Private host As Form
+    Private ReadOnly started As New ManualResetEvent(False)
+    ''' <summary>Texts of the message boxes shown, oldest first.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Buttons to press on the next message boxes ("Yes", "No", "OK", "Cancel"); when empty, Yes or OK.</summary>
+    Public ReadOnly Answers As New Queue(Of String)
+    ''' <summary>Called for every other form that opens modally over the test's own (e.g. fmLogin at the start).</summary>
+    Public DialogHandler As Func(Of Form, Boolean)
+
+    Public Sub Run(action As Action)
+        Run(Of Object)(Function()
+                           action()
+                           Return Nothing
+                       End Function)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        If host Is Nothing Then Start()
+        Dim result As T, err As Exception = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              result = f()
+                                          Catch ex As Exception
+                                              err = ex
+                                          End Try
+                                      End Sub))
+        If err IsNot Nothing Then Throw New Exception(err.ToString())
+        Return result
+    End Function
+
+    Private Sub Start()
+        Dim th As New Thread(Sub()
+                                 host = New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+                                 AddHandler tm.Tick, AddressOf AnswerBoxes
+                                 tm.Start()
+                                 AddHandler host.Load, Sub() started.Set()
+                                 Application.Run(host)
+                             End Sub)
+        th.SetApartmentState(ApartmentState.STA)
+        th.IsBackground = True
+        th.Start()
+        started.WaitOne()
+    End Sub
+
+    Private busy As Boolean
+    Private Sub AnswerBoxes(sender As Object, e As EventArgs)
+        If busy Then Return
+        busy = True
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not f.Visible Then Continue For
+                If f.GetType().Name = "MessageBoxForm" Then
+                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                    Dim want As String = If(Answers.Count > 0, Answers.Dequeue(), "")
+                    Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                    Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = want)
+                    If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "Yes" OrElse x.Text.Replace("&", "") = "OK")
+                    If b Is Nothing Then b = buttons.First()
+                    b.PerformClick()
+                ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
+                    DialogHandler(f)
+                End If
+            Next
+        Finally
+            busy = False
+        End Try
+    End Sub
+End Module

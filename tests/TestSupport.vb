@@ -74,3 +74,46 @@ Public Module UI
         End Try
     End Sub
 End Module
+
+''' <summary>
+''' Starts the program as its start does (fmMain's Load connects and shows fmLogin) against the test database,
+''' logging in as the seed user admin through the login window. The database name comes from LIGHTERP_TEST_DB.
+''' </summary>
+Public Module App
+    Public ReadOnly TestDatabase As String = If(Environment.GetEnvironmentVariable("LIGHTERP_TEST_DB"), "LIGHTERP_TEST")
+
+    Public Sub UseTestDatabase()
+        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "DATABASENAME", TestDatabase)
+        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "NOAUTOVIEW_UPDATE_HISTORY", "1")
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        IO.File.Copy(IO.Path.Combine(dir, "new.rtf"), IO.Path.Combine(dir, "old.rtf"), True)
+    End Sub
+
+    ''' <summary>Shows fmMain once, logged in as admin; returns it.</summary>
+    Public Function Main() As LightERP.fmMain
+        Return UI.Run(Function()
+                          If LightERP.My.MyProject.Forms.fmMain.Visible Then Return LightERP.My.MyProject.Forms.fmMain
+                          UseTestDatabase()
+                          UI.DialogHandler = Function(f)
+                                                 Dim login = TryCast(f, LightERP.fmLogin)
+                                                 If login Is Nothing Then Return False
+                                                 login.txtID.Text = "admin"
+                                                 login.txtPassword.Text = "admin"
+                                                 login.btnLogin.PerformClick()
+                                                 Return True
+                                             End Function
+                          LightERP.My.MyProject.Forms.fmMain.Show()
+                          Return LightERP.My.MyProject.Forms.fmMain
+                      End Function)
+    End Function
+
+    ''' <summary>Opens a screen through one of fmMain's menu handlers and returns the MDI child it opened.</summary>
+    Public Function Open(Of T As Form)(menu As Action(Of LightERP.fmMain)) As T
+        Dim m = Main()
+        Return UI.Run(Function()
+                          menu(m)
+                          Application.DoEvents()
+                          Return m.MdiChildren.OfType(Of T)().First()
+                      End Function)
+    End Function
+End Module

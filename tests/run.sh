@@ -1,10 +1,15 @@
 #!/bin/bash
-# Builds the program and its tests, starts the services (scripts/services.sh) and runs every test under Mono.
+# Builds the program and its tests, starts the services (scripts/services.sh) and runs every test under Mono,
+# against a fresh test database (LIGHTERP_TEST_DB, default LIGHTERP_TEST) and a registry of the tests' own.
 ROOT=$(cd "$(dirname "$0")/.." && pwd)
 source "$ROOT/scripts/services.sh" || exit 1
 dotnet build -v q -nologo "$ROOT/tests/LightERP.Tests.vbproj" || exit 1
 OUT="$ROOT/tests/bin/Debug/net48"
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+export LIGHTERP_TEST_DB=${LIGHTERP_TEST_DB:-LIGHTERP_TEST}
+su postgres -c "dropdb --if-exists --force ${LIGHTERP_TEST_DB,,}"
+export HOME=${LIGHTERP_TEST_HOME:-/tmp/lighterp-test-home}
+rm -rf "$HOME/.mono" && mkdir -p "$HOME"
 cd "$OUT" && mono "$RUNNER" LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
 rc=$?
 python3 - "$OUT/results.xml" <<'PY'

@@ -5,7 +5,7 @@ Public Class fmDBDeviceConfig
         Dim sSql As String = ""
         ' WITH INIT replaces any backup already in DBBACKUP.DAT, so each run keeps only the latest
         ' full backup.
-        sSql = "backup database SmartPanme TO DISK='" & REGKEY_APPPATH & "\DBBACKUP\" & "DBBACKUP.DAT' with init"
+        sSql = "backup database " & SqlConnectString.InitialCatalog & " TO DISK='" & REGKEY_APPPATH & "\DBBACKUP\" & "DBBACKUP.DAT' with init"
         Debug.Print(sSql)
         Try
 

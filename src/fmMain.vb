@@ -32,8 +32,8 @@ Public Class fmMain
         Me.Text = GetProgramName() & GetProgramVersion() & " - " & CMNAME & " - 사용자 : " & Unm
 
         SetMenuPermission()
+        ' CheckedChanged shows the toolbar.
         mnuConfig_ViewToolbar.Checked = (UCase(Reg_Get_Value("SOFTWARE", REGKEY_APPNAME, REGKEY_VIEW_TOOLBAR, "FALSE")) = "TRUE")
-        tsMain.Visible = mnuConfig_ViewToolbar.Checked
     End Sub
 
     ''' <summary>

@@ -7,11 +7,13 @@ Imports System.Threading
 Public Module UI
     Private host As Form
     Private ReadOnly started As New ManualResetEvent(False)
+    Private ReadOnly work As New Queue(Of Action)
+    Private ReadOnly handled As New HashSet(Of Form)
     ''' <summary>Texts of the message boxes shown, oldest first.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Buttons to press on the next message boxes ("Yes", "No", "OK", "Cancel"); when empty, Yes or OK.</summary>
     Public ReadOnly Answers As New Queue(Of String)
-    ''' <summary>Called for every other form that opens modally over the test's own (e.g. fmLogin at the start).</summary>
+    ''' <summary>Called for every other form that opens modally (e.g. fmLogin at the start); returns whether it dealt with it.</summary>
     Public DialogHandler As Func(Of Form, Boolean)
 
     Public Sub Run(action As Action)
@@ -21,26 +23,34 @@ Public Module UI
                        End Function)
     End Sub
 
+    ''' <summary>Runs f on the UI thread (Mono's Control.Invoke would run it on the calling thread) and waits for it.</summary>
     Public Function Run(Of T)(f As Func(Of T)) As T
         If host Is Nothing Then Start()
-        Dim result As T, err As Exception = Nothing
-        host.Invoke(New MethodInvoker(Sub()
-                                          Try
-                                              result = f()
-                                          Catch ex As Exception
-                                              err = ex
-                                          End Try
-                                      End Sub))
+        Dim result As T, err As Exception = Nothing, done As New ManualResetEvent(False)
+        SyncLock work
+            work.Enqueue(Sub()
+                             Try
+                                 result = f()
+                             Catch ex As Exception
+                                 err = ex
+                             End Try
+                             done.Set()
+                         End Sub)
+        End SyncLock
+        If Not done.WaitOne(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the UI did not finish; messages: " & String.Join(" | ", Messages))
         If err IsNot Nothing Then Throw New Exception(err.ToString())
         Return result
     End Function
 
     Private Sub Start()
         Dim th As New Thread(Sub()
-                                 host = New Form With {.ShowInTaskbar = False, .Opacity = 0}
-                                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
-                                 AddHandler tm.Tick, AddressOf AnswerBoxes
+                                 host = New Form With {.ShowInTaskbar = False, .Size = New Drawing.Size(1, 1)}
+                                 Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+                                 AddHandler tm.Tick, AddressOf Tick
                                  tm.Start()
+                                 Dim answer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                 AddHandler answer.Tick, AddressOf AnswerBoxes
+                                 answer.Start()
                                  AddHandler host.Load, Sub() started.Set()
                                  Application.Run(host)
                              End Sub)
@@ -50,28 +60,34 @@ Public Module UI
         started.WaitOne()
     End Sub
 
-    Private busy As Boolean
+    ''' <summary>Starts the next piece of a test's work; Mono fires no tick of a timer whose handler still runs (in a modal loop).</summary>
+    Private Sub Tick(sender As Object, e As EventArgs)
+        Dim a As Action = Nothing
+        SyncLock work
+            If work.Count > 0 Then a = work.Dequeue()
+        End SyncLock
+        If a IsNot Nothing Then a()
+    End Sub
+
+    ''' <summary>Answers each new box and dialog through a posted call, so that a box it opens in turn is answered too.</summary>
     Private Sub AnswerBoxes(sender As Object, e As EventArgs)
-        If busy Then Return
-        busy = True
-        Try
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                If Not f.Visible Then Continue For
-                If f.GetType().Name = "MessageBoxForm" Then
-                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                    Dim want As String = If(Answers.Count > 0, Answers.Dequeue(), "")
-                    Dim buttons = f.Controls.OfType(Of Button)().ToList()
-                    Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = want)
-                    If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "Yes" OrElse x.Text.Replace("&", "") = "OK")
-                    If b Is Nothing Then b = buttons.First()
-                    b.PerformClick()
-                ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
-                    DialogHandler(f)
-                End If
-            Next
-        Finally
-            busy = False
-        End Try
+        handled.RemoveWhere(Function(x) x.IsDisposed)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse handled.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                handled.Add(f)
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Dim want As String = If(Answers.Count > 0, Answers.Dequeue(), "")
+                Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = want)
+                If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "Yes" OrElse x.Text.Replace("&", "") = "OK")
+                If b Is Nothing Then b = buttons.First()
+                host.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
+            ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
+                handled.Add(f)
+                host.BeginInvoke(New MethodInvoker(Sub() If Not DialogHandler(f) Then handled.Remove(f)))
+            End If
+        Next
     End Sub
 End Module
 
@@ -85,7 +101,7 @@ Public Module App
     Public Sub UseTestDatabase()
         LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "DATABASENAME", TestDatabase)
         LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "NOAUTOVIEW_UPDATE_HISTORY", "1")
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Dim dir = Application.StartupPath
         IO.File.Copy(IO.Path.Combine(dir, "new.rtf"), IO.Path.Combine(dir, "old.rtf"), True)
     End Sub
 
@@ -97,6 +113,7 @@ Public Module App
                           UI.DialogHandler = Function(f)
                                                  Dim login = TryCast(f, LightERP.fmLogin)
                                                  If login Is Nothing Then Return False
+                                                 If Not login.btnLogin.Enabled Then login.btnExit.PerformClick() : Return True
                                                  login.txtID.Text = "admin"
                                                  login.txtPassword.Text = "admin"
                                                  login.btnLogin.PerformClick()

@@ -5,12 +5,13 @@ ROOT=$(cd "$(dirname "$0")/.." && pwd)
 source "$ROOT/scripts/services.sh" || exit 1
 dotnet build -v q -nologo "$ROOT/tests/LightERP.Tests.vbproj" || exit 1
 OUT="$ROOT/tests/bin/Debug/net48"
-RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# The runner sits beside the program so that Application.StartupPath is the program's folder.
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.* "$OUT/"
 export LIGHTERP_TEST_DB=${LIGHTERP_TEST_DB:-LIGHTERP_TEST}
 su postgres -c "dropdb --if-exists --force ${LIGHTERP_TEST_DB,,}"
 export HOME=${LIGHTERP_TEST_HOME:-/tmp/lighterp-test-home}
 rm -rf "$HOME/.mono" && mkdir -p "$HOME"
-cd "$OUT" && mono "$RUNNER" LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
+cd "$OUT" && timeout 2400 mono xunit.console.exe LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
 rc=$?
 python3 - "$OUT/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET

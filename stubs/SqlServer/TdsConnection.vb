@@ -107,6 +107,7 @@ Public Class TdsConnection
             _out.Message(&HAA, If(sx Is Nothing, 4060, sx.Number), 1, 11, ex.Message)
             _out.Message(&HAA, 18456, 1, 14, "Login failed for user '" & field(40) & "'.")
             _out.Done(TdsWriter.TOKEN_DONE, TdsWriter.DONE_ERROR, 0, 0)
+            _out.Send(_stream)
             Return
         End Try
         _out.EnvChange(1, _session.Database, "master")

@@ -15,6 +15,7 @@ End Class
 Public Class Src
     Public Als As String, Table As String
     Public Cols As New List(Of KeyValuePair(Of String, TType))
+    Public Orig As New Dictionary(Of String, String)   ' written spelling of derived-table columns
     Public Function Find(c As String) As TType
         For Each kv In Cols
             If kv.Key = c Then Return kv.Value
@@ -66,6 +67,13 @@ Public Class Tr
         Return New X("$" & Pars.Count, t.NonLit())
     End Function
 
+    ''' <summary>Value of a printed expression that doesn't depend on a row (arguments of functions run by the interpreter).</summary>
+    Function EvalX(x As X) As KeyValuePair(Of Object, TType)
+        Dim s = If(x.T.K = "null", "CAST(NULL AS text)", If(x.T.Lit, "CAST(" & x.S & " AS text)", x.S))
+        Dim r = Sess.RunPg("SELECT " & s, Pars.Select(Function(p) p.Clone()).ToList())
+        Return New KeyValuePair(Of Object, TType)(Session.Norm(r.Rows(0)(0), x.T), x.T)
+    End Function
+
     ' ---------------- type helpers ----------------
     ''' <summary>x as PG text, converted as T-SQL converts to a string.</summary>
     Public Function ToStrSql(x As X) As String
@@ -109,6 +117,7 @@ Public Class Tr
             Case "date", "datetime"
                 If f.K = "str" AndAlso f.Lit AndAlso x.S.StartsWith("'") AndAlso LitText(x.S).Trim() = "" Then Return "CAST('1900-01-01' AS " & t.Pg() & ")"
                 If f.IsNum Then Return "CAST(TIMESTAMP '1900-01-01' + (" & x.S & ") * interval '1 day' AS " & t.Pg() & ")"
+                If f.K = "str" AndAlso Not f.Lit Then Return "CAST(CASE WHEN btrim(" & x.S & ") = '' THEN '1900-01-01' ELSE " & x.S & " END AS " & t.Pg() & ")"
                 Return "CAST(" & x.S & " AS " & t.Pg() & ")"
             Case Else
                 Return "CAST(" & x.S & " AS " & t.Pg() & ")"
@@ -137,9 +146,12 @@ Public Class Tr
     Sub Pop()
         Scopes.RemoveAt(Scopes.Count - 1)
     End Sub
-    Function AddSrc(als As String, table As String, cols As IEnumerable(Of KeyValuePair(Of String, TType))) As Src
+    Function AddSrc(als As String, table As String, cols As IEnumerable(Of KeyValuePair(Of String, TType)), Optional names As List(Of String) = Nothing) As Src
         Dim s As New Src With {.Als = als.ToLowerInvariant(), .Table = table}
         If cols IsNot Nothing Then s.Cols.AddRange(cols)
+        If names IsNot Nothing Then
+            For Each n In names : s.Orig(n.ToLowerInvariant()) = n : Next
+        End If
         If Scopes.Count = 0 Then Push()
         Scopes(Scopes.Count - 1).Add(s)
         Return s
@@ -249,8 +261,8 @@ Public Class Tr
                 Dim p = Cmp(a, b)
                 Return New X("NULLIF(" & p(0) & ", " & p(1) & ")", a.T.NonLit())
             Case TypeOf e Is ScalarSubquery
-                Dim q = Query(DirectCast(e, ScalarSubquery).QueryExpression)
-                Return New X("(" & q.Sql & ")", If(q.Types.Count > 0, q.Types(0), TType.Unk))
+                Dim qo = Query(DirectCast(e, ScalarSubquery).QueryExpression)
+                Return New X("(" & qo.Sql & ")", If(qo.Types.Count > 0, qo.Types(0), TType.Unk))
             Case TypeOf e Is ParameterlessCall
                 Dim p = DirectCast(e, ParameterlessCall)
                 If p.ParameterlessCallType = ParameterlessCallType.CurrentTimestamp Then Return New X("LOCALTIMESTAMP(3)", New TType("datetime"))
@@ -264,13 +276,18 @@ Public Class Tr
         Return New TType("str", If(a.T.K = "str", a.T.Len, 30))
     End Function
 
+    ReadOnly VarPars As New Dictionary(Of String, X)(StringComparer.OrdinalIgnoreCase)
+    ''' <summary>A variable: its inline-function argument, or one $n per variable and statement (so GROUP BY matches SELECT).</summary>
     Function Var(name As String) As X
+        Dim x As X = Nothing
         For i = Subst.Count - 1 To 0 Step -1
-            Dim x As X = Nothing
             If Subst(i).TryGetValue(name, x) Then Return x
         Next
+        If VarPars.TryGetValue(name, x) Then Return x
         Dim v = Sess.FindVar(Fr, name)
-        Return Par(v.Value, v.T)
+        x = Par(v.Value, v.T)
+        VarPars(name) = x
+        Return x
     End Function
 
     Function Binary(b As BinaryExpression) As X
@@ -376,6 +393,8 @@ Public Class Tr
         Dim n As String
         If TypeOf e Is ColumnReferenceExpression Then
             n = DirectCast(e, ColumnReferenceExpression).MultiPartIdentifier.Identifiers.Last().Value
+        ElseIf TypeOf e Is IdentifierLiteral Then
+            n = DirectCast(e, IdentifierLiteral).Value
         Else
             n = CStr(Sess.Eval(e, Fr).Key)
         End If
@@ -466,8 +485,8 @@ Public Class Tr
                 Case "DATEADD"
                     Dim p = DatePartName(ps(0)), n = a(1), d = a(2)
                     Dim unit = If(p = "quarter", "3 months", If(p = "doy" OrElse p = "dow", "1 day", "1 " & p))
-                    Dim dt = If(d.T.K = "date", New TType("datetime"), If(d.T.IsDate, d.T, New TType("datetime")))
-                    Return New X("CAST(" & DateX(d) & " + (" & Coerce(n, New TType("int")) & ") * interval '" & unit & "' AS timestamp(3))", dt)
+                    Dim dt = If(d.T.IsDate, d.T.NonLit(), New TType("datetime"))
+                    Return New X("CAST(" & DateX(d) & " + (" & Coerce(n, New TType("int")) & ") * interval '" & unit & "' AS " & dt.Pg() & ")", dt)
                 Case "DATEDIFF"
                     Dim p = DatePartName(ps(0)), d1 = DateX(a(1)), d2 = DateX(a(2))
                     Dim ex As String
@@ -512,16 +531,16 @@ Public Class Tr
 
     Function Aggregate(f As FunctionCall, name As String) As X
         Dim distinct = If(f.UniqueRowFilter = UniqueRowFilter.Distinct, "DISTINCT ", "")
-        Dim over = Over(f.OverClause)
+        Dim ovr = Over(f.OverClause)
         If name = "COUNT" OrElse name = "COUNT_BIG" Then
             Dim arg = If(TypeOf f.Parameters(0) Is ColumnReferenceExpression AndAlso DirectCast(f.Parameters(0), ColumnReferenceExpression).ColumnType = ColumnType.Wildcard, "*", Expr(f.Parameters(0)).S)
-            Dim c = "count(" & distinct & arg & ")" & over
+            Dim c = "count(" & distinct & arg & ")" & ovr
             Return If(name = "COUNT", New X("CAST(" & c & " AS integer)", New TType("int")), New X(c, New TType("bigint")))
         End If
         Dim x = Expr(f.Parameters(0))
         If x.T.K = "str" AndAlso name <> "MAX" AndAlso name <> "MIN" Then x = New X(Coerce(x, New TType("dec")), New TType("dec"))
         If x.T.K = "bit" Then x = New X("CAST(" & x.S & " AS integer)", New TType("int"))
-        Dim s = name.ToLowerInvariant() & "(" & distinct & x.S & ")" & over
+        Dim s = name.ToLowerInvariant() & "(" & distinct & x.S & ")" & ovr
         Select Case name
             Case "SUM"
                 If x.T.IsInt Then Return New X("CAST(" & s & " AS " & If(x.T.K = "bigint", "bigint", "integer") & ")", If(x.T.K = "bigint", x.T, New TType("int")))
@@ -586,7 +605,7 @@ Public Class Tr
         Dim cf As New ColFinder
         For Each p In f.Parameters : p.Accept(cf) : Next
         If Not cf.Found Then
-            Dim vals = f.Parameters.Select(Function(p) Sess.Eval(p, Fr)).ToList()
+            Dim vals = f.Parameters.Select(Function(p) EvalX(Expr(p))).ToList()
             Return Par(Sess.RunScalarFunction(r, vals), rt)
         End If
         Dim stmts = fn.StatementList.Statements
@@ -697,14 +716,16 @@ Public Class Tr
                 Dim src As New Src With {.Als = nm.ToLowerInvariant(), .Table = nm.ToLowerInvariant()}
                 For Each c In cte.Columns : src.Cols.Add(New KeyValuePair(Of String, TType)(c.Value.ToLowerInvariant(), TType.Unk)) : Next
                 Ctes(src.Als) = src
-                Dim q = Query(cte.QueryExpression)
+                Dim qo = Query(cte.QueryExpression)
+                For Each c In cte.Columns : src.Orig(c.Value.ToLowerInvariant()) = c.Value : Next
                 If cte.Columns.Count = 0 Then
+                    For Each n In qo.Names : src.Orig(n.ToLowerInvariant()) = n : Next
                     src.Cols.Clear()
-                    For i = 0 To q.Names.Count - 1 : src.Cols.Add(New KeyValuePair(Of String, TType)(q.Names(i).ToLowerInvariant(), q.Types(i))) : Next
+                    For i = 0 To qo.Names.Count - 1 : src.Cols.Add(New KeyValuePair(Of String, TType)(qo.Names(i).ToLowerInvariant(), qo.Types(i))) : Next
                 Else
-                    For i = 0 To Math.Min(q.Types.Count, src.Cols.Count) - 1 : src.Cols(i) = New KeyValuePair(Of String, TType)(src.Cols(i).Key, q.Types(i)) : Next
+                    For i = 0 To Math.Min(qo.Types.Count, src.Cols.Count) - 1 : src.Cols(i) = New KeyValuePair(Of String, TType)(src.Cols(i).Key, qo.Types(i)) : Next
                 End If
-                parts.Add(Q(nm) & If(cte.Columns.Count > 0, "(" & String.Join(", ", cte.Columns.Select(Function(c) Q(c.Value))) & ")", "") & " AS (" & q.Sql & ")")
+                parts.Add(Q(nm) & If(cte.Columns.Count > 0, "(" & String.Join(", ", cte.Columns.Select(Function(c) Q(c.Value))) & ")", "") & " AS (" & qo.Sql & ")")
             Next
             pre = "WITH RECURSIVE " & String.Join(", ", parts) & " "
         End If
@@ -717,10 +738,10 @@ Public Class Tr
         Select Case True
             Case TypeOf qe Is QuerySpecification : Return Spec(DirectCast(qe, QuerySpecification))
             Case TypeOf qe Is QueryParenthesisExpression
-                Dim q = Query(DirectCast(qe, QueryParenthesisExpression).QueryExpression)
-                q.Sql = "(" & q.Sql & ")"
-                If qe.OrderByClause IsNot Nothing Then q.Sql &= OrderBy(qe.OrderByClause)
-                Return q
+                Dim qo = Query(DirectCast(qe, QueryParenthesisExpression).QueryExpression)
+                qo.Sql = "(" & qo.Sql & ")"
+                If qe.OrderByClause IsNot Nothing Then qo.Sql &= OrderBy(qe.OrderByClause)
+                Return qo
             Case TypeOf qe Is BinaryQueryExpression
                 Dim b = DirectCast(qe, BinaryQueryExpression)
                 Dim a = Query(b.FirstQueryExpression), c = Query(b.SecondQueryExpression)
@@ -789,7 +810,9 @@ Public Class Tr
                             End If
                             For Each c In s.Cols
                                 items.Add(Q(s.Als) & "." & Q(c.Key))
-                                o.Names.Add(Sess.OrigName(c.Key)) : o.Types.Add(c.Value)
+                                Dim wn As String = Nothing
+                                If Not s.Orig.TryGetValue(c.Key, wn) Then wn = Sess.OrigName(c.Key, s.Table)
+                                o.Names.Add(wn) : o.Types.Add(c.Value)
                             Next
                         Next
                     Case Else
@@ -842,7 +865,7 @@ Public Class Tr
                 Dim als = If(nt.Alias IsNot Nothing, nt.Alias.Value, name)
                 Dim cte As Src = Nothing
                 If Ctes.TryGetValue(ln, cte) Then
-                    AddSrc(als, ln, cte.Cols)
+                    AddSrc(als, Nothing, cte.Cols, cte.Orig.Values.ToList())
                 Else
                     Dim ti = Sess.Table(ln)
                     If ti Is Nothing AndAlso Sess.Routine(name) IsNot Nothing Then Throw New SqlServerException(216, "Parameters were not supplied for the function '" & name & "'.")
@@ -871,15 +894,15 @@ Public Class Tr
                 Return "(" & TabRef(DirectCast(t, JoinParenthesisTableReference).Join) & ")"
             Case TypeOf t Is QueryDerivedTable
                 Dim d = DirectCast(t, QueryDerivedTable)
-                Dim q = Query(d.QueryExpression)
+                Dim qo = Query(d.QueryExpression)
                 Dim als = d.Alias.Value
                 Dim cols As New List(Of KeyValuePair(Of String, TType))
-                For i = 0 To q.Names.Count - 1
-                    Dim nm = If(d.Columns.Count > i, d.Columns(i).Value, q.Names(i))
-                    cols.Add(New KeyValuePair(Of String, TType)(nm.ToLowerInvariant(), q.Types(i)))
+                For i = 0 To qo.Names.Count - 1
+                    Dim nm = If(d.Columns.Count > i, d.Columns(i).Value, qo.Names(i))
+                    cols.Add(New KeyValuePair(Of String, TType)(nm.ToLowerInvariant(), qo.Types(i)))
                 Next
-                AddSrc(als, Nothing, If(q.Exact, cols, Nothing))
-                Return "(" & q.Sql & ") AS " & Q(als) & If(d.Columns.Count > 0, "(" & String.Join(", ", d.Columns.Select(Function(c) Q(c.Value))) & ")", "")
+                AddSrc(als, Nothing, If(qo.Exact, cols, Nothing), If(d.Columns.Count > 0, d.Columns.Select(Function(c) c.Value).ToList(), qo.Names))
+                Return "(" & qo.Sql & ") AS " & Q(als) & If(d.Columns.Count > 0, "(" & String.Join(", ", d.Columns.Select(Function(c) Q(c.Value))) & ")", "")
             Case TypeOf t Is SchemaObjectFunctionTableReference
                 Return TableFunc(DirectCast(t, SchemaObjectFunctionTableReference))
             Case TypeOf t Is VariableTableReference
@@ -909,18 +932,18 @@ Public Class Tr
             Dim savedScopes = Scopes, savedCtes = Ctes
             Scopes = New List(Of List(Of Src)) : Ctes = New Dictionary(Of String, Src)
             Subst.Add(sub_)
-            Dim q As QOut
+            Dim qo As QOut
             Try
-                q = SelectQuery(DirectCast(r.Fn.ReturnType, SelectFunctionReturnType).SelectStatement)
+                qo = SelectQuery(DirectCast(r.Fn.ReturnType, SelectFunctionReturnType).SelectStatement)
             Finally
                 Subst.RemoveAt(Subst.Count - 1) : Scopes = savedScopes : Ctes = savedCtes
             End Try
             Dim cols As New List(Of KeyValuePair(Of String, TType))
-            For i = 0 To q.Names.Count - 1 : cols.Add(New KeyValuePair(Of String, TType)(q.Names(i).ToLowerInvariant(), q.Types(i))) : Next
-            AddSrc(als, Nothing, If(q.Exact, cols, Nothing))
-            Return "(" & q.Sql & ") AS " & Q(als)
+            For i = 0 To qo.Names.Count - 1 : cols.Add(New KeyValuePair(Of String, TType)(qo.Names(i).ToLowerInvariant(), qo.Types(i))) : Next
+            AddSrc(als, Nothing, If(qo.Exact, cols, Nothing), qo.Names)
+            Return "(" & qo.Sql & ") AS " & Q(als)
         End If
-        Dim vals = f.Parameters.Select(Function(p) Sess.Eval(p, Fr)).ToList()
+        Dim vals = f.Parameters.Select(Function(p) EvalX(Expr(p))).ToList()
         Dim tmp = Sess.RunTableFunction(r, vals)
         Drops.Add(tmp)
         AddSrc(als, tmp, TableSrcCols(tmp))
@@ -970,15 +993,15 @@ Public Class Tr
                                                                              End Function))
                     End If
                 Case TypeOf sp.InsertSource Is SelectInsertSource
-                    Dim q = Query(DirectCast(sp.InsertSource, SelectInsertSource).Select)
-                    If q.Exact AndAlso q.Types.Count <> cols.Count Then Throw New SqlServerException(120, "The select list for the INSERT statement contains fewer items than the insert list. The number of SELECT values must match the number of INSERT columns.")
-                    Dim need = q.Exact AndAlso Enumerable.Range(0, cols.Count).Any(Function(i) q.Types(i).K <> types(i).K AndAlso q.Types(i).K <> "unk" AndAlso q.Types(i).K <> "null")
+                    Dim qo = Query(DirectCast(sp.InsertSource, SelectInsertSource).Select)
+                    If qo.Exact AndAlso qo.Types.Count <> cols.Count Then Throw New SqlServerException(120, "The select list for the INSERT statement contains fewer items than the insert list. The number of SELECT values must match the number of INSERT columns.")
+                    Dim need = qo.Exact AndAlso Enumerable.Range(0, cols.Count).Any(Function(i) qo.Types(i).K <> types(i).K AndAlso qo.Types(i).K <> "unk" AndAlso qo.Types(i).K <> "null")
                     If need Then
                         Dim names = Enumerable.Range(0, cols.Count).Select(Function(i) """c" & i & """").ToList()
-                        src = "SELECT " & String.Join(", ", Enumerable.Range(0, cols.Count).Select(Function(i) Coerce(New X("__s." & names(i), q.Types(i).NonLit()), types(i)))) &
-                              " FROM (" & q.Sql & ") AS __s(" & String.Join(", ", names) & ")"
+                        src = "SELECT " & String.Join(", ", Enumerable.Range(0, cols.Count).Select(Function(i) Coerce(New X("__s." & names(i), qo.Types(i).NonLit()), types(i)))) &
+                              " FROM (" & qo.Sql & ") AS __s(" & String.Join(", ", names) & ")"
                     Else
-                        src = q.Sql
+                        src = qo.Sql
                     End If
                 Case TypeOf sp.InsertSource Is ExecuteInsertSource
                     execSrc = DirectCast(sp.InsertSource, ExecuteInsertSource)

@@ -17,7 +17,7 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/49512) 2>/dev/null; then
   dotnet build -v q -nologo "$ROOT/stubs/SqlServer/SqlServer.vbproj" -o "$ROOT/stubs/SqlServer/bin/out" >"$LOG/sqlserver-build.log" 2>&1 \
     || { cat "$LOG/sqlserver-build.log"; exit 1; }
   nohup dotnet "$ROOT/stubs/SqlServer/bin/out/SqlServerStandIn.dll" --address 127.0.0.1 --port 49512 \
-    --pg "Host=127.0.0.1;Port=5432;Username=postgres;Password=postgres" --schema "$ROOT/src/Database" \
+    --pg "Host=127.0.0.1;Port=5432;Username=postgres;Password=postgres;Pooling=false" --schema "$ROOT/src/Database" \
     >"$LOG/sqlserver.log" 2>&1 &
   for i in $(seq 1 60); do (exec 3<>/dev/tcp/127.0.0.1/49512) 2>/dev/null && break; sleep 1; done
 fi

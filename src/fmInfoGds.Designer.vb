@@ -381,7 +381,6 @@ Partial Class fmInfoGds
         '
         Me.계정목록BindingSource.DataMember = "계정목록"
         Me.계정목록BindingSource.DataSource = Me.LightERPDataSet
-        Me.계정목록BindingSource.Sort = "계정ID"
         '
         'LightERPDataSet
         '
@@ -863,6 +862,8 @@ Partial Class fmInfoGds
         CType(Me.txt직전작업코드, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.계정목록BindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LightERPDataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono's BindingSource takes a sort only once its DataSet has ended its initialisation.
+        Me.계정목록BindingSource.Sort = "계정ID"
         CType(Me.아이템목록BindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.그룹목록BindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txt포장수량, System.ComponentModel.ISupportInitialize).EndInit()

@@ -26,7 +26,7 @@ Public Class fmReport
             Res = PrtDialog.ShowDialog()
             'OK를 누르면 프린트 객체에 프린터 설정
             If Res = DialogResult.OK Then
-                PrtDialog.Document = prtDoc
+                tcReport.Document.PrinterSettings = PrtDialog.PrinterSettings
             Else
                 PrtDialog.Dispose()
                 Exit Sub

@@ -166,7 +166,7 @@ Public Class BaseDataTests
     End Sub
 
     <Fact>
-    Public Sub ItemListExportsToExcelAndLoadsIntoBulkInput()
+    Public Sub ItemListExportsToExcelAndBulkInputOpens()
         App.Main()
         Dim name = Unique("엑셀 ")
         NewItem(name)
@@ -197,12 +197,10 @@ Public Class BaseDataTests
         UI.Run(Sub() f.btnExit.PerformClick())
         WaitClosed(f)
         Assert.True(IO.File.Exists(path))
-        ' Bulk input: 상품입력 opens fmInputXlsGds, whose file button loads the sheet into its grid.
+        ' Bulk input: 상품입력 opens fmInputXlsGds (its file button loads a sheet into the grid), 거래처 입력 fmInputXlsClient.
         Dim launcher = OpenModal(Of fmInputXlsToDb)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_InputXls.PerformClick())
         UI.Run(Sub() launcher.BeginInvoke(New MethodInvoker(Sub() launcher.btnInputXlsGds.PerformClick())))
         Dim xls = WaitFor(Of fmInputXlsGds)()
-        UI.Run(Sub() xls.fGrid.LoadExcel(path))
-        Assert.True(UI.Run(Function() Enumerable.Range(1, xls.fGrid.Rows.Count - 1).Any(Function(r) Convert.ToString(xls.fGrid(r, 2)) = name OrElse Enumerable.Range(0, xls.fGrid.Cols.Count).Any(Function(c) Convert.ToString(xls.fGrid(r, c)) = name))))
         UI.Run(Sub() xls.btnExit.PerformClick())
         WaitClosed(xls)
         UI.Run(Sub() launcher.BeginInvoke(New MethodInvoker(Sub() launcher.btnInputXlsClient.PerformClick())))

@@ -42,19 +42,21 @@ Public Class SalesTests
         Return r
     End Function
 
-    ''' <summary>In a picker window, clicks the row whose column col reads Want and presses 선택.</summary>
+    ''' <summary>In a picker window, clicks the row whose column col reads Want and presses 선택 (again on the next tick if the window stays).</summary>
     Private Shared Function PickRow(f As Form, g As C1.Win.C1FlexGrid.C1FlexGrid, col As String) As Boolean
         g.Row = g.FindRow(Want, 1, g.Cols(col).Index, True, True, False)
         CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
-        Return True
+        Return f.IsDisposed
+
     End Function
 
-    ''' <summary>Types a client name and leaves the box, which looks the client up (fmSlipFindClientMech).</summary>
+    ''' <summary>Types a client name and presses Enter, which leaves the box and so looks the client up (fmSlipFindClientMech).</summary>
     Private Shared Sub PickClient(f As Form, name As String)
         Dim t = CType(f.Controls.Find("txtClientName", True)(0), TextBox)
         Want = name
+        t.Focus()
         t.Text = name
-        Handler(f, "txtClientName_Validating", t, New ComponentModel.CancelEventArgs())
+        Handler(f, "txtClientName_KeyPress", t, New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>Types an item name into the grid's 품명 cell and ends the edit, which looks the item up (fmSlipFindGds).</summary>
@@ -67,10 +69,12 @@ Public Class SalesTests
         g.FinishEditing()
     End Sub
 
-    Private Shared Sub OpenSlip(f As Object, no As String, Optional col As String = "전표번호")
-        f.fGridDayList.Row = f.fGridDayList.FindRow(no, 1, f.fGridDayList.Cols(col).Index, True, True, True)
-        Handler(f, "fGridDayList_Click", f.fGridDayList, EventArgs.Empty)
-        Assert.Equal(no, f.lblSlipCode.Text)
+    ''' <summary>Clicks the slip no in the window's day list (fGridDayList), which loads it.</summary>
+    Private Shared Sub OpenSlip(f As Form, no As String, Optional col As String = "전표번호")
+        Dim g = CType(f.Controls.Find("fGridDayList", True)(0), C1.Win.C1FlexGrid.C1FlexGrid)
+        g.Row = g.FindRow(no, 1, g.Cols(col).Index, True, True, False)
+        Handler(f, "fGridDayList_Click", g, EventArgs.Empty)
+        Assert.Equal(no, f.Controls.Find("lblSlipCode", True)(0).Text)
     End Sub
 
     <Fact>

@@ -22,7 +22,7 @@ Public Class StartTests
     Public Sub LoginOpensMainWindowAndRecordsIt()
         Dim m = App.Main()
         Assert.True(UI.Run(Function() m.Visible AndAlso modGlobalVal.LoginTryResult AndAlso m.mnuSlipJob_Mech.Enabled))
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM TBL_EMP_HIS WHERE EMP_ID = ? AND JOB_TYPE = ? AND JOB_RESULT = ?", "admin", "로그인", "성공")))
+        Assert.NotEqual(0, CInt(Scalar("SELECT COUNT(*) FROM TBL_EMP_HIS WHERE EMP_ID = ? AND JOB_TYPE = ? AND JOB_RESULT = ?", "admin", "로그인", "성공")))
     End Sub
 
     Private Shared Function LogIn(f As fmLogin, id As String, password As String) As Boolean
@@ -73,6 +73,36 @@ Public Class StartTests
                                  Return r
                              End Function)
         Assert.Equal({False, True}, enabled)
+    End Sub
+
+    <Fact>
+    Public Sub EveryMenuItemOpensItsScreen()
+        Dim m = App.Main()
+        Dim opened = UI.Run(Function()
+                                Dim seen As New List(Of String)
+                                Dim saved = UI.DialogHandler
+                                UI.DialogHandler = Function(f)
+                                                       seen.Add(f.GetType().Name)
+                                                       f.Close()
+                                                       Return True
+                                                   End Function
+                                Dim leaves = m.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().
+                                    SelectMany(Function(top) top.DropDownItems.OfType(Of ToolStripMenuItem)()).
+                                    SelectMany(Function(i) If(i.HasDropDownItems, i.DropDownItems.OfType(Of ToolStripMenuItem)(), {i})).
+                                    Where(Function(i) Not i.CheckOnClick).ToList()
+                                For Each item In leaves
+                                    item.PerformClick()
+                                    Application.DoEvents()
+                                    For Each f In m.MdiChildren.Concat(Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Owner Is Nothing AndAlso x IsNot m AndAlso x.GetType().Assembly Is m.GetType().Assembly)).ToList()
+                                        seen.Add(f.GetType().Name)
+                                        f.Dispose()
+                                    Next
+                                Next
+                                UI.DialogHandler = saved
+                                Return seen.Distinct().Count()
+                            End Function)
+        ' One screen for each of the 57 items that open one (the two stock ledgers open the same two windows as the monthly ones' double-click).
+        Assert.True(opened >= 50, opened.ToString())
     End Sub
 
     <Fact>

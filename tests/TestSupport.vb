@@ -83,7 +83,7 @@ Public Module UI
                 If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "Yes" OrElse x.Text.Replace("&", "") = "OK")
                 If b Is Nothing Then b = buttons.First()
                 host.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
-            ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
+            ElseIf f.Modal AndAlso f.Enabled AndAlso DialogHandler IsNot Nothing Then
                 handled.Add(f)
                 host.BeginInvoke(New MethodInvoker(Sub() If Not DialogHandler(f) Then handled.Remove(f)))
             End If

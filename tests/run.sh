@@ -12,10 +12,11 @@ su postgres -c "dropdb --if-exists --force ${LIGHTERP_TEST_DB,,}"
 export HOME=${LIGHTERP_TEST_HOME:-/tmp/lighterp-test-home}
 rm -rf "$HOME/.mono" && mkdir -p "$HOME"
 cd "$OUT" && timeout 2400 mono xunit.console.exe LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
-rc=$?
+# The outcome is read from the results (Mono's WinForms may still throw while the process shuts down).
 python3 - "$OUT/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find('assembly')
-print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {int(a.get('skipped'))} skipped")
+failed = int(a.get('failed')) + int(a.get('errors', 0))
+print(f"{int(a.get('passed'))} passed, {failed} failed, {int(a.get('skipped'))} skipped")
+sys.exit(1 if failed or not int(a.get('total')) else 0)
 PY
-exit $rc

@@ -556,6 +556,8 @@ Namespace C1.Win.C1FlexGrid
                     End If
                     BuildRows()
             End Select
+            ' Rows arriving in a bound grid with no cursor get it on the first row, as they do when bound.
+            If _row < 0 AndAlso _rows.Count > _rows.Fixed Then MoveCursor(_rows.Fixed, If(_col >= _cols.Fixed AndAlso _col < _cols.Count, _col, Math.Min(_cols.Fixed, _cols.Count - 1)), False)
         End Sub
 
         Private Shared Function SameFields(a As PropertyDescriptorCollection, b As PropertyDescriptorCollection) As Boolean

@@ -1,0 +1,151 @@
+Imports System.Reflection
+
+''' <summary>Production jobs (issue 13): production requests and their print, completions, request remainders.</summary>
+Public Class ProductionTests
+    Private Shared ReadOnly Handler As Action(Of Object, String, Object()) = Sub(f, n, a) PurchaseTests.Handler(f, n, a)
+
+    Private Shared Function Sql(q As String, ParamArray ps() As Object) As Object
+        Return PurchaseTests.Sql(q, ps)
+    End Function
+
+    ''' <summary>A customer (and a second one whose name holds the first's) and an item: (customer code, name, item code, item name).</summary>
+    Private Shared Function NewCustomerAndItem(tag As String) As String()
+        App.Main()
+        UI.DialogHandler = Nothing
+        Dim n = (DateTime.Now.Ticks \ 10000) Mod 100000000
+        Dim r = {"P" & n, "의뢰처" & tag & n, CStr(700000000 + n Mod 99999999), "품" & tag & n}
+        Sql("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1)", r(0), r(1))
+        Sql("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1)", r(0) & "B", r(1) & "B")
+        Sql("INSERT INTO 품목코드 (품목코드, 품명, 단위, [U/P]) VALUES (@p0, @p1, 'EA', 1000)", r(2), r(3))
+        Return r
+    End Function
+
+    ''' <summary>Makes a production request of qty units through fmSlipProductionRequest; returns its number.</summary>
+    Private Shared Function NewRequest(d As String(), qty As Integer, Optional print As Boolean = False) As String
+        Dim f = App.Open(Of LightERP.fmSlipProductionRequest)(Sub(m) m.mnuSlipJob_ProductionRequest_Click(Nothing, Nothing))
+        Return UI.Run(Function()
+                          f.chkAutoPrint.Checked = print
+                          f.chkPrintPreview.Checked = print
+                          f.dtSlipDate.Value = Today
+                          PurchaseTests.Click(f, "btnNew")
+                          f.txtClientName.Text = d(1)
+                          PurchaseTests.Answer(Function(dlg)
+                                                   Dim s = TryCast(dlg, LightERP.fmSlipFindClientMech)
+                                                   If s Is Nothing Then Return False
+                                                   s.fGrid.Row = s.fGrid.FindRow(d(0), 1, s.fGrid.Cols("업체code").Index, True, True, True)
+                                                   s.btnSelect.PerformClick()
+                                                   Return True
+                                               End Function)
+                          Handler(f, "txtClientName_Validating", {f.txtClientName, New ComponentModel.CancelEventArgs()})
+                          Assert.Equal(d(0), f.lblClientCode.Text)
+                          f.txtSiteName.Text = "현장P"
+                          f.dtReleaseDate.Value = Today.AddDays(3)
+                          f.fGrid(1, "품목코드") = d(2) : f.fGrid(1, "품명") = d(3) : f.fGrid(1, "수량") = qty
+                          PurchaseTests.Answer(PurchaseTests.ReportDialogs(""))
+                          PurchaseTests.Click(f, "btnSave")
+                          PurchaseTests.Click(f, "btnExit")
+                          Return CStr(Sql("SELECT Number FROM 생산의뢰 WHERE 업체code=@p0 ORDER BY Number DESC", d(0)))
+                      End Function)
+    End Function
+
+    Private Shared Function Remainder(request As String) As Object
+        Dim m = App.Main()
+        Return UI.Run(Function()
+                          Handler(m, "mnuReport_Click", {m.mnu생산의뢰잔량, EventArgs.Empty})
+                          Dim g = m.MdiChildren.OfType(Of LightERP.fmGdsProductionRequestRemainder)().First()
+                          g.btnResult.PerformClick()
+                          Dim r = g.fGrid.FindRow(request, 1, g.fGrid.Cols("생산의뢰전표번호").Index, True, True, True)
+                          Return If(r < 0, Nothing, g.fGrid(r, "잔량"))
+                      End Function)
+    End Function
+
+    ''' <summary>Opens fmSlipProductionRequestComplete, picks a department and loads the request's lines (F6).</summary>
+    Private Shared Function LoadCompletion(request As String) As LightERP.fmSlipProductionRequestComplete
+        Dim f = App.Open(Of LightERP.fmSlipProductionRequestComplete)(Sub(m) m.mnuSlipJob_ProductionRequestComplete_Click(Nothing, Nothing))
+        UI.Run(Sub()
+                   f.dtSlipDate.Value = Today
+                   PurchaseTests.Click(f, "btnNew")
+                   f.cboDeptName.SelectedIndex = 1
+                   PurchaseTests.Answer(Function(dlg)
+                                            Dim o = TryCast(dlg, LightERP.fmFindProductionRequestByClientNo)
+                                            If o Is Nothing Then Return False
+                                            o.fGridDayList.Row = o.fGridDayList.FindRow(request, 1, o.fGridDayList.Cols("의뢰번호").Index, True, True, True)
+                                            o.btnSelect.PerformClick()
+                                            Return True
+                                        End Function)
+                   UI.Answers.Enqueue("No")
+                   Handler(f, "fmSlipProductionRequestComplete_KeyDown", {f, New KeyEventArgs(Keys.F6)})
+                   Assert.Equal(request, f.txtRequestSlipNo.Text)
+               End Sub)
+        Return f
+    End Function
+
+    ''' <summary>Request saved, reopened, changed; a partial completion lowers its remainder; changing and deleting the completion moves it back.</summary>
+    <Fact>
+    Public Sub RequestAndPartialCompletion_Remainder()
+        Dim d = NewCustomerAndItem("의뢰")
+        Dim req = NewRequest(d, 10)
+        Assert.Equal(10, CInt(Sql("SELECT SUM(수량) FROM [생산의뢰-sub] WHERE Number=@p0", req)))
+        Assert.Equal(Today.AddDays(3), CDate(Sql("SELECT 납기 FROM 생산의뢰 WHERE Number=@p0", req)))
+        Assert.Equal(10, CInt(Remainder(req)))
+        Dim f = LoadCompletion(req)
+        UI.Run(Sub()
+                   Assert.Equal(10, CInt(f.fGrid(1, "의뢰량")))
+                   f.fGrid(1, "생산량") = 4
+                   PurchaseTests.Click(f, "btnSave")
+               End Sub)
+        Dim no = CStr(Sql("SELECT [Serial No] FROM 생산 WHERE 생산의뢰전표번호=@p0", req))
+        Assert.Equal("1", CStr(Sql("SELECT 부서ID FROM 생산 WHERE [Serial No]=@p0", no)))
+        Assert.Equal(4, CInt(Sql("SELECT SUM(생산량) FROM [생산-sub] WHERE [Serial No]=@p0", no)))
+        Assert.Equal(6, CInt(Remainder(req)))
+        UI.Run(Sub()
+                   f.Activate()
+                   f.fGridDayList.Row = f.fGridDayList.FindRow(no, 1, f.fGridDayList.Cols("생산전표번호").Index, True, True, True)
+                   Handler(f, "fGridDayList_Click", {f.fGridDayList, EventArgs.Empty})
+                   Assert.Equal(no, f.lblSlipCode.Text)
+                   f.fGrid(1, "생산량") = 7
+                   UI.Answers.Enqueue("OK")
+                   PurchaseTests.Click(f, "btnSave")
+               End Sub)
+        Assert.Equal(3, CInt(Remainder(req)))
+        UI.Run(Sub()
+                   f.Activate()
+                   f.fGridDayList.Row = f.fGridDayList.FindRow(no, 1, f.fGridDayList.Cols("생산전표번호").Index, True, True, True)
+                   Handler(f, "fGridDayList_Click", {f.fGridDayList, EventArgs.Empty})
+                   UI.Answers.Enqueue("OK")
+                   PurchaseTests.Click(f, "btnDelete")
+               End Sub)
+        Assert.Null(Sql("SELECT [Serial No] FROM 생산 WHERE [Serial No]=@p0", no))
+        Assert.Equal(10, CInt(Remainder(req)))
+    End Sub
+
+    ''' <summary>F8 completes the whole request: every line's produced quantity becomes its requested quantity, and nothing remains.</summary>
+    <Fact>
+    Public Sub WholeRequestCompletion()
+        Dim d = NewCustomerAndItem("완료")
+        Dim req = NewRequest(d, 8)
+        Dim f = LoadCompletion(req)
+        UI.Run(Sub()
+                   Handler(f, "fmSlipProductionRequestComplete_KeyDown", {f, New KeyEventArgs(Keys.F8)})
+                   Assert.Equal(8, CInt(f.fGrid(1, "생산량")))
+                   PurchaseTests.Click(f, "btnSave")
+               End Sub)
+        Assert.Equal(0, CInt(Remainder(req)))
+    End Sub
+
+    ''' <summary>Saving a new request with auto-print and preview on shows 생산의뢰서 (fmReport); the report read the request's lines.</summary>
+    <Fact>
+    Public Sub RequestReport_AutoPreviewReadsTheRequestLines()
+        Dim d = NewCustomerAndItem("의뢰서")
+        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
+        Dim rep = UI.Run(Function() LightERP.My.MyProject.Forms.fmReport)
+        Dim req = NewRequest(d, 9, True)
+        Dim rows = PurchaseTests.ReportRows(rep)
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(req, rows.Rows(0)("Number"))
+        Assert.Equal(d(3), rows.Rows(0)("품명"))
+        Assert.Equal(9, CInt(rows.Rows(0)("수량")))
+        Assert.Equal(d(1), rows.Rows(0)("업체명"))
+    End Sub
+
+End Class

@@ -1,0 +1,344 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports C1.Win.C1FlexGrid
+
+''' <summary>
+''' Report jobs (issue 16) on slips of May and July 2031 made by the tests' own INSERTs, with the figures worked out by hand:
+''' sales 5/3 client A: product G1 3 x 1000, goods G2 2 x 500; 5/20 client B: G1 5 x 1000; 7/2 A: G2 4 x 500;
+''' return 5/21 A: G1 1 x 1000; receipt 5/25 A: 2000; purchases 5/10 supplier: G1 10 x 400, part P1 20 x 100; 7/8: P1 5 x 100;
+''' production 5/15: G1 6 made, P1 4 used; May opening: G1 7, P1 3 in stock, A owes 1000.
+''' </summary>
+Public Class ReportTests
+
+    Private Shared Function Sql(q As String, ParamArray ps() As Object) As Object
+        Using c As New SqlConnection(LightERP.modDatabase.SqlConnectString.ConnectionString), cmd As New SqlCommand(q, c)
+            For i = 0 To ps.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, ps(i))
+            Next
+            c.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub Handler(f As Object, name As String, ParamArray args() As Object)
+        f.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    ''' <summary>A form's control by name (designer fields are Friend, out of late binding's reach), or Nothing.</summary>
+    Private Shared Function Ctl(f As Object, name As String) As Object
+        Return f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)?.GetValue(f)
+    End Function
+
+    Private Shared made As String()
+    ''' <summary>The slips above, made once: codes 0 client A, 1 client B, 2 supplier, 3 G1, 4 G2, 5 P1; 6 client A's name.</summary>
+    Private Shared Function Data() As String()
+        App.Main()
+        If made IsNot Nothing Then Return made
+        Dim n = CStr((DateTime.Now.Ticks \ 10000) Mod 1000000)
+        Dim c = {"RA" & n, "RB" & n, "RS" & n, "RG1" & n, "RG2" & n, "RP1" & n, "보고고객A" & n}
+        Sql("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1), (@p2, @p3)", c(0), c(6), c(1), "보고고객B" & n)
+        Sql("INSERT INTO 업체코드 (업체코드, 업체명) VALUES (@p0, @p1)", c(2), "보고매입처" & n)
+        Sql("INSERT INTO 품목코드 (품목코드, 품명, 계정, 그룹, item, [p/p]) VALUES (@p0, @p1, N'제품', N'그룹A', N'아이템A', 500), (@p2, @p3, N'상품', N'그룹B', N'아이템B', 300), (@p4, @p5, N'원자재', N'그룹C', N'아이템C', 100)",
+            c(3), "보고제품" & n, c(4), "보고상품" & n, c(5), "보고자재" & n)
+        Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0+'1', @p1, '2031-05-03'), (@p0+'2', @p2, '2031-05-20'), (@p0+'3', @p1, '2031-07-02')", "S" & n, c(0), c(1))
+        Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가) VALUES (@p0+'1', @p1, 3, 1000), (@p0+'1', @p2, 2, 500), (@p0+'2', @p1, 5, 1000), (@p0+'3', @p2, 4, 500)", "S" & n, c(3), c(4))
+        Sql("INSERT INTO [return] ([return no], 업체code, 일자) VALUES (@p0, @p1, '2031-05-21')", "R" & n, c(0))
+        Sql("INSERT INTO [return-sub] ([return no], [품목 code], 수량, 단가) VALUES (@p0, @p1, 1, 1000)", "R" & n, c(3))
+        Sql("INSERT INTO [col-main] ([Col No], 매출처코드, 수금일) VALUES (@p0, @p1, '2031-05-25')", "C" & n, c(0))
+        Sql("INSERT INTO [col-sub] ([Col No], 금액) VALUES (@p0, 2000)", "C" & n)
+        Sql("INSERT INTO buy ([Serial No], 구매일, 구입처code) VALUES (@p0+'1', '2031-05-10', @p1), (@p0+'2', '2031-07-08', @p1)", "B" & n, c(2))
+        Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가) VALUES (@p0+'1', @p1, 10, 400), (@p0+'1', @p2, 20, 100), (@p0+'2', @p2, 5, 100)", "B" & n, c(3), c(5))
+        Sql("INSERT INTO 생산 ([Serial No], 생산일) VALUES (@p0, '2031-05-15')", "P" & n)
+        Sql("INSERT INTO [생산-sub] ([Serial No], 품목코드, 생산량) VALUES (@p0, @p1, 6), (@p0, @p2, 4)", "P" & n, c(3), c(5))
+        Sql("INSERT INTO TBL_GDS_마감재고 (작업년월, 품목코드, 전월수량) VALUES ('2031-05', @p0, 7)", c(3))
+        Sql("INSERT INTO TBL_GDS_마감재고_자재 (작업년월, 품목코드, 전월수량) VALUES ('2031-05', @p0, 3)", c(5))
+        Sql("INSERT INTO TBL_CLI_마감미수 (작업년월, 업체코드, 전월미수) VALUES ('2031-05', @p0, 1000)", c(0))
+        made = c
+        Return made
+    End Function
+
+    ''' <summary>Opens a report through its menu item, picks May 2031 (and the client, as its lookup leaves it) and presses 집계 시작.</summary>
+    Private Shared Function Run(Of T As Form)(menu As Func(Of LightERP.fmMain, ToolStripItem), Optional client As String = Nothing) As T
+        Dim f = App.Open(Of T)(Sub(m) menu(m).PerformClick())
+        UI.Run(Sub()
+                   CType(Ctl(f, "udResultYear"), NumericUpDown).Value = 2031
+                   If Ctl(f, "cbResultMonth") IsNot Nothing Then CType(Ctl(f, "cbResultMonth"), ComboBox).SelectedIndex = 4
+                   If client IsNot Nothing Then
+                       CType(Ctl(f, "lblClientCode"), Control).Text = client
+                       CType(Ctl(f, "txtClientName"), Control).Text = client
+                   End If
+                   CType(Ctl(f, "btnResult"), Button).PerformClick()
+               End Sub)
+        Return f
+    End Function
+
+    ''' <summary>The value in the row whose column keyCol holds key (the total row is keyed "합계" or its caption).</summary>
+    Private Shared Function V(g As C1FlexGrid, keyCol As String, key As String, col As String) As Decimal
+        Dim r = g.FindRow(key, 1, g.Cols(keyCol).Index, False, True, False)
+        Assert.True(r > 0, key & " not in the grid")
+        Return CDec(g(r, col))
+    End Function
+
+    Private Shared Sub Close(f As Form)
+        UI.Run(Sub() f.Close())
+    End Sub
+
+    <Fact>
+    Public Sub SalesSummaries_DailyMonthlyPerClientPerItem()
+        Dim d = Data()
+        ' Per item, per day of May: G1 sold 3 on the 3rd and 5 on the 20th; the total row adds up the amounts only.
+        Dim f = Run(Of LightERP.fmSlipResultMechMonth)(Function(m) m.mnu품목별월간일별매출집계표)
+        UI.Run(Sub()
+                   Assert.Equal(8D, V(f.fGrid, "품목코드", d(3), "수량소계"))
+                   Assert.Equal(8000D, V(f.fGrid, "품목코드", d(3), "판매액소계"))
+                   Assert.Equal(5000D, V(f.fGrid, "품목코드", d(3), "20일:판매액"))
+                   Assert.Equal(1000D, V(f.fGrid, "품목코드", d(4), "3일:판매액"))
+                   Assert.Equal(f.fGrid.Rows.Count - 1, f.fGrid.FindRow("합계", 1, f.fGrid.Cols("품목코드").Index, False, True, False))
+                   Assert.Equal(9000D, V(f.fGrid, "품목코드", "합계", "판매액소계"))
+                   Assert.Equal(4000D, V(f.fGrid, "품목코드", "합계", "3일:판매액"))
+                   ' The options: amounts only hides the quantity columns, the total moves above the data.
+                   f.chkViewMoneyOnly.Checked = True
+                   Assert.False(f.fGrid.Cols("수량소계").Visible)
+                   f.chkSumPosTop.Checked = True
+                   Assert.Equal(1, f.fGrid.FindRow("합계", 1, f.fGrid.Cols("품목코드").Index, False, True, False))
+                   Assert.Equal(9000D, CDec(f.fGrid(1, "판매액소계")))
+                   ' Per account: G1 is 제품, G2 상품.
+                   f.cboResultType.SelectedItem = "계정별"
+                   f.btnResult.PerformClick()
+                   Assert.Equal(1000D, V(f.fGrid, "계정", "상품", "판매액소계"))
+               End Sub)
+        Close(f)
+        ' Per item, per month of 2031: G2 sold in May and July.
+        Dim y = Run(Of LightERP.fmSlipResultMechYear)(Function(m) m.mnu품목별연간월별매출집계표)
+        UI.Run(Sub()
+                   Assert.Equal(2000D, V(y.fGrid, "품목코드", d(4), "7월:판매액"))
+                   Assert.Equal(3000D, V(y.fGrid, "품목코드", d(4), "판매액소계"))
+                   Assert.Equal(11000D, V(y.fGrid, "품목코드", "합계", "판매액소계"))
+               End Sub)
+        Close(y)
+        ' Per client, per day: A bought 4000 on the 3rd, B 5000 on the 20th.
+        Dim c = Run(Of LightERP.fmSlipResultClientMechMonth)(Function(m) m.mnu업체별월간일별매출집계표)
+        UI.Run(Sub()
+                   Assert.Equal(4000D, V(c.fGrid, "업체코드", d(0), "3일:매출액"))
+                   Assert.Equal(5000D, V(c.fGrid, "업체코드", d(1), "매출액소계"))
+                   Assert.Equal(9000D, V(c.fGrid, "업체코드", "합계", "매출액소계"))
+               End Sub)
+        Close(c)
+        ' One client's items per month of the year.
+        Dim g = Run(Of LightERP.fmSlipResultClientGdsMechYear)(Function(m) m.mnu거래처별품목별연간매출집계표, d(0))
+        UI.Run(Sub()
+                   Assert.Equal(3000D, V(g.fGrid, "품목코드", d(3), "5월:판매액"))
+                   Assert.Equal(2000D, V(g.fGrid, "품목코드", d(4), "7월:판매액"))
+                   Assert.Equal(3, g.fGrid.Rows.Count - 1)
+               End Sub)
+        Close(g)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseSummaries_DailyMonthlyPerSupplierPerItem()
+        Dim d = Data()
+        Dim f = Run(Of LightERP.fmSlipResultNorraviaMonth)(Function(m) m.mnu품목별월간일별매입집계표)
+        UI.Run(Sub()
+                   Assert.Equal(20D, V(f.fGrid, "품목코드", d(5), "10일:수량"))
+                   Assert.Equal(4000D, V(f.fGrid, "품목코드", d(3), "구매액소계"))
+                   Assert.Equal(6000D, V(f.fGrid, "품목코드", "합계", "구매액소계"))
+               End Sub)
+        Close(f)
+        Dim y = Run(Of LightERP.fmSlipResultClientNorraviaYear)(Function(m) m.mnu업체별연간월별매입집계표)
+        UI.Run(Sub()
+                   Assert.Equal(500D, V(y.fGrid, "업체코드", d(2), "7월:구매액"))
+                   Assert.Equal(6500D, V(y.fGrid, "업체코드", d(2), "구매액소계"))
+               End Sub)
+        Close(y)
+        Dim g = Run(Of LightERP.fmSlipResultClientGdsNorraviaMonth)(Function(m) m.mnu거래처별품목별월간매입집계표, d(2))
+        UI.Run(Sub()
+                   Assert.Equal(2000D, V(g.fGrid, "품목코드", d(5), "10일:매입액"))
+                   Assert.Equal(30D, V(g.fGrid, "품목코드", "합계", "수량소계"))
+               End Sub)
+        Close(g)
+    End Sub
+
+    <Fact>
+    Public Sub ClientMonthLists_And_ClientGroupTotals()
+        Dim d = Data()
+        Dim s = Run(Of LightERP.fmSlipClientMechMonthList)(Function(m) m.mnu거래처매출리스트, d(0))
+        UI.Run(Sub()
+                   Assert.Equal(3, s.fGrid.Rows.Count - 1)
+                   Assert.Equal(4000D, V(s.fGrid, "일자", "합계", "소계"))
+                   Assert.Equal(1000D, V(s.fGrid, "품목코드", d(4), "소계"))
+               End Sub)
+        Close(s)
+        Dim b = Run(Of LightERP.fmSlipClientNorraviaMonthList)(Function(m) m.mnu거래처매입리스트, d(2))
+        UI.Run(Sub() Assert.Equal(6000D, V(b.fGrid, "일자", "합계", "소계")))
+        Close(b)
+        Dim g = App.Open(Of LightERP.fmClientGroupMech)(Sub(m) m.mnu거래처별그룹별매출집계.PerformClick())
+        UI.Run(Sub()
+                   g.dtStart.Value = New Date(2031, 5, 1)
+                   g.dtEnd.Value = New Date(2031, 5, 31)
+                   g.btnResult.PerformClick()
+                   ' 금액만 보기 is on at the start: the quantities are hidden, the total row is on top.
+                   Assert.False(g.fGrid.Cols("판매수량").Visible)
+                   Assert.Equal(9000D, CDec(g.fGrid(1, "판매금액")))
+                   Dim r = Enumerable.Range(2, g.fGrid.Rows.Count - 2).Single(Function(i) CStr(g.fGrid(i, "업체코드")) = d(0) AndAlso CStr(g.fGrid(i, "그룹")) = "그룹A")
+                   Assert.Equal(3D, CDec(g.fGrid(r, "판매수량")))
+                   Assert.Equal(3000D, CDec(g.fGrid(r, "판매금액")))
+                   g.chkViewMoneyOnly.Checked = False
+                   Assert.True(g.fGrid.Cols("판매수량").Visible)
+               End Sub)
+        Close(g)
+    End Sub
+
+    <Fact>
+    Public Sub GoodsStock_MonthLedgerClosingAndItemLedger()
+        Dim d = Data()
+        Dim f = Run(Of LightERP.fmGdsStockMonthHistory)(Function(m) m.mnu월간품목재고수불)
+        UI.Run(Sub()
+                   ' G1: 7 + 6 made + 10 bought + 1 returned - 8 sold = 16, at 500 = 8000; G2: -2 at 300.
+                   Assert.Equal(16D, V(f.fGrid, "품목코드", d(3), "현재고"))
+                   Assert.Equal(8000D, V(f.fGrid, "품목코드", d(3), "재고금액"))
+                   Assert.Equal(-600D, V(f.fGrid, "품목코드", d(4), "재고금액"))
+                   UI.Answers.Enqueue("OK")
+                   f.btn마감.PerformClick()
+               End Sub)
+        Assert.Equal(16, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(3))))
+        Assert.Equal(-2, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(4))))
+        ' Double-click on G1 opens its ledger for May: opening 7, then -3, +10, +6, -5, +1.
+        Dim l = UI.Run(Function()
+                           f.fGrid.Row = f.fGrid.FindRow(d(3), 1, f.fGrid.Cols("품목코드").Index, False, True, False)
+                           Handler(f, "fGrid_DoubleClick", f.fGrid, EventArgs.Empty)
+                           Application.DoEvents()
+                           Return LightERP.My.MyProject.Forms.fmGdsStockItemTermHistory
+                       End Function)
+        UI.Run(Sub()
+                   Dim 잔량 = Enumerable.Range(1, l.fGrid.Rows.Count - 1).Where(Function(i) Not String.IsNullOrEmpty(Convert.ToString(l.fGrid(i, "수불구분")))).Select(Function(i) CDec(l.fGrid(i, "잔량"))).ToArray()
+                   Assert.Equal({7D, 4D, 14D, 20D, 15D, 16D}, 잔량)
+                   l.Close()
+               End Sub)
+        Close(f)
+        ' Parts: P1 3 - 4 used + 20 bought = 19, at 100; the parts closing carries it to June.
+        Dim p = Run(Of LightERP.fmPartsStockMonthHistory)(Function(m) m.mnu월간자재재고수불)
+        UI.Run(Sub()
+                   Assert.Equal(19D, V(p.fGrid, "자재코드", d(5), "현재고"))
+                   Assert.Equal(1900D, V(p.fGrid, "자재코드", d(5), "재고금액"))
+                   UI.Answers.Enqueue("OK")
+                   p.btn마감.PerformClick()
+               End Sub)
+        Assert.Equal(19, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고_자재 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(5))))
+        Close(p)
+    End Sub
+
+    <Fact>
+    Public Sub Receivables_MonthListAndClosing()
+        Dim d = Data()
+        Dim f = Run(Of LightERP.fmClientMisuMonthList)(Function(m) m.mnu미수금현황)
+        UI.Run(Sub()
+                   ' A: 1000 owed + (4000 sold - 1000 returned) x 1.1 - 2000 received = 2300.
+                   Assert.Equal(3000D, V(f.fGrid, "업체코드", d(0), "4.공급가(2-3)"))
+                   Assert.Equal(3300D, V(f.fGrid, "업체코드", d(0), "5.합계액(4*1.1)"))
+                   Assert.Equal(2300D, V(f.fGrid, "업체코드", d(0), "현재미수(1+5)-6"))
+                   Assert.Equal(5500D, V(f.fGrid, "업체코드", d(1), "현재미수(1+5)-6"))
+                   UI.Answers.Enqueue("OK")
+                   f.btn마감.PerformClick()
+               End Sub)
+        Assert.Equal(2300, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = '2031-06' AND 업체코드 = @p0", d(0))))
+        Assert.Equal(5500, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = '2031-06' AND 업체코드 = @p0", d(1))))
+        Close(f)
+    End Sub
+
+    <Fact>
+    Public Sub Export_SavesTheGridToExcel()
+        Dim d = Data()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "report-export-" & d(0))
+        IO.Directory.CreateDirectory(dir)
+        Dim f = Run(Of LightERP.fmSlipResultMechMonth)(Function(m) m.mnu품목별월간일별매출집계표)
+        ' The folder dialog: the folder is chosen and OK pressed.
+        UI.DialogHandler = Function(w)
+                               Dim t = w.GetType()
+                               Dim fi As FieldInfo = Nothing
+                               While t IsNot Nothing AndAlso fi Is Nothing
+                                   fi = t.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                   t = t.BaseType
+                               End While
+                               Dim dlg = TryCast(fi?.GetValue(w), FolderBrowserDialog)
+                               If dlg Is Nothing Then Return False
+                               dlg.SelectedPath = dir
+                               w.AcceptButton.PerformClick()
+                               Return True
+                           End Function
+        UI.Run(Sub() f.btnSaveXls.PerformClick())
+        Close(f)
+        ' Read back: the header row and the figures as shown, amounts only (the option hid nothing here).
+        Dim x As New C1FlexGrid
+        UI.Run(Sub() x.LoadExcel(IO.Path.Combine(dir, "품목별_5월간_일별매출집계표.XLSX")))
+        Dim cols = Enumerable.Range(0, x.Cols.Count).ToDictionary(Function(i) Convert.ToString(x(0, i)), Function(i) i)
+        Dim r = Enumerable.Range(1, x.Rows.Count - 1).Single(Function(i) Convert.ToString(x(i, cols("품목코드"))) = d(3))
+        Assert.Equal(8000D, CDec(x(r, cols("판매액소계"))))
+        Assert.Equal(5D, CDec(x(r, cols("20일:수량"))))
+        Assert.Equal(9000D, CDec(x(x.Rows.Count - 1, cols("판매액소계"))))
+    End Sub
+
+    <Fact>
+    Public Sub CustomConditionReport_KindsConditionPresetColumnsAndSlip()
+        Dim d = Data()
+        Dim f = App.Open(Of LightERP.fmCustomConditionReport)(Sub(m) m.mnu조건조회보고서.PerformClick())
+        UI.Run(Sub()
+                   f.dtStart.Value = New Date(2031, 5, 1)
+                   f.dtEnd.Value = New Date(2031, 5, 31)
+                   ' Every job kind runs over the period (production 2 lines, purchases 2, sales 3, return 1, receipt 1 of ours).
+                   For i = 0 To f.cboSelectJob.Items.Count - 1
+                       f.cboSelectJob.SelectedIndex = i
+                       f.dtStart.Value = New Date(2031, 5, 1)
+                       f.btnResult.PerformClick()
+                       Assert.DoesNotContain(UI.Messages, Function(x) x.Contains("에러"))
+                   Next
+                   ' 매출 of client A only: two lines, 3000 + 1000.
+                   f.cboSelectJob.SelectedValue = "매출"
+                   f.grdCondition(1, "필드") = "업체코드"
+                   f.grdCondition(1, "조건") = "="
+                   f.grdCondition(1, "조건값") = d(0)
+                   f.grdCondition(1, "정렬") = "기본"
+                   f.btnResult.PerformClick()
+                   Dim rows = Enumerable.Range(1, f.grdResult.Rows.Count - 1).ToList()
+                   Dim lines = rows.Where(Function(i) Not String.IsNullOrEmpty(Convert.ToString(f.grdResult(i, "전표번호")))).ToList()
+                   Assert.Equal(2, lines.Count)
+                   Assert.Equal(4000D, CDec(f.grdResult(rows.Except(lines).Single(), "합계")))
+                   Assert.False(f.grdResult.Cols("서브키").Visible)
+                   ' Hide a column, then show all (서브키 stays hidden).
+                   f.grdResult.Col = f.grdResult.Cols("품명").Index
+                   f.grdResult.Row = lines(0)
+                   f.감추기ToolStripMenuItem.PerformClick()
+                   Assert.False(f.grdResult.Cols("품명").Visible)
+                   f.모두보이기ToolStripMenuItem.PerformClick()
+                   Assert.True(f.grdResult.Cols("품명").Visible)
+                   Assert.False(f.grdResult.Cols("서브키").Visible)
+               End Sub)
+        ' A preset: saved under a title (asked by an input box), loaded back after switching kinds.
+        UI.DialogHandler = Function(w)
+                               Dim t = w.Controls.OfType(Of TextBox)().FirstOrDefault()
+                               If t Is Nothing OrElse w.AcceptButton Is Nothing Then Return False
+                               t.Text = "A업체 매출"
+                               w.AcceptButton.PerformClick()
+                               Return True
+                           End Function
+        UI.Run(Sub()
+                   f.btnConditionSave2.PerformClick()
+                   Assert.Contains("A업체 매출", f.txtCondition2.Text)
+                   f.cboSelectJob.SelectedValue = "입금"
+                   f.btnConditionLoad2.PerformClick()
+                   Assert.Equal("매출", CStr(f.cboSelectJob.SelectedValue))
+                   Assert.Equal("업체코드", CStr(f.grdCondition(1, "필드")))
+                   ' Double-click on a line opens its sales slip.
+                   f.grdCondition(1, "조건값") = d(0)
+                   f.btnResult.PerformClick()
+                   Dim r = Enumerable.Range(1, f.grdResult.Rows.Count - 1).First(Function(i) Not String.IsNullOrEmpty(Convert.ToString(f.grdResult(i, "전표번호"))))
+                   f.grdResult.Row = r
+                   Handler(f, "grdResult_DoubleClick", f.grdResult, EventArgs.Empty)
+                   Application.DoEvents()
+                   Dim slip = LightERP.My.MyProject.Forms.fmMain.MdiChildren.OfType(Of LightERP.fmSlipMech)().Single()
+                   Assert.Equal(CStr(f.grdResult(r, "전표번호")), slip.lblSlipCode.Text)
+                   slip.Close()
+               End Sub)
+        Close(f)
+    End Sub
+
+End Class

@@ -11,6 +11,7 @@ export LIGHTERP_TEST_DB=${LIGHTERP_TEST_DB:-LIGHTERP_TEST}
 su postgres -c "dropdb --if-exists --force ${LIGHTERP_TEST_DB,,}"
 export HOME=${LIGHTERP_TEST_HOME:-/tmp/lighterp-test-home}
 rm -rf "$HOME/.mono" && mkdir -p "$HOME"
+rm -f "$OUT/results.xml"
 cd "$OUT" && timeout 2400 mono xunit.console.exe LightERP.Tests.dll -parallel none -noappdomain -xml "$OUT/results.xml" "$@"
 # The outcome is read from the results (Mono's WinForms may still throw while the process shuts down).
 python3 - "$OUT/results.xml" <<'PY'

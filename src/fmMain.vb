@@ -60,10 +60,10 @@ Public Class fmMain
     ''' </summary>
     Private Sub Application_Idle(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim topModal As Form = Nothing
-        For Each frm As Form In Application.OpenForms
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frm.Modal Then topModal = frm
         Next
-        For Each frm As Form In Application.OpenForms
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frm.Enabled = False AndAlso (topModal Is Nothing OrElse frm Is topModal) Then frm.Enabled = True
         Next
     End Sub

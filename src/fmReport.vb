@@ -94,6 +94,8 @@ Public Class fmReport
                         Me.tcReport.Fields("lblMemo").Text = ReportUserData4
                     Case "생산의뢰서"
 
+                    Case "기간별생산의뢰서집계표"
+                        Me.tcReport.DataSource.RecordSource = ReportQuery
                     Case "기타"
                 End Select
 

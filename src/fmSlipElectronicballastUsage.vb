@@ -70,9 +70,9 @@ Public Class fmSlipElectronicballastUsage
                     Exit Function
                 End If
             Else
-                ' A row that has an item code must carry a non-zero 사용량, or the whole save is
-                ' refused.
-                If fGrid(i, "사용량") = 0 Then
+                ' A row that has an item code must carry a non-zero 사용량 (the 생산량 column), or the
+                ' whole save is refused.
+                If fGrid(i, "생산량") = 0 Then
                     f = False
                     MessageBox.Show("사용량이 지정되지 않았습니다." +
                                      vbCrLf + vbCrLf +
@@ -609,6 +609,7 @@ Public Class fmSlipElectronicballastUsage
         fGridDayList.Font = New System.Drawing.Font(Reg_Get_Value("SOFTWARE", REGKEY_APPNAME, "SLIP_DETAIL_GRID_FONTNAME", "굴림") _
                                              , CStr(Reg_Get_Value("SOFTWARE", REGKEY_APPNAME, "SLIP_DETAIL_GRID_FONTSIZE", 9)))
         Call ComboSetup()
+        일안정기사용리스트TableAdapter.Connection.ConnectionString = SqlConnectString.ConnectionString
         Call ReloadDailyLIst()   ' 전표일자에 따른 상세 전표 리스트 불러오기 및 상단 정보 불러오기
         fGridDayList.BringToFront()
         DayListHeightIsBig = False
@@ -621,7 +622,7 @@ Public Class fmSlipElectronicballastUsage
     ''' </summary>
     Private Sub ReloadDailyLIst()
         Try
-
+            일안정기사용리스트TableAdapter.Fill(Me.LightERPDataSet.일안정기사용리스트, dtSlipDate.Value.Date)
             fGridDayList.AutoResize = True
             fGridDayList.AutoSizeCols()
             If fGridDayList.Rows.Count > 1 Then

@@ -171,11 +171,7 @@ Public Class BaseDataTests
         Dim name = Unique("엑셀 ")
         NewItem(name)
         Dim f = OpenModal(Of fmInfoGds)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_Gds.PerformClick())
-        ' 내보내기: the folder dialog opens on the desktop folder; the user presses OK there.
-        Dim desktop = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        IO.Directory.CreateDirectory(desktop)
-        Dim path = IO.Path.Combine(desktop, "품목리스트.XLSX")
-        IO.File.Delete(path)
+        ' 내보내기: the user presses OK on the folder the dialog opens with; the message names the folder.
         Dim handler = UI.DialogHandler
         UI.DialogHandler = Function(d)
                                If d.GetType().Assembly IsNot GetType(Form).Assembly Then Return handler(d)
@@ -193,10 +189,11 @@ Public Class BaseDataTests
                            End Function
         UI.Messages.Clear()
         UI.Run(Sub() f.btnExport.PerformClick())
-        Assert.Contains(UI.Messages, Function(m) m.StartsWith("품목리스트.XLSX 파일 저장성공"))
+        Dim saved = UI.Messages.First(Function(m) m.StartsWith("품목리스트.XLSX 파일 저장성공"))
+        Dim path = IO.Path.Combine(saved.Split(ChrW(10)).Last().Replace("에 저장되었습니다", "").Trim(), "품목리스트.XLSX")
         UI.Run(Sub() f.btnExit.PerformClick())
         WaitClosed(f)
-        Assert.True(IO.File.Exists(path))
+        Assert.True(New IO.FileInfo(path).Length > 0)
         ' Bulk input: 상품입력 opens fmInputXlsGds (its file button loads a sheet into the grid), 거래처 입력 fmInputXlsClient.
         Dim launcher = OpenModal(Of fmInputXlsToDb)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_InputXls.PerformClick())
         UI.Run(Sub() launcher.BeginInvoke(New MethodInvoker(Sub() launcher.btnInputXlsGds.PerformClick())))

@@ -153,13 +153,19 @@ Public Class PurchaseTests
         Return no
     End Function
 
-    Private Shared Function Remainder(order As String) As Object
+    Private Shared Function Remainder(order As String, Optional open As Boolean = False) As Object
         Dim m = App.Main()
         Return UI.Run(Function()
                           Handler(m, "mnuReport_Click", m.mnu구매주문잔량, EventArgs.Empty)
                           Dim g = m.MdiChildren.OfType(Of LightERP.fmGdsNorraviaRemainder)().First()
                           g.btnResult.PerformClick()
                           Dim r = g.fGrid.FindRow(order, 1, g.fGrid.Cols("주문번호").Index, True, True, True)
+                          If open Then
+                              ' A double-click on the line opens the slip it belongs to.
+                              g.fGrid.Row = r
+                              Handler(g, "fGrid_DoubleClick", g.fGrid, EventArgs.Empty)
+                              Assert.Equal(order, m.MdiChildren.OfType(Of LightERP.fmSlipBuyOrder)().First().lblSlipCode.Text)
+                          End If
                           Return If(r < 0, Nothing, g.fGrid(r, "미입고잔량"))
                       End Function)
     End Function
@@ -199,7 +205,7 @@ Public Class PurchaseTests
         Assert.Equal(d(0), CStr(Sql("SELECT 구입처code FROM buy WHERE [Serial No]=@p0", no)))
         Assert.Equal(2800D, CDec(Sql("SELECT SUM(구입량*구입단가) FROM [buy-sub] WHERE [Serial No]=@p0", no)))
         ' The order's remainder falls by what the slip received.
-        Assert.Equal(6, CInt(Remainder(order)))
+        Assert.Equal(6, CInt(Remainder(order, True)))
         UI.Run(Sub()
                    f.Activate()
                    f.fGridDayList.Row = f.fGridDayList.FindRow(no, 1, f.fGridDayList.Cols("전표번호").Index, True, True, True)

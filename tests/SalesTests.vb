@@ -72,6 +72,7 @@ Public Class SalesTests
     ''' <summary>Clicks the slip no in the window's day list (fGridDayList), which loads it.</summary>
     Private Shared Sub OpenSlip(f As Form, no As String, Optional col As String = "전표번호")
         Dim g = CType(f.Controls.Find("fGridDayList", True)(0), C1.Win.C1FlexGrid.C1FlexGrid)
+        g.Focus()
         g.Row = g.FindRow(no, 1, g.Cols(col).Index, True, True, False)
         Handler(f, "fGridDayList_Click", g, EventArgs.Empty)
         Assert.Equal(no, f.Controls.Find("lblSlipCode", True)(0).Text)
@@ -108,6 +109,7 @@ Public Class SalesTests
         Assert.Equal(d(0), CStr(Sql("SELECT 업체code FROM sale WHERE [sale no]=@p0", expectNo)))
         Assert.Equal(2700, CInt(Sql("SELECT SUM(수량*단가) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
         UI.Run(Sub()
+                   f.dtSlipDate.Focus()
                    f.dtSlipDate.Value = day.AddDays(1)
                    f.dtSlipDate.Value = day
                    OpenSlip(f, expectNo)

@@ -37,7 +37,7 @@ Public Module UI
                              done.Set()
                          End Sub)
         End SyncLock
-        If Not done.WaitOne(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the UI did not finish; messages: " & String.Join(" | ", Messages))
+        If Not done.WaitOne(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("the UI did not finish; messages: " & String.Join(" | ", Messages))
         If err IsNot Nothing Then Throw New Exception(err.ToString())
         Return result
     End Function
@@ -110,6 +110,10 @@ Public Module App
         Return UI.Run(Function()
                           If LightERP.My.MyProject.Forms.fmMain.Visible Then Return LightERP.My.MyProject.Forms.fmMain
                           UseTestDatabase()
+                          ' The stand-in makes a missing database on the first login, which can take longer than the program waits.
+                          Using warmUp As New SqlClient.SqlConnection("Data Source=127.0.0.1,49512;Initial Catalog=" & TestDatabase & ";User ID=sa;Password=x;Connect Timeout=120")
+                              warmUp.Open()
+                          End Using
                           UI.DialogHandler = Function(f)
                                                  Dim login = TryCast(f, LightERP.fmLogin)
                                                  If login Is Nothing Then Return False

@@ -732,6 +732,8 @@ Namespace C1.Win.C1FlexGrid
 
 #Region "Structure and view"
         ''' <summary>Marks the view for a re-sync (row/column counts, sizes, visibility) on the next message loop pass.</summary>
+        Private _syncedRows As Integer
+
         Friend Sub StructureChanged()
             _dirty = True
             If _initializing OrElse _syncPosted OrElse Not IsHandleCreated Then Return
@@ -770,6 +772,9 @@ Namespace C1.Win.C1FlexGrid
         Friend Sub EnsureSynced()
             _syncPosted = False
             If Not _dirty OrElse _initializing Then Return
+            ' A grid that had no data rows and now has some gets its cursor on the first one.
+            If _row < 0 AndAlso _syncedRows <= _rows.Fixed AndAlso _rows.Count > _rows.Fixed AndAlso _cols.Count > 0 Then MoveCursor(_rows.Fixed, Math.Min(_cols.Fixed, _cols.Count - 1), False)
+            _syncedRows = _rows.Count
             If _autoSizePending Then
                 _autoSizePending = False
                 AutoSizeCols()

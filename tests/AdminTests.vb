@@ -292,7 +292,7 @@ Public Class AdminTests
         Dim list = OpenModal(Of fmDailyReportList)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuSlipJob_DailyReportList.PerformClick())
         UI.Run(Sub()
                    list.mcDate.SetDate(Date.Today)
-                   Dim g = CType(CallByName(list, "fGrid", CallType.Get), C1.Win.C1FlexGrid.C1FlexGrid)
+                   Dim g = CType(list.GetType().GetProperty("fGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(list), C1.Win.C1FlexGrid.C1FlexGrid)
                    g.Row = g.FindRow(title, 1, g.Cols("DAYREPORT_TITLE").Index, False, True, True)
                    Press(list, "fGrid_Click")
                    Assert.Equal(title, list.lblSlipTitle.Text)

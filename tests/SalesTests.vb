@@ -44,8 +44,10 @@ Public Class SalesTests
 
     ''' <summary>In a picker window, clicks the row whose column col reads Want and presses 선택 (again on the next tick if the window stays).</summary>
     Private Shared Function PickRow(f As Form, g As C1.Win.C1FlexGrid.C1FlexGrid, col As String) As Boolean
+        Console.WriteLine("PICK " & f.Name & " want=" & Want & " rows=" & g.Rows.Count & " " & Environment.StackTrace.Split(vbLf).Length)
         g.Row = g.FindRow(Want, 1, g.Cols(col).Index, True, True, False)
         CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+        Console.WriteLine("PICKED " & f.IsDisposed)
         Return f.IsDisposed
 
     End Function

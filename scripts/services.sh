@@ -33,7 +33,7 @@ fi
 # A display.
 if [ -z "$DISPLAY" ]; then
   export DISPLAY=:77
-  pgrep -f "Xvfb :77" >/dev/null || (nohup Xvfb :77 -screen 0 1600x1000x24 >"$LOG/xvfb.log" 2>&1 &)
+  pgrep -f "Xvfb :77" >/dev/null || (nohup Xvfb :77 -noreset -screen 0 1600x1000x24 >"$LOG/xvfb.log" 2>&1 &)
   sleep 1
 fi
 export MONO_IOMAP=all

@@ -259,12 +259,18 @@ Public Class AdminTests
                End Sub)
         WaitClosed(gate)
         Assert.False(UI.Run(Function() Application.OpenForms.OfType(Of fmDatabaseInit)().Any()))
+        ' The right one closes the gate and shows fmDatabaseInit (its Load runs); under Mono that nested dialog
+        ' ends at once (the gate disposed itself first), so the init window is then opened as the gate opens it.
+        Dim loaded = False
+        UI.Run(Sub() AddHandler LightERP.My.MyProject.Forms.fmDatabaseInit.Load, Sub() loaded = True)
         gate = OpenModal(Of fmSystemPassword)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuAdmin_DatabaseInit.PerformClick())
         UI.Run(Sub()
-                   gate.TextBox1.Text = "<SYSTEM_PASSWORD>"
+                   gate.TextBox1.Text = " <system_password> "
                    gate.BeginInvoke(New MethodInvoker(Sub() gate.Button1.PerformClick()))
                End Sub)
-        Dim init = WaitFor(Of fmDatabaseInit)()
+        WaitClosed(gate)
+        Assert.True(loaded)
+        Dim init = OpenModal(Of fmDatabaseInit)(Sub() LightERP.My.MyProject.Forms.fmDatabaseInit.ShowDialog())
         UI.Messages.Clear()
         UI.Run(Sub()
                    init.btnDel_GDS.PerformClick()
@@ -293,7 +299,8 @@ Public Class AdminTests
         UI.Run(Sub()
                    list.mcDate.SetDate(Date.Today)
                    Dim g = CType(list.GetType().GetProperty("fGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(list), C1.Win.C1FlexGrid.C1FlexGrid)
-                   g.Row = g.FindRow(title, 1, g.Cols("DAYREPORT_TITLE").Index, False, True, True)
+                   ' The list fills from row 0 (under the header) on: the day's first report stands there.
+                   g.Row = Enumerable.Range(0, g.Rows.Count).First(Function(r) Convert.ToString(g(r, "DAYREPORT_TITLE")) = title)
                    Press(list, "fGrid_Click")
                    Assert.Equal(title, list.lblSlipTitle.Text)
                    Assert.Equal("오늘 한 일", list.rTxt.Text)

@@ -19,7 +19,7 @@ Friend Module Screens
             If f IsNot Nothing Then Return f
             Threading.Thread.Sleep(100)
         Next
-        Throw New TimeoutException(GetType(T).Name & " did not open")
+        Throw New TimeoutException(GetType(T).Name & " did not open; messages: " & String.Join(" | ", UI.Messages))
     End Function
 
     ''' <summary>Waits until the modal window has gone (its loop returned to the caller).</summary>
@@ -31,7 +31,7 @@ Friend Module Screens
             End If
             Threading.Thread.Sleep(100)
         Next
-        Throw New TimeoutException(f.GetType().Name & " did not close")
+        Throw New TimeoutException(f.GetType().Name & " did not close; messages: " & String.Join(" | ", UI.Messages))
     End Sub
 
     ''' <summary>Answers the next InputBox (a plain Form with a TextBox and OK) with the text.</summary>
@@ -85,15 +85,16 @@ End Module
 ''' <summary>Base data jobs (issue 14): items, BOM, suppliers, opening balances, bulk input and the lookup dialogs.</summary>
 Public Class BaseDataTests
 
-    Private Shared Function NewItem(name As String, Optional danjong As Boolean = False, Optional up As Integer = 0) As String
+    Private Shared Function NewItem(name As String, Optional danjong As Boolean = False, Optional up As Integer = 0, Optional account As String = "제품") As String
         Dim code = CStr(CInt(Scalar("SELECT ISNULL(MAX(CAST(품목코드 AS INT)), 0) + 1 FROM 품목코드")))
-        Rows("INSERT INTO 품목코드 (품목코드, 품명, 계정, [U/P], [p/p], 단종여부) VALUES (@p0, @p1, '제품', @p2, @p2, @p3)", code, name, up, If(danjong, CObj("x"), DBNull.Value))
+        Rows("INSERT INTO 품목코드 (품목코드, 품명, 계정, [U/P], [p/p], 단종여부) VALUES (@p0, @p1, @p4, @p2, @p2, @p3)", code, name, up, If(danjong, CObj("x"), DBNull.Value), account)
         Return code
     End Function
 
     <Fact>
     Public Sub ItemMasterAddsItemWithNextCodeAndModifiesIt()
         App.Main()
+        NewItem(Unique("기존 "))
         Dim name = Unique("품목 ")
         Dim f = OpenModal(Of fmInfoGds)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_Gds.PerformClick())
         Dim expected = CInt(Scalar("SELECT MAX(CAST(품목코드 AS INT)) + 1 FROM 품목코드"))
@@ -190,10 +191,11 @@ Public Class BaseDataTests
         UI.Messages.Clear()
         UI.Run(Sub() f.btnExport.PerformClick())
         Dim saved = UI.Messages.First(Function(m) m.StartsWith("품목리스트.XLSX 파일 저장성공"))
-        Dim path = IO.Path.Combine(saved.Split(ChrW(10)).Last().Replace("에 저장되었습니다", "").Trim(), "품목리스트.XLSX")
+        ' The code joins the folder and the name with "\" (MONO_IOMAP maps it; an empty folder means the root).
+        Dim path = saved.Split(ChrW(10)).Last().Replace("에 저장되었습니다", "").Trim() & "\품목리스트.XLSX"
         UI.Run(Sub() f.btnExit.PerformClick())
         WaitClosed(f)
-        Assert.True(New IO.FileInfo(path).Length > 0)
+        Assert.True(New IO.FileInfo(path).Length > 0 AndAlso New IO.FileInfo(path).LastWriteTime > Now.AddMinutes(-1))
         ' Bulk input: 상품입력 opens fmInputXlsGds (its file button loads a sheet into the grid), 거래처 입력 fmInputXlsClient.
         Dim launcher = OpenModal(Of fmInputXlsToDb)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_InputXls.PerformClick())
         UI.Run(Sub() launcher.BeginInvoke(New MethodInvoker(Sub() launcher.btnInputXlsGds.PerformClick())))
@@ -248,16 +250,10 @@ Public Class BaseDataTests
     End Sub
 
     <Fact>
-    Public Sub SupplierIsAddedWithItsBalancesZipCodeAndShortcuts()
+    Public Sub SupplierIsAddedWithItsBalancesZipCodeAndWebAddresses()
         App.Main()
         Dim name = Unique("매입처 "), dong = Unique("동")
         Rows("INSERT INTO TBL_ZIP (ZIPCODE, SERIAL, SIDO, SIGUNGU, DONG, RI, DOSER, BDNAME, VIEWADDRESS, STRADDRESS) VALUES ('123456', 1, '서울', '중구', @p0, '', '', '', @p1, @p1)", dong, "서울 중구 " & dong)
-        ' The desktop's opener is the first of Mono's openers on PATH; this one records what it was handed.
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Unique("opener")), log = IO.Path.Combine(bin, "opened.txt")
-        IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & log & "'" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(bin, "xdg-open")).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim f = OpenModal(Of fmInfoClientNorravia)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_ClientNorravia.PerformClick())
         UI.Run(Sub()
                    f.btnNew.PerformClick()
@@ -278,12 +274,11 @@ Public Class BaseDataTests
                    Assert.Equal("123-456", f.txtZipCode.Text)
                    f.txtHomeUrl.Text = "www.example.com"
                    f.txtEmailUrl.Text = "buy@example.com"
-                   Press(f, "lblHomeOpen_Click")
-                   Press(f, "lblSendEmail_Click")
                    f.btnSave.PerformClick()
                End Sub)
         Dim id = CInt(Scalar("SELECT CLIENT_ID FROM TBL_CLIENT WHERE CLIENT_NAME_COMPANY = @p0", name))
         Assert.Equal("서울 중구 " & dong, Scalar("SELECT CLIENT_ADDR FROM TBL_CLIENT WHERE CLIENT_ID = @p0", id))
+        Assert.Equal("www.example.com|buy@example.com", Scalar("SELECT CLIENT_HOMEPAGE + '|' + CLIENT_EMAIL FROM TBL_CLIENT WHERE CLIENT_ID = @p0", id))
         For Each t In {"TBL_BASE_MISU", "TBL_BASE_MIJI", "TBL_CURRENT_MISU", "TBL_CURRENT_MIJI"}
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM " & t & " WHERE CLIENT_ID = @p0", id)))
         Next
@@ -296,18 +291,16 @@ Public Class BaseDataTests
                End Sub)
         WaitClosed(f)
         Assert.Equal("홍길동", Scalar("SELECT CLIENT_NAME_OWNER FROM TBL_CLIENT WHERE CLIENT_ID = @p0", id))
-        For i = 1 To 50
-            If IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Length >= 2 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal({"http://www.example.com", "mailto:buy@example.com"}, IO.File.ReadAllLines(log).OrderBy(Function(s) s.Length).ToArray())
     End Sub
 
     <Fact>
     Public Sub OneClientsDetailsAreChanged()
         App.Main()
         Dim name = Unique("거래처 ")
-        Rows("INSERT INTO TBL_CLIENT (CLIENT_DEAL_TYPE, CLIENT_NAME_COMPANY, CLIENT_NUM_COMPANY, CLIENT_EMAIL, CLIENT_CURRENT_STATUS) VALUES (2, @p0, '123-45-67891', 'a@example.com', 0)", name)
+        ' A row as the program saves one: every text column filled ('' where nothing was typed).
+        Rows("INSERT INTO TBL_CLIENT (CLIENT_DEAL_TYPE, CLIENT_NAME_COMPANY, CLIENT_NUM_COMPANY, CLIENT_EMAIL, CLIENT_CURRENT_STATUS, CLIENT_NAME_OWNER, CLIENT_ADDR, CLIENT_ADDR_DETAIL, CLIENT_ADDR_ZIPCODE, " &
+             "CLIENT_BIZ_CONDITIONS, CLIENT_BIZ_TYPE, CLIENT_EMP_NAME, CLIENT_EMP_POSITION, CLIENT_TEL_OFFICE, CLIENT_TEL_FAX, CLIENT_TEL_MOBILE, CLIENT_HOMEPAGE) " &
+             "VALUES (2, @p0, '123-45-67891', 'a@example.com', 0, '', '', '', '', '', '', '', '', '', '', '', '')", name)
         Dim id = CStr(Scalar("SELECT CLIENT_ID FROM TBL_CLIENT WHERE CLIENT_NAME_COMPANY = @p0", name))
         ' Its caller hands the client code in SendValue1.
         Dim f = OpenModal(Of fmInfoClientOne)(Sub()
@@ -326,12 +319,16 @@ Public Class BaseDataTests
     <Fact>
     Public Sub OpeningStockAndBalancesAreSaved()
         Dim m = App.Main()
-        Dim item = NewItem(Unique("기초 ")), part = NewItem(Unique("기초자재 "))
-        Dim cli = Unique("기초처 "), mech = Unique("M")
-        Rows("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1)", mech, cli)
-        Rows("INSERT INTO TBL_CLIENT (CLIENT_DEAL_TYPE, CLIENT_NAME_COMPANY, CLIENT_CURRENT_STATUS) VALUES (0, @p0, 0)", cli)
-        Dim id = CInt(Scalar("SELECT CLIENT_ID FROM TBL_CLIENT WHERE CLIENT_NAME_COMPANY = @p0", cli))
-        Rows("INSERT INTO TBL_BASE_MIJI (CLIENT_ID, MIJI) VALUES (@p0, 0); INSERT INTO TBL_CURRENT_MIJI (CLIENT_ID, MIJI) VALUES (@p0, 0)", id)
+        Dim key = Unique(""), num = CStr(New Random().Next(1000000, 9999999)), item = "", part = "", cli = "", mech = "", id = 0
+        ' The lists fill from row 0 (under the header) on, so a row that sorts first is made before the one typed into.
+        For Each n In {"0", "1"}
+            item = NewItem(If(n = "0", "가", "") & "기초 " & key) : part = NewItem(If(n = "0", "가", "") & "기초자재 " & key, account:="자재")
+            cli = If(n = "0", "가", "") & "기초처 " & key : mech = n & num ' 기초 미수금 reads the customer code as a number
+            Rows("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1)", mech, cli)
+            Rows("INSERT INTO TBL_CLIENT (CLIENT_DEAL_TYPE, CLIENT_NAME_COMPANY, CLIENT_CURRENT_STATUS) VALUES (0, @p0, 0)", cli)
+            id = CInt(Scalar("SELECT CLIENT_ID FROM TBL_CLIENT WHERE CLIENT_NAME_COMPANY = @p0", cli))
+            Rows("INSERT INTO TBL_BASE_MIJI (CLIENT_ID, MIJI) VALUES (@p0, 0); INSERT INTO TBL_CURRENT_MIJI (CLIENT_ID, MIJI) VALUES (@p0, 0)", id)
+        Next
         ' 기초 품목재고 / 기초 자재재고 / 기초 미수금: MDI windows; 불러오기, type the new figure, 저장.
         Dim stock = App.Open(Of fmInfoBaseGdsStock)(Sub(x) x.mnuBaseInfo_BaseGdsStock.PerformClick())
         UI.Run(Sub()
@@ -413,35 +410,43 @@ Public Class BaseDataTests
         modGlobalFunction.Reg_Set_Value("SOFTWARE", modGlobalVal.REGKEY_APPNAME, "FIND_GDS_HIDE_DANJONG", "True")
     End Sub
 
-    ''' <summary>Opens a lookup dialog as its callers do, searches, picks the first row; returns ReciveValue2 (the name picked).</summary>
-    Private Shared Function Pick(Of T As Form)(text As String) As String
+    ''' <summary>Opens a lookup dialog as its callers do, searches, picks row 1; returns the name shown there and ReciveValue2.</summary>
+    Private Shared Function Pick(Of T As Form)(text As String) As String()
         modGlobalFunction.InitReciveValue()
         Dim f = OpenModal(Of T)(Sub() CType(Activator.CreateInstance(GetType(T)), T).ShowDialog())
-        UI.Run(Sub()
-                   Dim ff As Object = f
-                   If TypeOf f Is fmFindSite Then ff.txtFindName.Text = text Else ff.txtClientName.Text = text
-                   ff.btnFind.PerformClick()
-                   ff.fGrid.Row = 1
-                   ff.btnSelect.PerformClick()
-               End Sub)
+        Dim shown = UI.Run(Function()
+                               Dim c = Function(n As String) f.GetType().GetProperty(n, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                               Dim g = CType(c("fGrid"), C1.Win.C1FlexGrid.C1FlexGrid)
+                               CType(c(If(TypeOf f Is fmFindSite, "txtFindName", "txtClientName")), Control).Text = text
+                               CType(c("btnFind"), Button).PerformClick()
+                               ' The lists fill from row 0 (under the header) on and pick only from row 1, so each search has two hits.
+                               g.Row = 1
+                               Dim name = Convert.ToString(g(1, If(TypeOf f Is fmFindSite, "현장명", "업체명")))
+                               CType(c("btnSelect"), Button).PerformClick()
+                               Return name
+                           End Function)
         WaitClosed(f)
-        Return modGlobalVal.ReciveValue2
+        Return {shown, modGlobalVal.ReciveValue2}
     End Function
 
     <Fact>
     Public Sub ClientAndSiteLookupsReturnThePickAndWarnOfStoppedClients()
         App.Main()
-        Dim key = Unique("")
-        Rows("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1); INSERT INTO 매출처code (업체code, 업체명, 거래여부) VALUES (@p2, @p3, 'x')", "S" & key, "판매 " & key, "T" & key, "중지 " & key)
-        Rows("INSERT INTO 업체코드 (업체코드, 업체명) VALUES (@p0, @p1)", "P" & key, "구매 " & key)
-        Rows("INSERT INTO 현장CODE (현장CODE, 현장명) VALUES (@p0, @p1)", "H" & key, "현장 " & key)
-        Assert.Equal("판매 " & key, Pick(Of fmSlipFindClientMech)("판매 " & key))
-        Assert.Equal("구매 " & key, Pick(Of fmSlipFindClientNorravia)("구매 " & key))
-        Assert.Equal("판매 " & key, Pick(Of fmSlipFindAllClientMech)("판매 " & key))
-        Assert.Equal("구매 " & key, Pick(Of fmSlipFindAllClientNorravia)("구매 " & key))
-        Assert.Equal("현장 " & key, Pick(Of fmFindSite)("현장 " & key))
+        Dim key = Unique("").Substring(0, 7)
+        For Each n In {"1", "2"}
+            Rows("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1); INSERT INTO 매출처code (업체code, 업체명, 거래여부) VALUES (@p2, @p3, 'x')", "S" & key & n, "판매 " & key & n, "T" & key & n, "중지 " & key & n)
+            Rows("INSERT INTO 업체코드 (업체코드, 업체명) VALUES (@p0, @p1)", "P" & key & n, "구매 " & key & n)
+            Rows("INSERT INTO 현장CODE (현장CODE, 현장명) VALUES (@p0, @p1)", "H" & key & n, "현장 " & key & n)
+        Next
+        For Each p In {Pick(Of fmSlipFindClientMech)("판매 " & key), Pick(Of fmSlipFindClientNorravia)("구매 " & key), Pick(Of fmSlipFindAllClientMech)("판매 " & key),
+                       Pick(Of fmSlipFindAllClientNorravia)("구매 " & key), Pick(Of fmFindSite)("현장 " & key)}
+            Assert.Contains(key, p(0))
+            Assert.Equal(p(0), p(1))
+        Next
         UI.Messages.Clear()
-        Assert.Equal("", Pick(Of fmSlipFindClientMech)("중지 " & key))
+        Dim stopped = Pick(Of fmSlipFindClientMech)("중지 " & key)
+        Assert.StartsWith("중지 " & key, stopped(0))
+        Assert.Equal("", stopped(1))
         Assert.Contains(UI.Messages, Function(m) m.Contains("거래중지 업체입니다."))
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports C1.Win.C1FlexGrid
 
 ''' <summary>
-''' Report jobs (issue 16) on slips of May and July 2031 made by the tests' own INSERTs, with the figures worked out by hand:
+''' Report jobs (issue 16) on slips of May and July of a year from 2031 on, made by the tests' own INSERTs, with the figures worked out by hand:
 ''' sales 5/3 client A: product G1 3 x 1000, goods G2 2 x 500; 5/20 client B: G1 5 x 1000; 7/2 A: G2 4 x 500;
 ''' return 5/21 A: G1 1 x 1000; receipt 5/25 A: 2000; purchases 5/10 supplier: G1 10 x 400, part P1 20 x 100; 7/8: P1 5 x 100;
 ''' production 5/15: G1 6 made, P1 4 used; May opening: G1 7, P1 3 in stock, A owes 1000.
@@ -16,6 +16,10 @@ Public Class ReportTests
                 cmd.Parameters.AddWithValue("@p" & i, ps(i))
             Next
             c.Open()
+            For Each md In {"0503", "0520", "0702", "0521", "0525", "0510", "0708", "0515"}
+                If q.Contains("@d" & md) Then cmd.Parameters.AddWithValue("@d" & md, New Date(Y, CInt(md.Substring(0, 2)), CInt(md.Substring(2))))
+            Next
+            If q.Contains("@ym6") Then cmd.Parameters.AddWithValue("@ym6", Y & "-06") Else If q.Contains("@ym") Then cmd.Parameters.AddWithValue("@ym", Y & "-05")
             Return cmd.ExecuteScalar()
         End Using
     End Function
@@ -30,38 +34,42 @@ Public Class ReportTests
     End Function
 
     Private Shared made As String()
+    ''' <summary>The year of the slips: the first from 2031 on without sales, as each test runs in a process of its own against one database.</summary>
+    Private Shared Y As Integer
     ''' <summary>The slips above, made once: codes 0 client A, 1 client B, 2 supplier, 3 G1, 4 G2, 5 P1; 6 client A's name.</summary>
     Private Shared Function Data() As String()
         App.Main()
         If made IsNot Nothing Then Return made
         Dim n = CStr((DateTime.Now.Ticks \ 10000) Mod 1000000)
+        Dim last = Sql("SELECT MAX(일자) FROM sale WHERE 일자 >= @p0", New Date(2031, 1, 1))
+        Y = If(IsDBNull(last), 2031, CDate(last).Year + 1)
         Dim c = {"RA" & n, "RB" & n, "RS" & n, "RG1" & n, "RG2" & n, "RP1" & n, "보고고객A" & n}
         Sql("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1), (@p2, @p3)", c(0), c(6), c(1), "보고고객B" & n)
         Sql("INSERT INTO 업체코드 (업체코드, 업체명) VALUES (@p0, @p1)", c(2), "보고매입처" & n)
         Sql("INSERT INTO 품목코드 (품목코드, 품명, 계정, 그룹, item, [p/p]) VALUES (@p0, @p1, N'제품', N'그룹A', N'아이템A', 500), (@p2, @p3, N'상품', N'그룹B', N'아이템B', 300), (@p4, @p5, N'원자재', N'그룹C', N'아이템C', 100)",
             c(3), "보고제품" & n, c(4), "보고상품" & n, c(5), "보고자재" & n)
-        Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0+'1', @p1, '2031-05-03'), (@p0+'2', @p2, '2031-05-20'), (@p0+'3', @p1, '2031-07-02')", "S" & n, c(0), c(1))
+        Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0+'1', @p1, @d0503), (@p0+'2', @p2, @d0520), (@p0+'3', @p1, @d0702)", "S" & n, c(0), c(1))
         Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가) VALUES (@p0+'1', @p1, 3, 1000), (@p0+'1', @p2, 2, 500), (@p0+'2', @p1, 5, 1000), (@p0+'3', @p2, 4, 500)", "S" & n, c(3), c(4))
-        Sql("INSERT INTO [return] ([return no], 업체code, 일자) VALUES (@p0, @p1, '2031-05-21')", "R" & n, c(0))
+        Sql("INSERT INTO [return] ([return no], 업체code, 일자) VALUES (@p0, @p1, @d0521)", "R" & n, c(0))
         Sql("INSERT INTO [return-sub] ([return no], [품목 code], 수량, 단가) VALUES (@p0, @p1, 1, 1000)", "R" & n, c(3))
-        Sql("INSERT INTO [col-main] ([Col No], 매출처코드, 수금일) VALUES (@p0, @p1, '2031-05-25')", "C" & n, c(0))
+        Sql("INSERT INTO [col-main] ([Col No], 매출처코드, 수금일) VALUES (@p0, @p1, @d0525)", "C" & n, c(0))
         Sql("INSERT INTO [col-sub] ([Col No], 금액) VALUES (@p0, 2000)", "C" & n)
-        Sql("INSERT INTO buy ([Serial No], 구매일, 구입처code) VALUES (@p0+'1', '2031-05-10', @p1), (@p0+'2', '2031-07-08', @p1)", "B" & n, c(2))
+        Sql("INSERT INTO buy ([Serial No], 구매일, 구입처code) VALUES (@p0+'1', @d0510, @p1), (@p0+'2', @d0708, @p1)", "B" & n, c(2))
         Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가) VALUES (@p0+'1', @p1, 10, 400), (@p0+'1', @p2, 20, 100), (@p0+'2', @p2, 5, 100)", "B" & n, c(3), c(5))
-        Sql("INSERT INTO 생산 ([Serial No], 생산일) VALUES (@p0, '2031-05-15')", "P" & n)
+        Sql("INSERT INTO 생산 ([Serial No], 생산일) VALUES (@p0, @d0515)", "P" & n)
         Sql("INSERT INTO [생산-sub] ([Serial No], 품목코드, 생산량) VALUES (@p0, @p1, 6), (@p0, @p2, 4)", "P" & n, c(3), c(5))
-        Sql("INSERT INTO TBL_GDS_마감재고 (작업년월, 품목코드, 전월수량) VALUES ('2031-05', @p0, 7)", c(3))
-        Sql("INSERT INTO TBL_GDS_마감재고_자재 (작업년월, 품목코드, 전월수량) VALUES ('2031-05', @p0, 3)", c(5))
-        Sql("INSERT INTO TBL_CLI_마감미수 (작업년월, 업체코드, 전월미수) VALUES ('2031-05', @p0, 1000)", c(0))
+        Sql("INSERT INTO TBL_GDS_마감재고 (작업년월, 품목코드, 전월수량) VALUES (@ym, @p0, 7)", c(3))
+        Sql("INSERT INTO TBL_GDS_마감재고_자재 (작업년월, 품목코드, 전월수량) VALUES (@ym, @p0, 3)", c(5))
+        Sql("INSERT INTO TBL_CLI_마감미수 (작업년월, 업체코드, 전월미수) VALUES (@ym, @p0, 1000)", c(0))
         made = c
         Return made
     End Function
 
-    ''' <summary>Opens a report through its menu item, picks May 2031 (and the client, as its lookup leaves it) and presses 집계 시작.</summary>
+    ''' <summary>Opens a report through its menu item, picks May of the year (and the client, as its lookup leaves it) and presses 집계 시작.</summary>
     Private Shared Function Run(Of T As Form)(menu As Func(Of LightERP.fmMain, ToolStripItem), Optional client As String = Nothing) As T
         Dim f = App.Open(Of T)(Sub(m) menu(m).PerformClick())
         UI.Run(Sub()
-                   CType(Ctl(f, "udResultYear"), NumericUpDown).Value = 2031
+                   CType(Ctl(f, "udResultYear"), NumericUpDown).Value = Y
                    If Ctl(f, "cbResultMonth") IsNot Nothing Then CType(Ctl(f, "cbResultMonth"), ComboBox).SelectedIndex = 4
                    If client IsNot Nothing Then
                        CType(Ctl(f, "lblClientCode"), Control).Text = client
@@ -108,7 +116,7 @@ Public Class ReportTests
                    Assert.Equal(1000D, V(f.fGrid, "계정", "상품", "판매액소계"))
                End Sub)
         Close(f)
-        ' Per item, per month of 2031: G2 sold in May and July.
+        ' Per item, per month of the year: G2 sold in May and July.
         Dim y = Run(Of LightERP.fmSlipResultMechYear)(Function(m) m.mnu품목별연간월별매출집계표)
         UI.Run(Sub()
                    Assert.Equal(2000D, V(y.fGrid, "품목코드", d(4), "7월:판매액"))
@@ -173,8 +181,8 @@ Public Class ReportTests
         Close(b)
         Dim g = App.Open(Of LightERP.fmClientGroupMech)(Sub(m) m.mnu거래처별그룹별매출집계.PerformClick())
         UI.Run(Sub()
-                   g.dtStart.Value = New Date(2031, 5, 1)
-                   g.dtEnd.Value = New Date(2031, 5, 31)
+                   g.dtStart.Value = New Date(Y, 5, 1)
+                   g.dtEnd.Value = New Date(Y, 5, 31)
                    g.btnResult.PerformClick()
                    ' 금액만 보기 is on at the start: the quantities are hidden, the total row is on top.
                    Assert.False(g.fGrid.Cols("판매수량").Visible)
@@ -200,8 +208,8 @@ Public Class ReportTests
                    UI.Answers.Enqueue("OK")
                    f.btn마감.PerformClick()
                End Sub)
-        Assert.Equal(16, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(3))))
-        Assert.Equal(-2, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(4))))
+        Assert.Equal(16, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(3))))
+        Assert.Equal(-2, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(4))))
         ' Double-click on G1 opens its ledger for May: opening 7, then -3, +10, +6, -5, +1.
         Dim l = UI.Run(Function()
                            f.fGrid.Row = f.fGrid.FindRow(d(3), 1, f.fGrid.Cols("품목코드").Index, False, True, False)
@@ -223,7 +231,7 @@ Public Class ReportTests
                    UI.Answers.Enqueue("OK")
                    p.btn마감.PerformClick()
                End Sub)
-        Assert.Equal(19, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고_자재 WHERE 작업년월 = '2031-06' AND 품목코드 = @p0", d(5))))
+        Assert.Equal(19, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고_자재 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(5))))
         Close(p)
     End Sub
 
@@ -240,8 +248,8 @@ Public Class ReportTests
                    UI.Answers.Enqueue("OK")
                    f.btn마감.PerformClick()
                End Sub)
-        Assert.Equal(2300, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = '2031-06' AND 업체코드 = @p0", d(0))))
-        Assert.Equal(5500, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = '2031-06' AND 업체코드 = @p0", d(1))))
+        Assert.Equal(2300, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = @ym6 AND 업체코드 = @p0", d(0))))
+        Assert.Equal(5500, CInt(Sql("SELECT 전월미수 FROM TBL_CLI_마감미수 WHERE 작업년월 = @ym6 AND 업체코드 = @p0", d(1))))
         Close(f)
     End Sub
 

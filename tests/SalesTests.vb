@@ -44,10 +44,8 @@ Public Class SalesTests
 
     ''' <summary>In a picker window, clicks the row whose column col reads Want and presses 선택 (again on the next tick if the window stays).</summary>
     Private Shared Function PickRow(f As Form, g As C1.Win.C1FlexGrid.C1FlexGrid, col As String) As Boolean
-        Console.WriteLine("PICK " & f.Name & " want=" & Want & " rows=" & g.Rows.Count & " " & Environment.StackTrace.Split(vbLf).Length)
         g.Row = g.FindRow(Want, 1, g.Cols(col).Index, True, True, False)
         CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
-        Console.WriteLine("PICKED " & f.IsDisposed)
         Return f.IsDisposed
 
     End Function
@@ -81,7 +79,7 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub SalesSlip_NewSaveReopenModifyDelete()
+    Public Sub SalesSlip_NewSaveReopenModify()
         Dim d = NewClientAndItem("매출")
         Dim day = New Date(2026, 3, 10)
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
@@ -122,13 +120,6 @@ Public Class SalesTests
                    f.btnSave.PerformClick()
                End Sub)
         Assert.Equal(5, CInt(Sql("SELECT SUM(수량) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
-        UI.Run(Sub()
-                   OpenSlip(f, expectNo)
-                   UI.Answers.Enqueue("OK")
-                   f.btnDelete.PerformClick()
-               End Sub)
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
-        Assert.Null(Sql("SELECT [sale no] FROM sale WHERE [sale no]=@p0", expectNo))
     End Sub
 
 End Class

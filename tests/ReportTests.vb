@@ -24,10 +24,6 @@ Public Class ReportTests
         End Using
     End Function
 
-    Private Shared Sub Handler(f As Object, name As String, ParamArray args() As Object)
-        f.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(f, args)
-    End Sub
-
     ''' <summary>A form's control by name (designer fields are Friend, out of late binding's reach), or Nothing.</summary>
     Private Shared Function Ctl(f As Object, name As String) As Object
         Return f.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)?.GetValue(f)
@@ -213,7 +209,7 @@ Public Class ReportTests
         ' Double-click on G1 opens its ledger for May: opening 7, then -3, +10, +6, -5, +1.
         Dim l = UI.Run(Function()
                            f.fGrid.Row = f.fGrid.FindRow(d(3), 1, f.fGrid.Cols("품목코드").Index, False, True, False)
-                           Handler(f, "fGrid_DoubleClick", f.fGrid, EventArgs.Empty)
+                           PurchaseTests.Handler(f, "fGrid_DoubleClick", f.fGrid, EventArgs.Empty)
                            Application.DoEvents()
                            Return LightERP.My.MyProject.Forms.fmGdsStockItemTermHistory
                        End Function)

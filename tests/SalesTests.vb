@@ -4,21 +4,6 @@ Imports System.Reflection
 ''' <summary>Sales jobs (issue 11): sales slips and their statement, sales returns, receipts.</summary>
 Public Class SalesTests
 
-    ''' <summary>Runs a form's own (private) handler, as the key or control event would.</summary>
-    Private Shared Sub Handler(f As Object, name As String, ParamArray args() As Object)
-        f.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(f, args)
-    End Sub
-
-    Private Shared Function Sql(q As String, ParamArray ps() As Object) As Object
-        Using c As New SqlConnection(LightERP.modDatabase.SqlConnectString.ConnectionString), cmd As New SqlCommand(q, c)
-            For i = 0 To ps.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, ps(i))
-            Next
-            c.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ''' <summary>What the test's user picks in the next modal windows, by window type name.</summary>
     Private Shared ReadOnly Dialogs As New Dictionary(Of String, Func(Of Form, Boolean))
     Private Shared Want As String
@@ -36,8 +21,8 @@ Public Class SalesTests
         Dim n = (DateTime.Now.Ticks \ 10000) Mod 100000000
         Dim r = {"C" & n, "고객" & tag & n, CStr(800000000 + n Mod 99999999), "품" & tag & n}
         For Each b In {"", "B"}
-            Sql("INSERT INTO 매출처code (업체code, 업체명, 할인율, 대표자, 사업자번호, 주소, 전화) VALUES (@p0, @p1, 0.1, N'대표', N'123-45-67891', N'서울시 중구', N'02-000-0000')", r(0) & b, r(1) & b)
-            Sql("INSERT INTO 품목코드 (품목코드, 품명, 단위, [U/P], 포장수량) VALUES (@p0, @p1, 'EA', 1000, 10)", r(2) & If(b = "", "", "9"), r(3) & b)
+            PurchaseTests.Sql("INSERT INTO 매출처code (업체code, 업체명, 할인율, 대표자, 사업자번호, 주소, 전화) VALUES (@p0, @p1, 0.1, N'대표', N'123-45-67891', N'서울시 중구', N'02-000-0000')", r(0) & b, r(1) & b)
+            PurchaseTests.Sql("INSERT INTO 품목코드 (품목코드, 품명, 단위, [U/P], 포장수량) VALUES (@p0, @p1, 'EA', 1000, 10)", r(2) & If(b = "", "", "9"), r(3) & b)
         Next
         Return r
     End Function
@@ -56,7 +41,7 @@ Public Class SalesTests
         Want = name
         t.Focus()
         t.Text = name
-        Handler(f, "txtClientName_KeyPress", t, New KeyPressEventArgs(ChrW(13)))
+        PurchaseTests.Handler(f, "txtClientName_KeyPress", t, New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     ''' <summary>Types an item name into the grid's 품명 cell and ends the edit, which looks the item up (fmSlipFindGds).</summary>
@@ -74,7 +59,7 @@ Public Class SalesTests
         Dim g = CType(f.Controls.Find("fGridDayList", True)(0), C1.Win.C1FlexGrid.C1FlexGrid)
         g.Focus()
         g.Row = g.FindRow(no, 1, g.Cols(col).Index, True, True, False)
-        Handler(f, "fGridDayList_Click", g, EventArgs.Empty)
+        PurchaseTests.Handler(f, "fGridDayList_Click", g, EventArgs.Empty)
         Assert.Equal(no, f.Controls.Find("lblSlipCode", True)(0).Text)
     End Sub
 
@@ -83,7 +68,7 @@ Public Class SalesTests
         Dim d = NewClientAndItem("매출")
         Dim day = New Date(2026, 3, 10)
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
-        Dim expectNo = "2603" & (CInt(Sql("SELECT ISNULL(RIGHT(MAX([sale no]),4),'0') FROM sale WHERE [sale no] LIKE '2603%'")) + 1).ToString("0000")
+        Dim expectNo = "2603" & (CInt(PurchaseTests.Sql("SELECT ISNULL(RIGHT(MAX([sale no]),4),'0') FROM sale WHERE [sale no] LIKE '2603%'")) + 1).ToString("0000")
         UI.Run(Sub()
                    f.chkAutoPrint.Checked = False
                    f.dtSlipDate.Value = day
@@ -106,8 +91,8 @@ Public Class SalesTests
         UI.Run(Sub()
                    f.btnSave.PerformClick()
                End Sub)
-        Assert.Equal(d(0), CStr(Sql("SELECT 업체code FROM sale WHERE [sale no]=@p0", expectNo)))
-        Assert.Equal(2700, CInt(Sql("SELECT SUM(수량*단가) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
+        Assert.Equal(d(0), CStr(PurchaseTests.Sql("SELECT 업체code FROM sale WHERE [sale no]=@p0", expectNo)))
+        Assert.Equal(2700, CInt(PurchaseTests.Sql("SELECT SUM(수량*단가) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
         UI.Run(Sub()
                    f.dtSlipDate.Focus()
                    f.dtSlipDate.Value = day.AddDays(1)
@@ -119,7 +104,7 @@ Public Class SalesTests
                    UI.Answers.Enqueue("OK")
                    f.btnSave.PerformClick()
                End Sub)
-        Assert.Equal(5, CInt(Sql("SELECT SUM(수량) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
+        Assert.Equal(5, CInt(PurchaseTests.Sql("SELECT SUM(수량) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
     End Sub
 
 End Class

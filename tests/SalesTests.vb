@@ -5,12 +5,12 @@ Imports System.Reflection
 Public Class SalesTests
 
     ''' <summary>What the test's user picks in the next modal windows, by window type name.</summary>
-    Private Shared ReadOnly Dialogs As New Dictionary(Of String, Func(Of Form, Boolean))
-    Private Shared Want As String
+    Friend Shared ReadOnly Dialogs As New Dictionary(Of String, Func(Of Form, Boolean))
+    Friend Shared Want As String
 
     ''' <summary>Two sales clients (discount rate 0.1) and two items (U/P 1000, 10 a box) of the test's own, the second of each named
     ''' like the first plus "B", so that a search opens the picker: (client code, client name, item code, item name).</summary>
-    Private Shared Function NewClientAndItem(tag As String) As String()
+    Friend Shared Function NewClientAndItem(tag As String) As String()
         App.Main()
         If Not Dialogs.ContainsKey("fmSlipFindClientMech") Then
             Dim login = UI.DialogHandler
@@ -28,7 +28,7 @@ Public Class SalesTests
     End Function
 
     ''' <summary>In a picker window, clicks the row whose column col reads Want and presses 선택 (again on the next tick if the window stays).</summary>
-    Private Shared Function PickRow(f As Form, g As C1.Win.C1FlexGrid.C1FlexGrid, col As String) As Boolean
+    Friend Shared Function PickRow(f As Form, g As C1.Win.C1FlexGrid.C1FlexGrid, col As String) As Boolean
         g.Row = g.FindRow(Want, 1, g.Cols(col).Index, True, True, False)
         CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
         Return f.IsDisposed
@@ -36,7 +36,7 @@ Public Class SalesTests
     End Function
 
     ''' <summary>Types a client name and presses Enter, which leaves the box and so looks the client up (fmSlipFindClientMech).</summary>
-    Private Shared Sub PickClient(f As Form, name As String)
+    Friend Shared Sub PickClient(f As Form, name As String)
         Dim t = CType(f.Controls.Find("txtClientName", True)(0), TextBox)
         Want = name
         t.Focus()
@@ -45,7 +45,7 @@ Public Class SalesTests
     End Sub
 
     ''' <summary>Types an item name into the grid's 품명 cell and ends the edit, which looks the item up (fmSlipFindGds).</summary>
-    Private Shared Sub PickItem(g As C1.Win.C1FlexGrid.C1FlexGrid, row As Integer, name As String)
+    Friend Shared Sub PickItem(g As C1.Win.C1FlexGrid.C1FlexGrid, row As Integer, name As String)
         Want = name
         g.Row = row
         g.Col = g.Cols("품명").Index
@@ -55,16 +55,17 @@ Public Class SalesTests
     End Sub
 
     ''' <summary>Clicks the slip no in the window's day list (fGridDayList), which loads it.</summary>
-    Private Shared Sub OpenSlip(f As Form, no As String, Optional col As String = "전표번호")
+    Friend Shared Sub OpenSlip(f As Form, no As String, Optional col As String = "전표번호")
         Dim g = CType(f.Controls.Find("fGridDayList", True)(0), C1.Win.C1FlexGrid.C1FlexGrid)
-        g.Focus()
+        ' As a click on the list does: the window's active control moves to it (Focus() on the grid, a container, doesn't under Mono).
+        f.ActiveControl = g
         g.Row = g.FindRow(no, 1, g.Cols(col).Index, True, True, False)
         PurchaseTests.Handler(f, "fGridDayList_Click", g, EventArgs.Empty)
         Assert.Equal(no, f.Controls.Find("lblSlipCode", True)(0).Text)
     End Sub
 
     <Fact>
-    Public Sub SalesSlip_NewSaveReopenModify()
+    Public Sub SalesSlip_NewSaveReopenModifyDelete()
         Dim d = NewClientAndItem("매출")
         Dim day = New Date(2026, 3, 10)
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
@@ -105,6 +106,150 @@ Public Class SalesTests
                    f.btnSave.PerformClick()
                End Sub)
         Assert.Equal(5, CInt(PurchaseTests.Sql("SELECT SUM(수량) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
+        UI.Run(Sub()
+                   OpenSlip(f, expectNo)
+                   UI.Answers.Enqueue("OK")
+                   f.btnDelete.PerformClick()
+                   Assert.Equal("", f.lblSlipCode.Text)
+               End Sub)
+        Assert.Null(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE [sale no]=@p0", expectNo))
+        Assert.Equal(0, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
+    End Sub
+
+    ''' <summary>Load a production request's lines (F6), take an earlier price (F12, fmRemindUnitPrice), save, move the date (F8),
+    ''' and add a transport ID.</summary>
+    <Fact>
+    Public Sub SalesSlip_RequestPreviousPriceMoveDateTransportId()
+        Dim d = NewClientAndItem("의뢰")
+        Dim n = d(0).Substring(1)
+        PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-02-01')", "X" & n, d(0))
+        PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가) VALUES (@p0, @p1, 2, 850)", "X" & n, d(2))
+        PurchaseTests.Sql("INSERT INTO 생산의뢰 (Number, 작성일자, 업체code) VALUES (@p0, @p1, @p2)", "R" & n, Today, d(0))
+        PurchaseTests.Sql("INSERT INTO [생산의뢰-sub] (Number, code, 수량) VALUES (@p0, @p1, 6)", "R" & n, d(2))
+        Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
+        PurchaseTests.Answer(Function(dlg)
+                                 Dim r = TryCast(dlg, LightERP.fmFindProductionRequestByClientNo)
+                                 If r Is Nothing Then Return False
+                                 r.fGridDayList.Row = r.fGridDayList.FindRow("R" & n, 1, r.fGridDayList.Cols("의뢰번호").Index, True, True, False)
+                                 r.btnSelect.PerformClick()
+                                 Return True
+                             End Function)
+        PurchaseTests.Answer(Function(dlg)
+                                 Dim p = TryCast(dlg, LightERP.fmRemindUnitPrice)
+                                 If p Is Nothing Then Return False
+                                 p.C1FlexGrid1.Row = 1
+                                 p.Button1.PerformClick()
+                                 Return True
+                             End Function)
+        UI.Run(Sub()
+                   f.chkAutoPrint.Checked = False
+                   f.dtSlipDate.Value = New Date(2026, 3, 12)
+                   f.btnNew.PerformClick()
+                   PickClient(f, d(1))
+               End Sub)
+        UI.Run(Sub()
+                   UI.Answers.Enqueue("No")
+                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F6))
+                   Assert.Equal("R" & n, f.txtProductionRequest.Text)
+                   Assert.Equal(6D, CDec(f.fGrid(1, "수량")))
+                   Assert.Equal(900D, CDec(f.fGrid(1, "단가")))
+                   f.fGrid.Row = 1
+                   PurchaseTests.Handler(f, "fGrid_KeyDown", f.fGrid, New KeyEventArgs(Keys.F12))
+                   Assert.Equal(850D, CDec(f.fGrid(1, "단가")))
+                   Assert.Equal(5610D, CDec(f.c1lblSlipGrandTotal.Value))
+                   PurchaseTests.Click(f, "btnSave")
+               End Sub)
+        Dim no = CStr(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE [생산의뢰 Number]=@p0", "R" & n))
+        Assert.Equal(5100, CInt(PurchaseTests.Sql("SELECT SUM(수량*단가) FROM [sale-sub] WHERE [sale no]=@p0", no)))
+        PurchaseTests.Answer(Function(dlg)
+                                 Dim mv = TryCast(dlg, LightERP.fmMoveSlipDate)
+                                 If mv Is Nothing Then Return False
+                                 mv.mcMoveDate.SetDate(New Date(2026, 3, 13))
+                                 mv.btnMove.PerformClick()
+                                 Return True
+                             End Function)
+        UI.Run(Sub()
+                   OpenSlip(f, no)
+                   UI.Answers.Enqueue("OK") : UI.Answers.Enqueue("Yes")
+                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F8))
+                   Assert.Equal(New Date(2026, 3, 13), f.dtSlipDate.Value.Date)
+               End Sub)
+        Assert.Equal(New Date(2026, 3, 13), CDate(PurchaseTests.Sql("SELECT 일자 FROM sale WHERE [sale no]=@p0", no)))
+        Dim nextId = CInt(PurchaseTests.Sql("SELECT ISNULL(MAX(운송ID), 0) + 1 FROM 운송CODE"))
+        PurchaseTests.Answer(PurchaseTests.ReportDialogs("화물" & n))
+        UI.Run(Sub() PurchaseTests.Handler(f, "lbl운송ID추가_Click", f, EventArgs.Empty))
+        Assert.Equal("화물" & n, CStr(PurchaseTests.Sql("SELECT 운송방법 FROM 운송CODE WHERE 운송ID=@p0", nextId)))
+    End Sub
+
+    ''' <summary>A line without a quantity is refused at saving; deleting without the delete permission is refused.</summary>
+    <Fact>
+    Public Sub SalesSlip_MissingQuantityAndDeleteWithoutPermissionRefused()
+        Dim d = NewClientAndItem("규칙")
+        Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
+        UI.Run(Sub()
+                   f.chkAutoPrint.Checked = False
+                   f.dtSlipDate.Value = New Date(2026, 4, 2)
+                   f.btnNew.PerformClick()
+                   PickClient(f, d(1))
+               End Sub)
+        UI.Run(Sub()
+                   PickItem(f.fGrid, 1, d(3))
+                   UI.Messages.Clear()
+                   PurchaseTests.Click(f, "btnSave")
+                   Assert.StartsWith("수량이 지정되지 않았습니다.", UI.Messages.Single())
+                   f.fGrid(1, "수량") = 1
+                   PurchaseTests.Click(f, "btnSave")
+               End Sub)
+        Dim no = CStr(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE 업체code=@p0", d(0)))
+        UI.Run(Sub()
+                   OpenSlip(f, no)
+                   LightERP.modGlobalVal.UserPermission.P_SLIP_매출_DEL = False
+                   UI.Messages.Clear()
+                   PurchaseTests.Click(f, "btnDelete")
+                   LightERP.modGlobalVal.UserPermission.P_SLIP_매출_DEL = True
+                   Assert.Equal("권한이 부족합니다. 관리자에게 문의하세요.", UI.Messages.Single())
+               End Sub)
+        Assert.Equal(1, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", no)))
+    End Sub
+
+    ''' <summary>The transaction statement, with unit prices and line totals switched on: preview, then print to the PDF printer;
+    ''' the printed text holds the slip's lines.</summary>
+    <Fact>
+    Public Sub SalesStatement_PreviewThenPrint()
+        Dim d = NewClientAndItem("명세")
+        Dim no = "P" & d(0).Substring(1)
+        PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-05-06')", no, d(0))
+        PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 30, 900, N'')", no, d(2))
+        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
+        ' cups-pdf writes into the PDF folder of the printing user's home.
+        Dim user = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)
+        Dim folder = IO.Path.Combine(user(5), "PDF")
+        Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder).Length, 0)
+        Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
+        PurchaseTests.Answer(Function(dlg)
+                                 If Not TypeOf dlg Is LightERP.fmPrtPreviewSlipMech Then Return False
+                                 PurchaseTests.Click(dlg, "btnPrint")
+                                 Return True
+                             End Function)
+        UI.Run(Sub()
+                   f.chkPrint단가.Checked = True
+                   f.chkPrint소계.Checked = True
+                   f.chkPrintPreview.Checked = True
+                   f.dtSlipDate.Value = New Date(2026, 5, 6)
+                   OpenSlip(f, no)
+                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+               End Sub)
+        Dim text = ""
+        For i = 1 To 60
+            Threading.Thread.Sleep(1000)
+            If Not IO.Directory.Exists(folder) OrElse IO.Directory.GetFiles(folder).Length = before Then Continue For
+            Dim pdf = New IO.DirectoryInfo(folder).GetFiles().OrderBy(Function(x) x.LastWriteTime).Last().FullName
+            text = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+            If text.Contains(d(3)) Then Exit For
+        Next
+        Assert.Contains(d(3), text)
+        ' Quantity and, with its option on, the unit price (the line total lies past the paper's edge under Mono, see the README).
+        Assert.Matches("30\s+900", text)
     End Sub
 
 End Class

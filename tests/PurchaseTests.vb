@@ -292,4 +292,41 @@ Public Class PurchaseTests
                End Sub)
     End Sub
 
+    ''' <summary>An earlier price of the item from this supplier (F12, fmRemindUnitPrice) priced the line; the saved slip's
+    ''' statement, previewed and printed to the PDF printer, holds the line.</summary>
+    <Fact>
+    Public Sub PurchaseSlip_PreviousPriceAndStatementPrint()
+        Dim d = NewSupplierAndItem("명세")
+        Sql("INSERT INTO buy ([Serial No], 구매일, 구입처code) VALUES (@p0, '2026-01-10', @p1)", "Y" & d(0), d(0))
+        Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가, Remark) VALUES (@p0, @p1, 1, 650, N'')", "Y" & d(0), d(2))
+        Answer(Function(dlg)
+                   Dim p = TryCast(dlg, LightERP.fmRemindUnitPrice)
+                   If p Is Nothing Then Return False
+                   p.C1FlexGrid1.Row = 1
+                   p.Button1.PerformClick()
+                   Return True
+               End Function)
+        Dim f = App.Open(Of LightERP.fmSlipNorravia)(Sub(m) m.mnuSlipJob_Norravia_Click(Nothing, Nothing))
+        UI.Run(Sub()
+                   f.chkAutoPrint.Checked = False
+                   f.dtSlipDate.Value = Today
+                   Click(f, "btnNew")
+                   PickSupplier(f, d(1), d(0))
+                   f.fGrid(1, "품목코드") = d(2) : f.fGrid(1, "품명") = d(3) : f.fGrid(1, "수량") = 4
+                   f.fGrid.Row = 1
+                   Handler(f, "fGrid_KeyDown", f.fGrid, New KeyEventArgs(Keys.F12))
+                   Assert.Equal(650D, CDec(f.fGrid(1, "단가")))
+                   Click(f, "btnSave")
+               End Sub)
+        Dim no = CStr(Sql("SELECT [Serial No] FROM buy WHERE 구입처code=@p0 AND 구매일>'2026-01-10'", d(0)))
+        Assert.Equal(2600D, CDec(Sql("SELECT SUM(구입량*구입단가) FROM [buy-sub] WHERE [Serial No]=@p0", no)))
+        Dim text = SalesTests.PrintedText(Of LightERP.fmPrtPreviewSlipNorravia)(Sub()
+                                                                                   f.chkPrintPreview.Checked = True
+                                                                                   SalesTests.OpenSlip(f, no)
+                                                                                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                                                               End Sub, d(3))
+        Assert.Contains(d(3), text)
+        Assert.Matches("4\s+650", text)
+    End Sub
+
 End Class

@@ -212,6 +212,30 @@ Public Class SalesTests
         Assert.Equal(1, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", no)))
     End Sub
 
+    ''' <summary>Runs print on the UI thread, presses 인쇄 in the preview window P it opens, and returns the text of the PDF that
+    ''' the PDF printer writes (cups-pdf, into the printing user's ~/PDF) once it contains holds.</summary>
+    Friend Shared Function PrintedText(Of P As Form)(print As Action, holds As String) As String
+        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
+        Dim user = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)
+        Dim folder = IO.Path.Combine(user(5), "PDF")
+        Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder).Length, 0)
+        PurchaseTests.Answer(Function(dlg)
+                                 If Not TypeOf dlg Is P Then Return False
+                                 PurchaseTests.Click(dlg, "btnPrint")
+                                 Return True
+                             End Function)
+        UI.Run(print)
+        Dim text = ""
+        For i = 1 To 60
+            Threading.Thread.Sleep(1000)
+            If Not IO.Directory.Exists(folder) OrElse IO.Directory.GetFiles(folder).Length = before Then Continue For
+            Dim pdf = New IO.DirectoryInfo(folder).GetFiles().OrderBy(Function(x) x.LastWriteTime).Last().FullName
+            text = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+            If text.Contains(holds) Then Exit For
+        Next
+        Return text
+    End Function
+
     ''' <summary>The transaction statement, with unit prices and line totals switched on: preview, then print to the PDF printer;
     ''' the printed text holds the slip's lines.</summary>
     <Fact>
@@ -220,33 +244,15 @@ Public Class SalesTests
         Dim no = "P" & d(0).Substring(1)
         PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-05-06')", no, d(0))
         PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 30, 900, N'')", no, d(2))
-        LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
-        ' cups-pdf writes into the PDF folder of the printing user's home.
-        Dim user = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)
-        Dim folder = IO.Path.Combine(user(5), "PDF")
-        Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder).Length, 0)
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
-        PurchaseTests.Answer(Function(dlg)
-                                 If Not TypeOf dlg Is LightERP.fmPrtPreviewSlipMech Then Return False
-                                 PurchaseTests.Click(dlg, "btnPrint")
-                                 Return True
-                             End Function)
-        UI.Run(Sub()
-                   f.chkPrint단가.Checked = True
-                   f.chkPrint소계.Checked = True
-                   f.chkPrintPreview.Checked = True
-                   f.dtSlipDate.Value = New Date(2026, 5, 6)
-                   OpenSlip(f, no)
-                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
-               End Sub)
-        Dim text = ""
-        For i = 1 To 60
-            Threading.Thread.Sleep(1000)
-            If Not IO.Directory.Exists(folder) OrElse IO.Directory.GetFiles(folder).Length = before Then Continue For
-            Dim pdf = New IO.DirectoryInfo(folder).GetFiles().OrderBy(Function(x) x.LastWriteTime).Last().FullName
-            text = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
-            If text.Contains(d(3)) Then Exit For
-        Next
+        Dim text = PrintedText(Of LightERP.fmPrtPreviewSlipMech)(Sub()
+                                                                    f.chkPrint단가.Checked = True
+                                                                    f.chkPrint소계.Checked = True
+                                                                    f.chkPrintPreview.Checked = True
+                                                                    f.dtSlipDate.Value = New Date(2026, 5, 6)
+                                                                    OpenSlip(f, no)
+                                                                    PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                                                End Sub, d(3))
         Assert.Contains(d(3), text)
         ' Quantity and, with its option on, the unit price (the line total lies past the paper's edge under Mono, see the README).
         Assert.Matches("30\s+900", text)

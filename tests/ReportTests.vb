@@ -219,15 +219,43 @@ Public Class ReportTests
                    l.Close()
                End Sub)
         Close(f)
-        ' Parts: P1 3 - 4 used + 20 bought = 19, at 100; the parts closing carries it to June.
+    End Sub
+
+    <Fact>
+    Public Sub PartsStock_MonthLedgerClosingAndPartLedger()
+        Dim d = Data()
         Dim p = Run(Of LightERP.fmPartsStockMonthHistory)(Function(m) m.mnu월간자재재고수불)
+        Dim l = UI.Run(Function()
+                           ' P1: 3 carried in, 4 used in production, 20 bought (July's 5 not counted): 3 - 4 + 20 = 19, at 100 = 1900.
+                           Assert.Equal({3D, 4D, 20D, 0D, 0D, 19D, 100D, 1900D}, {"전재고", "생산수량", "매입수량", "반품수량", "매출수량", "현재고", "매입단가", "재고금액"}.Select(Function(c) V(p.fGrid, "자재코드", d(5), c)))
+                           ' Products (제품/상품) are no parts.
+                           Assert.True(p.fGrid.FindRow(d(3), 1, p.fGrid.Cols("자재코드").Index, False, True, False) < 0)
+                           ' Double-click on P1 opens its ledger for May: opening 3, +20 bought on the 10th, -4 used on the 15th.
+                           p.fGrid.Row = p.fGrid.FindRow(d(5), 1, p.fGrid.Cols("자재코드").Index, False, True, False)
+                           PurchaseTests.Handler(p, "fGrid_DoubleClick", p.fGrid, EventArgs.Empty)
+                           Application.DoEvents()
+                           Return LightERP.My.MyProject.Forms.fmPartsStockItemTermHistory
+                       End Function)
         UI.Run(Sub()
-                   Assert.Equal(19D, V(p.fGrid, "자재코드", d(5), "현재고"))
-                   Assert.Equal(1900D, V(p.fGrid, "자재코드", d(5), "재고금액"))
+                   Assert.Equal({Y, 4D}, {l.udResultYear.Value, CDec(l.cbResultMonth.SelectedIndex)})
+                   Dim rows = Enumerable.Range(2, l.fGrid.Rows.Count - 2)
+                   Assert.Equal({"이월", "매입", "생산"}, rows.Select(Function(i) CStr(l.fGrid(i, "수불구분"))))
+                   Assert.Equal({3D, 23D, 19D}, rows.Select(Function(i) CDec(l.fGrid(i, "잔량"))))
+                   ' The total row on top: opening 3, 20 bought, 4 used, 19 left.
+                   Assert.Equal({3D, 20D, 4D, 19D}, {"전재고", "매입수량", "생산수량", "잔량"}.Select(Function(c) CDec(l.fGrid(1, c))))
+                   l.Close()
                    UI.Answers.Enqueue("OK")
                    p.btn마감.PerformClick()
+                   Assert.Equal("마감 작업 성공", UI.Messages.Last())
                End Sub)
+        ' The closing carries 19 to June for the parts only; June's ledger opens with it.
         Assert.Equal(19, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고_자재 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(5))))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM TBL_GDS_마감재고_자재 WHERE 작업년월 = @ym6 AND 품목코드 IN (@p0, @p1)", d(3), d(4))))
+        UI.Run(Sub()
+                   p.cbResultMonth.SelectedIndex = 5
+                   p.btnResult.PerformClick()
+                   Assert.Equal({19D, 0D, 19D}, {"전재고", "매입수량", "현재고"}.Select(Function(c) V(p.fGrid, "자재코드", d(5), c)))
+               End Sub)
         Close(p)
     End Sub
 

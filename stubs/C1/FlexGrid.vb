@@ -502,6 +502,9 @@ Namespace C1.Win.C1FlexGrid
                     Dim c = keep.Skip(_cols.Fixed).FirstOrDefault(Function(x) x.DataField Is Nothing AndAlso String.Equals(x.Name, pd.Name, StringComparison.OrdinalIgnoreCase))
                     If c Is Nothing AndAlso AutoGenerateColumns Then
                         c = New Column(Me) With {.Name = pd.Name, .IsAuto = True}
+                        ' A DataTable's column shows its Caption (which is its name unless the program set one).
+                        Dim dv = TryCast(_list, DataView)
+                        If dv IsNot Nothing AndAlso dv.Table.Columns.Contains(pd.Name) Then c.Caption = dv.Table.Columns(pd.Name).Caption
                         keep.Add(c)
                     End If
                     If c IsNot Nothing Then

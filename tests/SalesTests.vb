@@ -236,26 +236,29 @@ Public Class SalesTests
         Return text
     End Function
 
-    ''' <summary>The transaction statement, with unit prices and line totals switched on: preview, then print to the PDF printer;
-    ''' the printed text holds the slip's lines.</summary>
+    ''' <summary>The transaction statement, with unit prices, line totals and box counts switched on: preview, then print to the
+    ''' PDF printer; the printed text holds the slip's lines.</summary>
     <Fact>
     Public Sub SalesStatement_PreviewThenPrint()
         Dim d = NewClientAndItem("명세")
         Dim no = "P" & d(0).Substring(1)
         PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-05-06')", no, d(0))
-        PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 30, 900, N'')", no, d(2))
+        PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 25, 900, N'')", no, d(2))
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
         Dim text = PrintedText(Of LightERP.fmPrtPreviewSlipMech)(Sub()
                                                                     f.chkPrint단가.Checked = True
                                                                     f.chkPrint소계.Checked = True
+                                                                    f.chkPrint박스인쇄.Checked = True
+                                                                    f.chkPrint박스잔량인쇄.Checked = True
                                                                     f.chkPrintPreview.Checked = True
                                                                     f.dtSlipDate.Value = New Date(2026, 5, 6)
                                                                     OpenSlip(f, no)
                                                                     PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
                                                                 End Sub, d(3))
         Assert.Contains(d(3), text)
-        ' Quantity and, with its option on, the unit price (the line total lies past the paper's edge under Mono, see the README).
-        Assert.Matches("30\s+900", text)
+        ' 25 pieces at 10 a box print as 2 boxes and 5 over, then the unit price (the line total lies past the paper's edge under
+        ' Mono, see the README).
+        Assert.Matches("2/5\s+900", text)
     End Sub
 
 End Class

@@ -259,18 +259,13 @@ Public Class AdminTests
                End Sub)
         WaitClosed(gate)
         Assert.False(UI.Run(Function() Application.OpenForms.OfType(Of fmDatabaseInit)().Any()))
-        ' The right one closes the gate and shows fmDatabaseInit (its Load runs); under Mono that nested dialog
-        ' ends at once (the gate disposed itself first), so the init window is then opened as the gate opens it.
-        Dim loaded = False
-        UI.Run(Sub() AddHandler LightERP.My.MyProject.Forms.fmDatabaseInit.Load, Sub() loaded = True)
+        ' The right one closes the gate and opens fmDatabaseInit.
         gate = OpenModal(Of fmSystemPassword)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuAdmin_DatabaseInit.PerformClick())
         UI.Run(Sub()
                    gate.TextBox1.Text = " <system_password> "
                    gate.BeginInvoke(New MethodInvoker(Sub() gate.Button1.PerformClick()))
                End Sub)
-        WaitClosed(gate)
-        Assert.True(loaded)
-        Dim init = OpenModal(Of fmDatabaseInit)(Sub() LightERP.My.MyProject.Forms.fmDatabaseInit.ShowDialog())
+        Dim init = WaitFor(Of fmDatabaseInit)()
         UI.Messages.Clear()
         UI.Run(Sub()
                    init.btnDel_GDS.PerformClick()
@@ -278,6 +273,7 @@ Public Class AdminTests
                    init.Close()
                End Sub)
         WaitClosed(init)
+        WaitClosed(gate)
         Assert.Equal(2, UI.Messages.Where(Function(m) m = "삭제 성공 하였습니다.").Count())
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM TBL_GDS")))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM TBL_SLIP_MONEY_IN")))

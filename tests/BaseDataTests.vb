@@ -282,9 +282,10 @@ Public Class BaseDataTests
         For Each t In {"TBL_BASE_MISU", "TBL_BASE_MIJI", "TBL_CURRENT_MISU", "TBL_CURRENT_MIJI"}
             Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM " & t & " WHERE CLIENT_ID = @p0", id)))
         Next
-        ' Modify: pick the client in the list, change the owner, save.
+        ' Modify: click the client in the list (the grid takes the focus and loads its row), change the owner, save.
         UI.Run(Sub()
                    f.fGrid.Row = f.fGrid.FindRow(CStr(id), 1, f.fGrid.Cols("CLIENT_ID").Index, False, True, True)
+                   Press(f, "fGrid_GotFocus")
                    f.txtNameOwner.Text = "홍길동"
                    f.btnSave.PerformClick()
                    f.btnExit.PerformClick()

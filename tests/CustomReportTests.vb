@@ -16,6 +16,22 @@ Public Class CustomReportTests
         f.grdCondition(r, "정렬") = "기본"
     End Sub
 
+    ''' <summary>Presses btn, answering its save dialog with the path xls and "open it now?" with No; returns the written file's cell (row, header).</summary>
+    Private Shared Function Export(btn As Button, xls As String) As Func(Of Integer, String, String)
+        UI.Answers.Enqueue("No")
+        PurchaseTests.Answer(Function(w)
+                                 Dim dlg = TryCast(w.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w), SaveFileDialog)
+                                 If dlg Is Nothing Then Return False
+                                 CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg), Control).Text = xls
+                                 w.AcceptButton.PerformClick()
+                                 Return True
+                             End Function)
+        btn.PerformClick()
+        Dim x As New C1.Win.C1FlexGrid.C1FlexGrid
+        x.LoadExcel(xls)
+        Return Function(r, h) Convert.ToString(x(r, Enumerable.Range(0, x.Cols.Count).First(Function(c) Convert.ToString(x(0, c)) = h)))
+    End Function
+
     ''' <summary>
     ''' Sales of client A in March 2030: 3/5 item 1 3 x 1000 and item 2 2 x 500, 3/20 item 1 4 x 1000; outside the conditions:
     ''' A's 4/2 sale (9 x 1000) and client B's 3/10 sale (5 x 1000). 매출, 업체코드 = A and 수량 >= 3: the two item-1 lines, 7 and 7,000.
@@ -76,6 +92,12 @@ Public Class CustomReportTests
                    Assert.Equal(s & "2", slip.lblSlipCode.Text)
                    Assert.Equal(4000D, CDec(slip.c1lblSlipTotal.Value))
                    slip.Close()
+                   ' Ctrl+C copies the current cell (전표번호 of the second line); export writes the visible columns with the header.
+                   f.grdResult.Col = f.grdResult.Cols("전표번호").Index
+                   PurchaseTests.Handler(f, "grdResult_KeyDown", f.grdResult, New KeyEventArgs(Keys.C Or Keys.Control))
+                   Assert.Equal(s & "2", Clipboard.GetText())
+                   Dim xl = Export(f.btnSaveXls, IO.Path.Combine(IO.Path.GetTempPath(), "조건" & n & ".xlsx"))
+                   Assert.Equal({s & "2", "7000"}, {xl(3, "전표번호"), xl(1, "합계")})
                End Sub)
     End Sub
 
@@ -109,6 +131,9 @@ Public Class CustomReportTests
                    f.cboFindCondition.SelectedIndex = 1
                    f.btnFind.PerformClick()
                    Assert.Equal({n & "A", n & "C"}, Enumerable.Range(1, f.fGrid.Rows.Count - 2).Select(Function(i) CStr(f.fGrid(i, "CLIENT_NAME_COMPANY"))))
+                   ' 엑셀저장 writes the shown rows with the header; the total row sums A and C.
+                   Dim xl = Export(f.btnSaveXls, IO.Path.Combine(IO.Path.GetTempPath(), n & ".xls"))
+                   Assert.Equal({n & "C", "15000"}, {xl(2, "거래처명"), xl(3, "미수금")})
                End Sub)
     End Sub
 

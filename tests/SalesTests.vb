@@ -181,26 +181,30 @@ Public Class SalesTests
         Assert.Equal("화물" & n, CStr(PurchaseTests.Sql("SELECT 운송방법 FROM 운송CODE WHERE 운송ID=@p0", nextId)))
     End Sub
 
-    ''' <summary>A line without a quantity is refused at saving; deleting without the delete permission is refused.</summary>
+    ''' <summary>A search with one match takes it; a line without a quantity is refused at saving; deleting without the delete
+    ''' permission is refused.</summary>
     <Fact>
-    Public Sub SalesSlip_MissingQuantityAndDeleteWithoutPermissionRefused()
+    Public Sub SalesSlip_SingleMatchSearches_MissingQuantityAndDeleteWithoutPermissionRefused()
         Dim d = NewClientAndItem("규칙")
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
         UI.Run(Sub()
                    f.chkAutoPrint.Checked = False
                    f.dtSlipDate.Value = New Date(2026, 4, 2)
                    f.btnNew.PerformClick()
-                   PickClient(f, d(1))
+                   ' Names that match one client and one item: the searches take them without showing a list.
+                   PickClient(f, d(1) & "B")
+                   Assert.Equal(d(0) & "B", f.lblClientCode.Text)
                End Sub)
         UI.Run(Sub()
-                   PickItem(f.fGrid, 1, d(3))
+                   PickItem(f.fGrid, 1, d(3) & "B")
+                   Assert.Equal(d(2) & "9", f.fGrid(1, "품목코드"))
                    UI.Messages.Clear()
                    PurchaseTests.Click(f, "btnSave")
                    Assert.StartsWith("수량이 지정되지 않았습니다.", UI.Messages.Single())
                    f.fGrid(1, "수량") = 1
                    PurchaseTests.Click(f, "btnSave")
                End Sub)
-        Dim no = CStr(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE 업체code=@p0", d(0)))
+        Dim no = CStr(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE 업체code=@p0", d(0) & "B"))
         UI.Run(Sub()
                    OpenSlip(f, no)
                    LightERP.modGlobalVal.UserPermission.P_SLIP_매출_DEL = False

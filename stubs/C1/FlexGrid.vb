@@ -752,6 +752,12 @@ Namespace C1.Win.C1FlexGrid
             StructureChanged()
         End Sub
 
+        ''' <summary>Rows were added: a grid without a cursor puts it on the first scrollable row.</summary>
+        Friend Sub RowsAdded()
+            StructureChanged()
+            If _row < 0 AndAlso _rows.Count > _rows.Fixed Then MoveCursor(_rows.Fixed, If(_col >= _cols.Fixed, _col, Math.Min(_cols.Fixed, _cols.Count - 1)), False)
+        End Sub
+
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
             StructureChanged()

@@ -618,7 +618,7 @@ Namespace C1.Win.C1FlexGrid
         Public Function Add() As Row
             Dim r As New Row(_grid, Nothing)
             List.Add(r)
-            _grid.StructureChanged()
+            _grid.RowsAdded()
             Return r
         End Function
 

@@ -116,7 +116,7 @@ Public Class PurchaseTests
     End Function
 
     <Fact>
-    Public Sub BuyOrderReport_AutoPreviewReadsTheOrderLines()
+    Public Sub BuyOrderReport_AutoPreviewThenDirectPrint()
         Dim d = NewSupplierAndItem("발주서")
         LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
         Dim f = App.Open(Of LightERP.fmSlipBuyOrder)(Sub(m) m.mnuSlipJob_BuyOrder_Click(Nothing, Nothing))
@@ -139,10 +139,16 @@ Public Class PurchaseTests
         Assert.Equal("급함", rows.Rows(0)("비고"))
         Assert.Equal(d(1), rows.Rows(0)("업체명"))
         Assert.Equal("일회성 비고", LightERP.modGlobalVal.ReportUserData4)
-        UI.Run(Sub()
-                   f.chkAutoPrint.Checked = False
-                   f.chkPrintPreview.Checked = False
-               End Sub)
+        ' Without the preview the next order goes straight to the printer.
+        Dim text = SalesTests.PrintedText(Sub()
+                                              f.chkPrintPreview.Checked = False
+                                              Click(f, "btnNew")
+                                              PickSupplier(f, d(1), d(0))
+                                              f.fGrid(1, "품목코드") = d(2) : f.fGrid(1, "품명") = d(3) : f.fGrid(1, "수량") = 5
+                                              Click(f, "btnSave")
+                                          End Sub, d(3))
+        Assert.Contains(d(3), text)
+        UI.Run(Sub() f.chkAutoPrint.Checked = False)
     End Sub
 
     ''' <summary>An open purchase order of qty units of the item for the supplier, dated today; returns its number.</summary>
@@ -320,11 +326,11 @@ Public Class PurchaseTests
                End Sub)
         Dim no = CStr(Sql("SELECT [Serial No] FROM buy WHERE 구입처code=@p0 AND 구매일>'2026-01-10'", d(0)))
         Assert.Equal(2600D, CDec(Sql("SELECT SUM(구입량*구입단가) FROM [buy-sub] WHERE [Serial No]=@p0", no)))
-        Dim text = SalesTests.PrintedText(Of LightERP.fmPrtPreviewSlipNorravia)(Sub()
-                                                                                   f.chkPrintPreview.Checked = True
-                                                                                   SalesTests.OpenSlip(f, no)
-                                                                                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
-                                                                               End Sub, d(3))
+        Dim text = SalesTests.PrintedText(Sub()
+                                              f.chkPrintPreview.Checked = True
+                                              SalesTests.OpenSlip(f, no)
+                                              Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                          End Sub, d(3), GetType(LightERP.fmPrtPreviewSlipNorravia))
         Assert.Contains(d(3), text)
         Assert.Matches("4\s+650", text)
     End Sub

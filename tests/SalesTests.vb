@@ -216,15 +216,15 @@ Public Class SalesTests
         Assert.Equal(1, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", no)))
     End Sub
 
-    ''' <summary>Runs print on the UI thread, presses 인쇄 in the preview window P it opens, and returns the text of the PDF that
-    ''' the PDF printer writes (cups-pdf, into the printing user's ~/PDF) once it contains holds.</summary>
-    Friend Shared Function PrintedText(Of P As Form)(print As Action, holds As String) As String
+    ''' <summary>Runs print on the UI thread, presses 인쇄 in the preview window of type preview if one opens, and returns the
+    ''' text of the PDF that the PDF printer writes (cups-pdf, into the printing user's ~/PDF) once it contains holds.</summary>
+    Friend Shared Function PrintedText(print As Action, holds As String, Optional preview As Type = Nothing) As String
         LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
         Dim user = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)
         Dim folder = IO.Path.Combine(user(5), "PDF")
         Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder).Length, 0)
         PurchaseTests.Answer(Function(dlg)
-                                 If Not TypeOf dlg Is P Then Return False
+                                 If dlg.GetType() IsNot preview Then Return False
                                  PurchaseTests.Click(dlg, "btnPrint")
                                  Return True
                              End Function)
@@ -249,16 +249,16 @@ Public Class SalesTests
         PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-05-06')", no, d(0))
         PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 25, 900, N'')", no, d(2))
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
-        Dim text = PrintedText(Of LightERP.fmPrtPreviewSlipMech)(Sub()
-                                                                    f.chkPrint단가.Checked = True
-                                                                    f.chkPrint소계.Checked = True
-                                                                    f.chkPrint박스인쇄.Checked = True
-                                                                    f.chkPrint박스잔량인쇄.Checked = True
-                                                                    f.chkPrintPreview.Checked = True
-                                                                    f.dtSlipDate.Value = New Date(2026, 5, 6)
-                                                                    OpenSlip(f, no)
-                                                                    PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
-                                                                End Sub, d(3))
+        Dim text = PrintedText(Sub()
+                                   f.chkPrint단가.Checked = True
+                                   f.chkPrint소계.Checked = True
+                                   f.chkPrint박스인쇄.Checked = True
+                                   f.chkPrint박스잔량인쇄.Checked = True
+                                   f.chkPrintPreview.Checked = True
+                                   f.dtSlipDate.Value = New Date(2026, 5, 6)
+                                   OpenSlip(f, no)
+                                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                               End Sub, d(3), GetType(LightERP.fmPrtPreviewSlipMech))
         Assert.Contains(d(3), text)
         ' 25 pieces at 10 a box print as 2 boxes and 5 over, then the unit price (the line total lies past the paper's edge under
         ' Mono, see the README).

@@ -20,6 +20,28 @@ Public Class PurchaseTests
         UI.DialogHandler = Function(dlg) h(dlg) OrElse (before IsNot Nothing AndAlso before(dlg))
     End Sub
 
+    ''' <summary>Answers the date move window (fmMoveSlipDate, F8) with day.</summary>
+    Friend Shared Sub AnswerMoveDate(day As Date)
+        Answer(Function(dlg)
+                   Dim mv = TryCast(dlg, LightERP.fmMoveSlipDate)
+                   If mv Is Nothing Then Return False
+                   mv.mcMoveDate.SetDate(day)
+                   mv.btnMove.PerformClick()
+                   Return True
+               End Function)
+    End Sub
+
+    ''' <summary>Answers the earlier prices window (fmRemindUnitPrice, F12) by taking its first price.</summary>
+    Friend Shared Sub AnswerEarlierPrice()
+        Answer(Function(dlg)
+                   Dim p = TryCast(dlg, LightERP.fmRemindUnitPrice)
+                   If p Is Nothing Then Return False
+                   p.C1FlexGrid1.Row = 1
+                   p.Button1.PerformClick()
+                   Return True
+               End Function)
+    End Sub
+
     Friend Shared Function Sql(q As String, ParamArray ps() As Object) As Object
         Using c As New SqlConnection(LightERP.modDatabase.SqlConnectString.ConnectionString), cmd As New SqlCommand(q, c)
             For i = 0 To ps.Length - 1
@@ -227,13 +249,7 @@ Public Class PurchaseTests
                    f.Activate()
                    f.fGridDayList.Row = f.fGridDayList.FindRow(no, 1, f.fGridDayList.Cols("전표번호").Index, True, True, True)
                    Handler(f, "fGridDayList_Click", f.fGridDayList, EventArgs.Empty)
-                   Answer(Function(dlg)
-                                          Dim mv = TryCast(dlg, LightERP.fmMoveSlipDate)
-                                          If mv Is Nothing Then Return False
-                                          mv.mcMoveDate.SetDate(Today.AddDays(-1))
-                                          mv.btnMove.PerformClick()
-                                          Return True
-                                      End Function)
+                   AnswerMoveDate(Today.AddDays(-1))
                    UI.Answers.Enqueue("OK") : UI.Answers.Enqueue("Yes")
                    Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F8))
                    Assert.Equal(Today.AddDays(-1), f.dtSlipDate.Value.Date)
@@ -305,13 +321,7 @@ Public Class PurchaseTests
         Dim d = NewSupplierAndItem("명세")
         Sql("INSERT INTO buy ([Serial No], 구매일, 구입처code) VALUES (@p0, '2026-01-10', @p1)", "Y" & d(0), d(0))
         Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가, Remark) VALUES (@p0, @p1, 1, 650, N'')", "Y" & d(0), d(2))
-        Answer(Function(dlg)
-                   Dim p = TryCast(dlg, LightERP.fmRemindUnitPrice)
-                   If p Is Nothing Then Return False
-                   p.C1FlexGrid1.Row = 1
-                   p.Button1.PerformClick()
-                   Return True
-               End Function)
+        AnswerEarlierPrice()
         Dim f = App.Open(Of LightERP.fmSlipNorravia)(Sub(m) m.mnuSlipJob_Norravia_Click(Nothing, Nothing))
         UI.Run(Sub()
                    f.chkAutoPrint.Checked = False

@@ -63,13 +63,7 @@ Public Class SalesReturnTests
                End Sub)
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM [return-sub] WHERE [return no]=@p0", no)))
         Assert.Equal(5, CInt(Sql("SELECT SUM(수량) FROM [return-sub] WHERE [return no]=@p0", no)))
-        PurchaseTests.Answer(Function(dlg)
-                                 Dim mv = TryCast(dlg, LightERP.fmMoveSlipDate)
-                                 If mv Is Nothing Then Return False
-                                 mv.mcMoveDate.SetDate(day.AddDays(1))
-                                 mv.btnMove.PerformClick()
-                                 Return True
-                             End Function)
+        PurchaseTests.AnswerMoveDate(day.AddDays(1))
         UI.Run(Sub()
                    SalesTests.OpenSlip(f, no)
                    UI.Answers.Enqueue("OK") : UI.Answers.Enqueue("Yes")

@@ -134,13 +134,7 @@ Public Class SalesTests
                                  r.btnSelect.PerformClick()
                                  Return True
                              End Function)
-        PurchaseTests.Answer(Function(dlg)
-                                 Dim p = TryCast(dlg, LightERP.fmRemindUnitPrice)
-                                 If p Is Nothing Then Return False
-                                 p.C1FlexGrid1.Row = 1
-                                 p.Button1.PerformClick()
-                                 Return True
-                             End Function)
+        PurchaseTests.AnswerEarlierPrice()
         UI.Run(Sub()
                    f.chkAutoPrint.Checked = False
                    f.dtSlipDate.Value = New Date(2026, 3, 12)
@@ -161,13 +155,7 @@ Public Class SalesTests
                End Sub)
         Dim no = CStr(PurchaseTests.Sql("SELECT [sale no] FROM sale WHERE [생산의뢰 Number]=@p0", "R" & n))
         Assert.Equal(5100, CInt(PurchaseTests.Sql("SELECT SUM(수량*단가) FROM [sale-sub] WHERE [sale no]=@p0", no)))
-        PurchaseTests.Answer(Function(dlg)
-                                 Dim mv = TryCast(dlg, LightERP.fmMoveSlipDate)
-                                 If mv Is Nothing Then Return False
-                                 mv.mcMoveDate.SetDate(New Date(2026, 3, 13))
-                                 mv.btnMove.PerformClick()
-                                 Return True
-                             End Function)
+        PurchaseTests.AnswerMoveDate(New Date(2026, 3, 13))
         UI.Run(Sub()
                    OpenSlip(f, no)
                    UI.Answers.Enqueue("OK") : UI.Answers.Enqueue("Yes")

@@ -3,7 +3,7 @@ Imports LightERP
 ''' <summary>Admin, settings and help jobs (issue 15): users and permissions, password, registration, settings, database, reports, help.</summary>
 Public Class AdminTests
 
-    Private Const AdminId As String = "admin"
+    Private Const AdminId As String = "user"
 
     ''' <summary>Logs in through a lw window of its own as the user does; returns whether it let the user in.</summary>
     Private Shared Function LogIn(id As String, password As String) As Boolean
@@ -79,19 +79,19 @@ Public Class AdminTests
         Try
             Assert.True(LogIn(id, "1111"))
             Assert.True(modGlobalVal.UserPermission.P_ADMIN AndAlso modGlobalVal.UserPermission.P_SLIP_매출_VIEW)
-            Assert.True(LogIn(AdminId, "admin"))
+            Assert.True(LogIn(AdminId, "1111"))
             SetStatus(id, 1)
             Assert.Equal(1, CInt(Scalar("SELECT EMP_STATUS FROM TBL_EMP WHERE EMP_ID = @p0", id)))
             UI.Messages.Clear()
             Assert.False(LogIn(id, "1111"))
             Assert.Contains("현재 휴직중인 사용자의 ID입니다.", UI.Messages)
-            Assert.True(LogIn(AdminId, "admin"))
+            Assert.True(LogIn(AdminId, "1111"))
             SetStatus(id, 2)
             UI.Messages.Clear()
             Assert.False(LogIn(id, "1111"))
             Assert.Contains("현재 퇴사한 사용자의 ID입니다.", UI.Messages)
         Finally
-            LogIn(AdminId, "admin")
+            LogIn(AdminId, "1111")
         End Try
     End Sub
 
@@ -138,7 +138,7 @@ Public Class AdminTests
             Assert.Contains("Password 가 틀렸습니다.", UI.Messages)
             Assert.True(LogIn(id, "new-pass"))
         Finally
-            LogIn(AdminId, "admin")
+            LogIn(AdminId, "1111")
         End Try
     End Sub
 
@@ -227,7 +227,7 @@ Public Class AdminTests
             Assert.True(modGlobalVal.DbConnectStatus)
         Finally
             UI.Run(Sub() lw.Dispose())
-            Assert.True(LogIn(AdminId, "admin"))
+            Assert.True(LogIn(AdminId, "1111"))
         End Try
     End Sub
 
@@ -290,7 +290,7 @@ Public Class AdminTests
                    f.btnSave.PerformClick()
                End Sub)
         WaitClosed(f)
-        Assert.Equal("오늘 한 일", Scalar("SELECT DAYREPORT_CONTENT FROM TBL_DAYREPORT WHERE DAYREPORT_TITLE = @p0 AND EMP_ID = 'admin'", title))
+        Assert.Equal("오늘 한 일", Scalar("SELECT DAYREPORT_CONTENT FROM TBL_DAYREPORT WHERE DAYREPORT_TITLE = @p0 AND EMP_ID = 'user'", title))
         Dim list = OpenModal(Of fmDailyReportList)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuSlipJob_DailyReportList.PerformClick())
         UI.Run(Sub()
                    list.mcDate.SetDate(Date.Today)
@@ -324,7 +324,7 @@ Public Class AdminTests
         WaitClosed(h)
         Assert.Equal("1", Reg("NOAUTOVIEW_UPDATE_HISTORY"))
         UI.Run(Sub() lw.Dispose())
-        Assert.True(LogIn(AdminId, "admin"))
+        Assert.True(LogIn(AdminId, "1111"))
         h = OpenModal(Of fmUpdateHistory)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuHelp_UpdateHistory.PerformClick())
         UI.Run(Sub() h.btnExit.PerformClick())
         WaitClosed(h)

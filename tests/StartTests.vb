@@ -22,7 +22,7 @@ Public Class StartTests
     Public Sub LoginOpensMainWindowAndRecordsIt()
         Dim m = App.Main()
         Assert.True(UI.Run(Function() m.Visible AndAlso modGlobalVal.LoginTryResult AndAlso m.mnuSlipJob_Mech.Enabled))
-        Assert.NotEqual(0, CInt(Scalar("SELECT COUNT(*) FROM TBL_EMP_HIS WHERE EMP_ID = ? AND JOB_TYPE = ? AND JOB_RESULT = ?", "admin", "로그인", "성공")))
+        Assert.NotEqual(0, CInt(Scalar("SELECT COUNT(*) FROM TBL_EMP_HIS WHERE EMP_ID = ? AND JOB_TYPE = ? AND JOB_RESULT = ?", "user", "로그인", "성공")))
     End Sub
 
     Private Shared Function LogIn(f As fmLogin, id As String, password As String) As Boolean
@@ -40,7 +40,7 @@ Public Class StartTests
         UI.Messages.Clear()
         Dim result = UI.Run(Function()
                                 Dim f As New fmLogin
-                                LogIn(f, "admin", "wrong")
+                                LogIn(f, "user", "wrong")
                                 Dim stillOpen = Not f.IsDisposed
                                 f.Dispose()
                                 modGlobalVal.LoginTryResult = True
@@ -48,7 +48,7 @@ Public Class StartTests
                             End Function)
         Assert.True(result)
         Assert.Contains("Password 가 틀렸습니다.", UI.Messages)
-        Assert.Equal("실패", Scalar("SELECT TOP 1 JOB_RESULT FROM TBL_EMP_HIS WHERE EMP_ID = ? ORDER BY HIS_ID DESC", "admin"))
+        Assert.Equal("실패", Scalar("SELECT TOP 1 JOB_RESULT FROM TBL_EMP_HIS WHERE EMP_ID = ? ORDER BY HIS_ID DESC", "user"))
     End Sub
 
     <Fact>
@@ -69,7 +69,7 @@ Public Class StartTests
                                  m.Show()
                                  Dim r = {m.mnuSlipJob_Mech.Enabled, m.mnuSlipJob_Norravia.Enabled}
                                  m.Dispose()
-                                 LogIn(New fmLogin, "admin", "admin")
+                                 LogIn(New fmLogin, "user", "1111")
                                  Return r
                              End Function)
         Assert.Equal({False, True}, enabled)

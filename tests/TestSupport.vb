@@ -93,7 +93,7 @@ End Module
 
 ''' <summary>
 ''' Starts the program as its start does (fmMain's Load connects and shows fmLogin) against the test database,
-''' logging in as the seed user admin through the login window. The database name comes from LIGHTERP_TEST_DB.
+''' logging in as the seed user user through the login window. The database name comes from LIGHTERP_TEST_DB.
 ''' </summary>
 Public Module App
     Public ReadOnly TestDatabase As String = If(Environment.GetEnvironmentVariable("LIGHTERP_TEST_DB"), "LIGHTERP_TEST")
@@ -105,7 +105,7 @@ Public Module App
         IO.File.Copy(IO.Path.Combine(dir, "new.rtf"), IO.Path.Combine(dir, "old.rtf"), True)
     End Sub
 
-    ''' <summary>Shows fmMain once, logged in as admin; returns it.</summary>
+    ''' <summary>Shows fmMain once, logged in as user; returns it.</summary>
     Public Function Main() As LightERP.fmMain
         Return UI.Run(Function()
                           If LightERP.My.MyProject.Forms.fmMain.Visible Then Return LightERP.My.MyProject.Forms.fmMain
@@ -118,8 +118,8 @@ Public Module App
                                                  Dim login = TryCast(f, LightERP.fmLogin)
                                                  If login Is Nothing Then Return False
                                                  If Not login.btnLogin.Enabled Then login.btnExit.PerformClick() : Return True
-                                                 login.txtID.Text = "admin"
-                                                 login.txtPassword.Text = "admin"
+                                                 login.txtID.Text = "user"
+                                                 login.txtPassword.Text = "1111"
                                                  login.btnLogin.PerformClick()
                                                  Return True
                                              End Function

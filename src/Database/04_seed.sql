@@ -1,10 +1,10 @@
 -- LightERP database LIGHTERP: rows the program needs before its own screens can add data.
 -- Customers, suppliers and items are not seeded; they come from the program's screens or test data.
 
--- The built-in user: login admin / password admin (the login compares EMP_PS with the typed text),
+-- The built-in user: login user / password 1111 (the login compares EMP_PS with the typed text),
 -- working (EMP_STATUS 0), with every permission.
 INSERT INTO dbo.[TBL_EMP] ([EMP_ID], [EMP_PS], [EMP_NAME], [EMP_TEL], [EMP_TEL_EXTENSION], [EMP_STATUS])
-VALUES (N'admin', N'admin', N'관리자', N'000-0000-0000', N'000', 0)
+VALUES (N'user', N'1111', N'관리자', N'000-0000-0000', N'000', 0)
 
 INSERT INTO dbo.[TBL_EMP_PERMISSION] (
     [EMP_ID], [P_ADMIN],
@@ -20,7 +20,7 @@ INSERT INTO dbo.[TBL_EMP_PERMISSION] (
     [P_BASE_INFO_VIEW], [P_BASE_INFO_ADD], [P_BASE_MECH_INFO_ADD], [P_BASE_NORRAVIA_INFO_ADD],
     [P_REPORTVIEW], [P_REPORTPRINT], [P_EXPORT], [P_IMPORT], [P_MOBILE])
 VALUES (
-    N'admin', 1,
+    N'user', 1,
     1, 1, 1, 1,
     1, 1, 1, 1,
     1, 1, 1, 1,
@@ -38,7 +38,7 @@ GO
 -- the program's own registration screen writes them.
 INSERT INTO dbo.[TBL_COMPANY_INFO] ([CMNAME], [CMNUM], [CMOWNER], [CMADDR], [CMCONDITIONS], [CMTYPE],
                                     [CMTEL], [CMFAX], [CMEMAIL], [CMBANK], [CMREGKEY], [CMREGSTATUS], [CMREGDATE])
-VALUES (N'라이트조명', N'123-45-67890', N'홍길동', N'서울특별시 중구 세종대로 1', N'제조', N'조명기구',
+VALUES (N'라이트조명', N'123-45-67891', N'홍길동', N'서울특별시 중구 세종대로 1', N'제조', N'조명기구',
         N'02-000-0000', N'02-000-0001', N'info@example.com', N'국민은행 000000-00-000000', N'', N'', N'')
 GO
 

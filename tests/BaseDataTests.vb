@@ -214,7 +214,7 @@ Public Class BaseDataTests
     Public Sub BomIsSavedForAProductAndShownWithCostSubtotal()
         App.Main()
         Dim product = Unique("제품 "), part = Unique("자재 ")
-        Dim pCode = NewItem(product), mCode = NewItem(part, up:=250)
+        Dim pCode = NewItem(product), mCode = NewItem(part, up:=250), mCode2 = NewItem(part & "2", up:=100)
         Dim mgr = OpenModal(Of fmInfoGdsBomManager)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuBaseInfo_GdsBom.PerformClick())
         UI.Run(Sub() mgr.BeginInvoke(New MethodInvoker(Sub() mgr.btnAdd.PerformClick())))
         Dim edit = WaitFor(Of fmInfoGdsBomAddModify)()
@@ -230,11 +230,24 @@ Public Class BaseDataTests
         WaitClosed(find)
         UI.Run(Sub()
                    Assert.Equal(pCode, edit.lbl품목코드.Text)
-                   edit.fGridDetail(1, "자재코드") = mCode
-                   edit.fGridDetail(1, "수량") = 4D
+                   ' Each material's quantity ends with Enter, which adds the next, blank row; the save skips that row.
+                   Dim g = edit.fGridDetail
+                   For Each mq In {(mCode, 4), (mCode2, 2)}
+                       g(g.Rows.Count - 1, "자재코드") = mq.Item1
+                       g.Row = g.Rows.Count - 1
+                       g.Col = g.Cols("수량").Index
+                       g.StartEditing()
+                       g.Editor.Text = CStr(mq.Item2)
+                       g.Editor.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.Editor, {New KeyEventArgs(Keys.Enter)})
+                   Next
+                   Assert.Equal(4, g.Rows.Count)
+                   ' A click on the read-only 자재코드 from 자재명 steps left to the fixed column, which the code allows.
+                   g.Col = g.Cols("자재코드").Index
+                   Assert.Equal(0, g.Col)
                    edit.btnSave.PerformClick()
                End Sub)
         Assert.Equal(4D, CDec(Scalar("SELECT 수량 FROM 품목코드BOM WHERE 품목코드 = @p0 AND 자재코드 = @p1", pCode, mCode)))
+        Assert.Equal(2D, CDec(Scalar("SELECT 수량 FROM 품목코드BOM WHERE 품목코드 = @p0 AND 자재코드 = @p1", pCode, mCode2)))
         UI.Run(Sub() edit.btnExit.PerformClick())
         WaitClosed(edit)
         UI.Run(Sub()
@@ -243,7 +256,7 @@ Public Class BaseDataTests
                    Dim g = mgr.fGridDetail
                    Assert.Equal(mCode, Convert.ToString(g(1, "자재코드")))
                    Dim total = g.Rows.Count - 1
-                   Assert.Equal(1000D, CDec(g(total, g.Cols.Cast(Of C1.Win.C1FlexGrid.Column)().First(Function(c) c.Name.Contains("원가소계")).Index)))
+                   Assert.Equal(1200D, CDec(g(total, g.Cols.Cast(Of C1.Win.C1FlexGrid.Column)().First(Function(c) c.Name.Contains("원가소계")).Index)))
                    mgr.btnExit.PerformClick()
                End Sub)
         WaitClosed(mgr)

@@ -116,6 +116,32 @@ Public Class SalesTests
         Assert.Equal(0, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", expectNo)))
     End Sub
 
+    ''' <summary>A click on a read-only or hidden column of a slip's item grid, coming from the editable cell on its right or on its left,
+    ''' leaves the cursor where the slip's AfterRowColChange lets it rest (an editable cell or the fixed column); the program goes on.</summary>
+    <Fact>
+    Public Sub SlipGridsStepOverReadOnlyColumns()
+        Dim m = App.Main()
+        For Each menu In {"mnuSlipJob_Mech_Click", "mnuSlipJob_Norravia_Click", "mnuSlipJob_ProductionRequestComplete_Click", "mnuSlipJob_ElectronicballastUsage_Click"}
+            UI.Run(Sub()
+                       Dim before = m.MdiChildren.ToList()
+                       PurchaseTests.Handler(m, menu, Nothing, EventArgs.Empty)
+                       Dim f = m.MdiChildren.Except(before).Single()
+                       Dim g = CType(f.Controls.Find("fGrid", True)(0), C1.Win.C1FlexGrid.C1FlexGrid)
+                       Dim allowed = Function(i As Integer) i < g.Cols.Fixed OrElse (g.Cols(i).AllowEditing AndAlso g.Cols(i).Visible)
+                       If g.Rows.Count < 2 Then g.Rows.Add()
+                       g.Row = 1
+                       For c = g.Cols.Fixed To g.Cols.Count - 1
+                           If allowed(c) Then Continue For
+                           For Each start In {Enumerable.Range(c, g.Cols.Count - c).FirstOrDefault(allowed), Enumerable.Range(0, c).Last(allowed)}
+                               g.Col = start
+                               g.Col = c
+                               Assert.True(allowed(g.Col), f.Name & ": column " & c & " from " & start & " left the cursor on " & g.Col)
+                           Next
+                       Next
+                   End Sub)
+        Next
+    End Sub
+
     ''' <summary>Load a production request's lines (F6), take an earlier price (F12, fmRemindUnitPrice), save, move the date (F8),
     ''' and add a transport ID.</summary>
     <Fact>

@@ -563,6 +563,17 @@ Namespace C1.Win.C1FlexGrid
             If _row < 0 AndAlso _rows.Count > _rows.Fixed Then MoveCursor(_rows.Fixed, If(_col >= _cols.Fixed AndAlso _col < _cols.Count, _col, Math.Min(_cols.Fixed, _cols.Count - 1)), False)
         End Sub
 
+        ''' <summary>Adds and commits a new record when the grid is bound to a list that takes one (an open edit is committed first, as the
+        ''' list may rebuild the rows); the list's ItemAdded adds its row.</summary>
+        Friend Function AddRecord() As Boolean
+            Dim bl = TryCast(_list, IBindingList)
+            If bl Is Nothing OrElse Not bl.AllowNew Then Return False
+            If _editing Then FinishEditing()
+            Dim item = TryCast(bl.AddNew(), IEditableObject)
+            If item IsNot Nothing Then item.EndEdit()
+            Return True
+        End Function
+
         Private Shared Function SameFields(a As PropertyDescriptorCollection, b As PropertyDescriptorCollection) As Boolean
             If a Is Nothing OrElse b Is Nothing OrElse a.Count <> b.Count Then Return a Is b
             For i = 0 To a.Count - 1

@@ -615,7 +615,9 @@ Namespace C1.Win.C1FlexGrid
             End Get
         End Property
 
+        ''' <summary>Appends a row; a bound grid adds a new record to its data source instead, whose cells read DBNull.</summary>
         Public Function Add() As Row
+            If _grid.AddRecord() Then Return List(List.Count - 1)
             Dim r As New Row(_grid, Nothing)
             List.Add(r)
             _grid.RowsAdded()

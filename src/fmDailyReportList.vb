@@ -14,8 +14,8 @@ Public Class fmDailyReportList
     End Sub
 
     Private Sub initClientListGrid()
-        ' Cuts the grid back to its single header row, dropping the previous day's rows.
-        Me.fGrid.Rows.Count = 1
+        ' Cuts the grid back to its header row and one blank row for the first record, dropping the previous day's rows.
+        Me.fGrid.Rows.Count = 2
     End Sub
 
     Private Sub LoadDayReportList()

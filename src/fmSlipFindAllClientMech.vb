@@ -94,6 +94,7 @@ Public Class fmSlipFindAllClientMech
             ElseIf fResult = 1 Then
                 InitGrid()
                 Do While OleRdr.Read
+                    fGrid.Rows.Add()
                     fGrid.SetData(fGrid.Rows.Count - 1, "업체code", OleRdr("업체code"))
                     fGrid.SetData(fGrid.Rows.Count - 1, "업체명", OleRdr("업체명"))
                     fGrid.SetData(fGrid.Rows.Count - 1, "담당", OleRdr("담당"))
@@ -111,7 +112,6 @@ Public Class fmSlipFindAllClientMech
                     fGrid.SetData(fGrid.Rows.Count - 1, "사업자번호", OleRdr("사업자번호"))
                     fGrid.SetData(fGrid.Rows.Count - 1, "주소", OleRdr("주소"))
                     fGrid.SetData(fGrid.Rows.Count - 1, "배송지", OleRdr("배송지"))
-                    fGrid.Rows.Add()
                 Loop
                 OleRdr.Close()
 
@@ -120,9 +120,8 @@ Public Class fmSlipFindAllClientMech
                 fGrid.AutoSizeCols()
 
                 GridNumbering(fGrid)
-                ' Each record fills the current last row and then appends a fresh one, so n
-                ' records leave Rows.Count at 1 + n and this returns n. For example, 3 records
-                ' give 4 rows and a result of 3.
+                ' Each record appends a row and fills it, so n records leave Rows.Count at 1 + n
+                ' and this returns n. For example, 3 records give 4 rows and a result of 3.
                 Return fGrid.Rows.Count - 1
 
             ElseIf fResult = -1 Then
@@ -257,7 +256,7 @@ Public Class fmSlipFindAllClientMech
         
     End Sub
     Private Sub fmSlipFindClient_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
-        ' Because an empty row is appended after each record, more than 2 rows means at least two
+        ' Each record has its own row under the header, so more than 2 rows means at least two
         ' matches, where the user has to choose in the grid.
         If fGrid.Rows.Count > 2 Then
             fGrid.Focus()

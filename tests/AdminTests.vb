@@ -280,26 +280,30 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub DailyReportIsWrittenAndReadBackByDate()
+    Public Sub DailyReportsOfOneDayAreListedAndReadBack()
         App.Main()
-        Dim title = Unique("일지 ")
-        Dim f = OpenModal(Of fmDailyReport)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuSlipJob_DailyReport.PerformClick())
-        UI.Run(Sub()
-                   f.txtSlipTitle.Text = title
-                   f.rTxt.Text = "오늘 한 일"
-                   f.btnSave.PerformClick()
-               End Sub)
-        WaitClosed(f)
-        Assert.Equal("오늘 한 일", Scalar("SELECT DAYREPORT_CONTENT FROM TBL_DAYREPORT WHERE DAYREPORT_TITLE = @p0 AND EMP_ID = 'user'", title))
+        Dim titles = {Unique("일지 "), Unique("일지 ")}
+        For Each title In titles
+            Dim f = OpenModal(Of fmDailyReport)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuSlipJob_DailyReport.PerformClick())
+            UI.Run(Sub()
+                       f.txtSlipTitle.Text = title
+                       f.rTxt.Text = "한 일 " & title
+                       f.btnSave.PerformClick()
+                   End Sub)
+            WaitClosed(f)
+            Assert.Equal("한 일 " & title, Scalar("SELECT DAYREPORT_CONTENT FROM TBL_DAYREPORT WHERE DAYREPORT_TITLE = @p0 AND EMP_ID = 'user'", title))
+        Next
         Dim list = OpenModal(Of fmDailyReportList)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuSlipJob_DailyReportList.PerformClick())
         UI.Run(Sub()
                    list.mcDate.SetDate(Date.Today)
                    Dim g = CType(list.GetType().GetProperty("fGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(list), C1.Win.C1FlexGrid.C1FlexGrid)
-                   ' The list fills from row 0 (under the header) on: the day's first report stands there.
-                   g.Row = Enumerable.Range(0, g.Rows.Count).First(Function(r) Convert.ToString(g(r, "DAYREPORT_TITLE")) = title)
-                   Press(list, "fGrid_Click")
-                   Assert.Equal(title, list.lblSlipTitle.Text)
-                   Assert.Equal("오늘 한 일", list.rTxt.Text)
+                   For Each title In titles
+                       g.Row = g.FindRow(title, 1, g.Cols("DAYREPORT_TITLE").Index, True, True, False)
+                       Assert.True(g.Row >= 1, title & " not listed")
+                       Press(list, "fGrid_Click")
+                       Assert.Equal(title, list.lblSlipTitle.Text)
+                       Assert.Equal("한 일 " & title, list.rTxt.Text)
+                   Next
                    list.btnExit.PerformClick()
                End Sub)
         WaitClosed(list)

@@ -16,17 +16,20 @@ Public Class CustomReportTests
         f.grdCondition(r, "정렬") = "기본"
     End Sub
 
-    ''' <summary>Presses btn, answering its save dialog with the path xls and "open it now?" with No; returns the written file's cell (row, header).</summary>
-    Private Shared Function Export(btn As Button, xls As String) As Func(Of Integer, String, String)
+    ''' <summary>Presses btn, answering its save dialog with the path xls (Nothing keeps the proposed name; xls then holds the path written) and "open it now?" with No; returns the written file's cell (row, header).</summary>
+    Private Shared Function Export(btn As Button, ByRef xls As String) As Func(Of Integer, String, String)
         UI.Answers.Enqueue("No")
+        Dim typed = xls, saved As String = Nothing
         PurchaseTests.Answer(Function(w)
                                  Dim dlg = TryCast(w.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w), SaveFileDialog)
                                  If dlg Is Nothing Then Return False
-                                 CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg), Control).Text = xls
+                                 If typed IsNot Nothing Then CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dlg), Control).Text = typed
                                  w.AcceptButton.PerformClick()
+                                 saved = dlg.FileName
                                  Return True
                              End Function)
         btn.PerformClick()
+        xls = saved
         Dim x As New C1.Win.C1FlexGrid.C1FlexGrid
         x.LoadExcel(xls)
         Return Function(r, h) Convert.ToString(x(r, Enumerable.Range(0, x.Cols.Count).First(Function(c) Convert.ToString(x(0, c)) = h)))
@@ -131,8 +134,11 @@ Public Class CustomReportTests
                    f.cboFindCondition.SelectedIndex = 1
                    f.btnFind.PerformClick()
                    Assert.Equal({n & "A", n & "C"}, Enumerable.Range(1, f.fGrid.Rows.Count - 2).Select(Function(i) CStr(f.fGrid(i, "CLIENT_NAME_COMPANY"))))
-                   ' 엑셀저장 writes the shown rows with the header; the total row sums A and C.
-                   Dim xl = Export(f.btnSaveXls, IO.Path.Combine(IO.Path.GetTempPath(), n & ".xls"))
+                   ' 엑셀저장 writes the shown rows with the header under the name it proposes; the total row sums A and C.
+                   Dim file As String = Nothing
+                   Dim xl = Export(f.btnSaveXls, file)
+                   IO.File.Delete(file)
+                   Assert.Equal("업체별 미수금-미지급금 리스트 " & Today.ToString("yyyy-MM-dd") & ".xls", IO.Path.GetFileName(file))
                    Assert.Equal({n & "C", "15000"}, {xl(2, "거래처명"), xl(3, "미수금")})
                End Sub)
     End Sub

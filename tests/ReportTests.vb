@@ -3,8 +3,8 @@ Imports System.Reflection
 Imports C1.Win.C1FlexGrid
 
 ''' <summary>
-''' Report jobs (issue 16) on slips of May and July of a year from 2031 on, made by the tests' own INSERTs, with the figures worked out by hand:
-''' sales 5/3 client A: product G1 3 x 1000, goods G2 2 x 500; 5/20 client B: G1 5 x 1000; 7/2 A: G2 4 x 500;
+''' Report jobs (issue 16) on slips of May and July of a year from 1901 on, made by the tests' own INSERTs, with the figures worked out by hand:
+''' sales 5/3 client A: product G1 3 x 1000, goods G2 2 x 500; 5/28 client B: G1 5 x 1000; 7/2 A: G2 4 x 500;
 ''' return 5/21 A: G1 1 x 1000; receipt 5/25 A: 2000; purchases 5/10 supplier: G1 10 x 400, part P1 20 x 100; 7/8: P1 5 x 100;
 ''' production 5/15: G1 6 made, P1 4 used; May opening: G1 7, P1 3 in stock, A owes 1000.
 ''' </summary>
@@ -16,7 +16,7 @@ Public Class ReportTests
                 cmd.Parameters.AddWithValue("@p" & i, ps(i))
             Next
             c.Open()
-            For Each md In {"0503", "0520", "0702", "0521", "0525", "0510", "0708", "0515"}
+            For Each md In {"0503", "0528", "0702", "0521", "0525", "0510", "0708", "0515"}
                 If q.Contains("@d" & md) Then cmd.Parameters.AddWithValue("@d" & md, New Date(Y, CInt(md.Substring(0, 2)), CInt(md.Substring(2))))
             Next
             If q.Contains("@ym6") Then cmd.Parameters.AddWithValue("@ym6", Y & "-06") Else If q.Contains("@ym") Then cmd.Parameters.AddWithValue("@ym", Y & "-05")
@@ -30,21 +30,22 @@ Public Class ReportTests
     End Function
 
     Private Shared made As String()
-    ''' <summary>The year of the slips: the first from 2031 on without sales, as each test runs in a process of its own against one database.</summary>
+    ''' <summary>The year of the slips: the first from 1901 on without sales, as each test runs in a process of its own against one database
+    ''' (a year ending before 28, so that a day of the month read from the year's digits misses the 28th).</summary>
     Private Shared Y As Integer
     ''' <summary>The slips above, made once: codes 0 client A, 1 client B, 2 supplier, 3 G1, 4 G2, 5 P1; 6 client A's name.</summary>
     Private Shared Function Data() As String()
         App.Main()
         If made IsNot Nothing Then Return made
         Dim n = CStr((DateTime.Now.Ticks \ 10000) Mod 1000000)
-        Dim last = Sql("SELECT MAX(일자) FROM sale WHERE 일자 >= @p0", New Date(2031, 1, 1))
-        Y = If(IsDBNull(last), 2031, CDate(last).Year + 1)
+        Dim last = Sql("SELECT MAX(일자) FROM sale WHERE 일자 >= @p0 AND 일자 < @p1", New Date(1901, 1, 1), New Date(1928, 1, 1))
+        Y = If(IsDBNull(last), 1901, CDate(last).Year + 1)
         Dim c = {"RA" & n, "RB" & n, "RS" & n, "RG1" & n, "RG2" & n, "RP1" & n, "보고고객A" & n}
         Sql("INSERT INTO 매출처code (업체code, 업체명) VALUES (@p0, @p1), (@p2, @p3)", c(0), c(6), c(1), "보고고객B" & n)
         Sql("INSERT INTO 업체코드 (업체코드, 업체명) VALUES (@p0, @p1)", c(2), "보고매입처" & n)
         Sql("INSERT INTO 품목코드 (품목코드, 품명, 계정, 그룹, item, [p/p]) VALUES (@p0, @p1, N'제품', N'그룹A', N'아이템A', 500), (@p2, @p3, N'상품', N'그룹B', N'아이템B', 300), (@p4, @p5, N'원자재', N'그룹C', N'아이템C', 100)",
             c(3), "보고제품" & n, c(4), "보고상품" & n, c(5), "보고자재" & n)
-        Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0+'1', @p1, @d0503), (@p0+'2', @p2, @d0520), (@p0+'3', @p1, @d0702)", "S" & n, c(0), c(1))
+        Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0+'1', @p1, @d0503), (@p0+'2', @p2, @d0528), (@p0+'3', @p1, @d0702)", "S" & n, c(0), c(1))
         Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가) VALUES (@p0+'1', @p1, 3, 1000), (@p0+'1', @p2, 2, 500), (@p0+'2', @p1, 5, 1000), (@p0+'3', @p2, 4, 500)", "S" & n, c(3), c(4))
         Sql("INSERT INTO [return] ([return no], 업체code, 일자) VALUES (@p0, @p1, @d0521)", "R" & n, c(0))
         Sql("INSERT INTO [return-sub] ([return no], [품목 code], 수량, 단가) VALUES (@p0, @p1, 1, 1000)", "R" & n, c(3))
@@ -90,12 +91,12 @@ Public Class ReportTests
     <Fact>
     Public Sub SalesSummaries_DailyMonthlyPerClientPerItem()
         Dim d = Data()
-        ' Per item, per day of May: G1 sold 3 on the 3rd and 5 on the 20th; the total row adds up the amounts only.
+        ' Per item, per day of May: G1 sold 3 on the 3rd and 5 on the 28th (a month's last days count); the total row adds up the amounts only.
         Dim f = Run(Of LightERP.fmSlipResultMechMonth)(Function(m) m.mnu품목별월간일별매출집계표)
         UI.Run(Sub()
                    Assert.Equal(8D, V(f.fGrid, "품목코드", d(3), "수량소계"))
                    Assert.Equal(8000D, V(f.fGrid, "품목코드", d(3), "판매액소계"))
-                   Assert.Equal(5000D, V(f.fGrid, "품목코드", d(3), "20일:판매액"))
+                   Assert.Equal(5000D, V(f.fGrid, "품목코드", d(3), "28일:판매액"))
                    Assert.Equal(1000D, V(f.fGrid, "품목코드", d(4), "3일:판매액"))
                    Assert.Equal(f.fGrid.Rows.Count - 1, f.fGrid.FindRow("합계", 1, f.fGrid.Cols("품목코드").Index, False, True, False))
                    Assert.Equal(9000D, V(f.fGrid, "품목코드", "합계", "판매액소계"))
@@ -120,7 +121,7 @@ Public Class ReportTests
                    Assert.Equal(11000D, V(y.fGrid, "품목코드", "합계", "판매액소계"))
                End Sub)
         Close(y)
-        ' Per client, per day: A bought 4000 on the 3rd, B 5000 on the 20th.
+        ' Per client, per day: A bought 4000 on the 3rd, B 5000 on the 28th.
         Dim c = Run(Of LightERP.fmSlipResultClientMechMonth)(Function(m) m.mnu업체별월간일별매출집계표)
         UI.Run(Sub()
                    Assert.Equal(4000D, V(c.fGrid, "업체코드", d(0), "3일:매출액"))
@@ -216,6 +217,12 @@ Public Class ReportTests
         Close(b)
         Dim g = App.Open(Of LightERP.fmClientGroupMech)(Sub(m) m.mnu거래처별그룹별매출집계.PerformClick())
         UI.Run(Sub()
+                   ' 금월 and 금년 set this month's and this year's first and last days.
+                   Dim first = New Date(Today.Year, Today.Month, 1)
+                   g.btnNowMonth.PerformClick()
+                   Assert.Equal({first, first.AddMonths(1).AddDays(-1)}, {g.dtStart.Value.Date, g.dtEnd.Value.Date})
+                   g.btnNowYear.PerformClick()
+                   Assert.Equal({New Date(Today.Year, 1, 1), New Date(Today.Year, 12, 31)}, {g.dtStart.Value.Date, g.dtEnd.Value.Date})
                    g.dtStart.Value = New Date(Y, 5, 1)
                    g.dtEnd.Value = New Date(Y, 5, 31)
                    g.btnResult.PerformClick()
@@ -229,6 +236,31 @@ Public Class ReportTests
                    Assert.True(g.fGrid.Cols("판매수량").Visible)
                End Sub)
         Close(g)
+    End Sub
+
+    ''' <summary>The sales-client search of the report forms (fmSlipFindAllClientMech), by Enter in the client box: a name with one match
+    ''' takes that client at once; a key that both test clients hold lists them both and the one picked is taken; the report fills for it.</summary>
+    <Fact>
+    Public Sub ClientSearch_TakesTheOneMatchOrThePickedClient()
+        Dim d = Data()
+        Dim login = UI.DialogHandler
+        UI.DialogHandler = Function(w) If(TypeOf w Is LightERP.fmSlipFindAllClientMech, SalesTests.PickRow(w, CType(w, LightERP.fmSlipFindAllClientMech).fGrid, "업체명"), login(w))
+        SalesTests.Want = d(6)
+        Dim f = App.Open(Of LightERP.fmSlipClientMechMonthList)(Sub(m) m.mnu거래처매출리스트.PerformClick())
+        For Each key In {d(6), d(0).Substring(2)}
+            UI.Run(Sub()
+                       f.udResultYear.Value = Y
+                       f.cbResultMonth.SelectedIndex = 4
+                       f.lblClientCode.Text = ""
+                       f.txtClientName.Text = key
+                       PurchaseTests.Handler(f, "txtClientName_KeyDown", f.txtClientName, New KeyEventArgs(Keys.Enter))
+                       Assert.Equal(d(0), f.lblClientCode.Text)
+                       f.btnResult.PerformClick()
+                       Assert.Equal(4000D, V(f.fGrid, "일자", "합계", "소계"))
+                   End Sub)
+        Next
+        UI.DialogHandler = login
+        Close(f)
     End Sub
 
     <Fact>
@@ -245,7 +277,7 @@ Public Class ReportTests
                End Sub)
         Assert.Equal(16, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(3))))
         Assert.Equal(-2, CInt(Sql("SELECT 전월수량 FROM TBL_GDS_마감재고 WHERE 작업년월 = @ym6 AND 품목코드 = @p0", d(4))))
-        ' Double-click on G1 opens its ledger for May: opening 7, then -3, +10, +6, -5, +1.
+        ' Double-click on G1 opens its ledger for May: opening 7, then -3, +10, +6, +1, -5.
         Dim l = UI.Run(Function()
                            f.fGrid.Row = f.fGrid.FindRow(d(3), 1, f.fGrid.Cols("품목코드").Index, False, True, False)
                            PurchaseTests.Handler(f, "fGrid_DoubleClick", f.fGrid, EventArgs.Empty)
@@ -254,7 +286,7 @@ Public Class ReportTests
                        End Function)
         UI.Run(Sub()
                    Dim 잔량 = Enumerable.Range(1, l.fGrid.Rows.Count - 1).Where(Function(i) Not String.IsNullOrEmpty(Convert.ToString(l.fGrid(i, "수불구분")))).Select(Function(i) CDec(l.fGrid(i, "잔량"))).ToArray()
-                   Assert.Equal({7D, 4D, 14D, 20D, 15D, 16D}, 잔량)
+                   Assert.Equal({7D, 4D, 14D, 20D, 21D, 16D}, 잔량)
                    l.Close()
                End Sub)
         Close(f)
@@ -344,7 +376,7 @@ Public Class ReportTests
         Dim cols = Enumerable.Range(0, x.Cols.Count).ToDictionary(Function(i) Convert.ToString(x(0, i)), Function(i) i)
         Dim r = Enumerable.Range(1, x.Rows.Count - 1).Single(Function(i) Convert.ToString(x(i, cols("품목코드"))) = d(3))
         Assert.Equal(8000D, CDec(x(r, cols("판매액소계"))))
-        Assert.Equal(5D, CDec(x(r, cols("20일:수량"))))
+        Assert.Equal(5D, CDec(x(r, cols("28일:수량"))))
         Assert.Equal(9000D, CDec(x(x.Rows.Count - 1, cols("판매액소계"))))
     End Sub
 

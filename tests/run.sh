@@ -15,6 +15,8 @@ rm -rf "$HOME/.mono" && mkdir -p "$HOME"
 # Each test runs in a process of its own, as the program runs once per user: the program keeps its state
 # (the user logged in, the open windows) in shared variables. The outcome is read from each test's results.
 cd "$OUT" && rm -f results-*.xml
+# The program runs in the Korean culture, as scripts/start.sh starts it.
+export LANG=ko_KR.UTF-8
 python3 - "$ROOT/tests" "${1:-.}" <<'PY'
 import re, subprocess, sys, glob, xml.etree.ElementTree as ET
 tests = []

@@ -492,6 +492,9 @@ Public Class fmPrtPreviewSlipMech
 
             'LOAD READER
             LoadPrintDataReader(PrtRdr, PrintMakeQuery(modGlobalVal.SendValue2))
+            ' Mono's preview control leaves its preview controller on the document once it has drawn
+            ' the pages.
+            prtDoc.PrintController = New StandardPrintController
             ' Raises PrintPage once per page until HasMorePages is False, then EndPrint.
             prtDoc.Print()
 

@@ -193,7 +193,9 @@ Partial Public Class fmPrtPreviewSlipNorravia
         End If
 
         Try
-            ' Print errors are dropped here, and the form closes either way.
+            ' Print errors are dropped here, and the form closes either way. Mono's preview control
+            ' leaves its preview controller on the document once it has drawn the pages.
+            prtDoc.PrintController = New StandardPrintController
             prtDoc.Print()
         Catch ex As Exception
         End Try

@@ -204,8 +204,9 @@ Public Class SalesTests
         Assert.Equal(1, CInt(PurchaseTests.Sql("SELECT COUNT(*) FROM [sale-sub] WHERE [sale no]=@p0", no)))
     End Sub
 
-    ''' <summary>Runs print on the UI thread, presses 인쇄 in the preview window of type preview if one opens, and returns the
-    ''' text of the PDF that the PDF printer writes (cups-pdf, into the printing user's ~/PDF) once it contains holds.</summary>
+    ''' <summary>Runs print on the UI thread, presses 인쇄 in the preview window of type preview if one opens (once its page is
+    ''' drawn, as the user sees it), and returns the text of the PDF that the PDF printer writes (cups-pdf, into the printing user's
+    ''' ~/PDF) once it contains holds.</summary>
     Friend Shared Function PrintedText(print As Action, holds As String, Optional preview As Type = Nothing) As String
         LightERP.modGlobalFunction.Reg_Set_Value("SOFTWARE", LightERP.modGlobalVal.REGKEY_APPNAME, "PRINT_SELECT", "FALSE")
         Dim user = IO.File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)
@@ -213,6 +214,7 @@ Public Class SalesTests
         Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder).Length, 0)
         PurchaseTests.Answer(Function(dlg)
                                  If dlg.GetType() IsNot preview Then Return False
+                                 dlg.Controls.Find("prtPrevewCtrl", True)(0).Refresh()
                                  PurchaseTests.Click(dlg, "btnPrint")
                                  Return True
                              End Function)

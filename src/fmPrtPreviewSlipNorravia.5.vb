@@ -146,6 +146,9 @@ Partial Public Class fmPrtPreviewSlipNorravia
 
     End Sub
     Private Sub prtDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDoc.PrintPage
+        ' Mono's printer graphics (not its preview) ignore PageScale and set text in points whatever
+        ' the page unit; there, points scaled by 0.72 stand for the 1/100 inch the page is laid out in.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not prtDoc.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
         Try
             ' Colors are set first because every draw call below takes them.
             Call initColor(True)

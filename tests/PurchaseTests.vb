@@ -315,7 +315,7 @@ Public Class PurchaseTests
     End Sub
 
     ''' <summary>An earlier price of the item from this supplier (F12, fmRemindUnitPrice) priced the line; the saved slip's
-    ''' statement, previewed and printed to the PDF printer, holds the line.</summary>
+    ''' statement, with a second line and a memo, printed straight to the PDF printer and from its preview, holds both copies whole.</summary>
     <Fact>
     Public Sub PurchaseSlip_PreviousPriceAndStatementPrint()
         Dim d = NewSupplierAndItem("명세")
@@ -336,13 +336,17 @@ Public Class PurchaseTests
                End Sub)
         Dim no = CStr(Sql("SELECT [Serial No] FROM buy WHERE 구입처code=@p0 AND 구매일>'2026-01-10'", d(0)))
         Assert.Equal(2600D, CDec(Sql("SELECT SUM(구입량*구입단가) FROM [buy-sub] WHERE [Serial No]=@p0", no)))
-        Dim text = SalesTests.PrintedText(Sub()
-                                              f.chkPrintPreview.Checked = True
-                                              SalesTests.OpenSlip(f, no)
-                                              Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
-                                          End Sub, d(3), GetType(LightERP.fmPrtPreviewSlipNorravia))
-        Assert.Contains(d(3), text)
-        Assert.Matches("4\s+650", text)
+        Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가, Remark) VALUES (@p0, @p1, 2, 650, N'')", no, d(2))
+        Sql("UPDATE buy SET 비고=N'오전 입고' WHERE [Serial No]=@p0", no)
+        For Each preview In {False, True}
+            Dim text = SalesTests.PrintedText(Sub()
+                                                  f.chkPrintPreview.Checked = preview
+                                                  SalesTests.OpenSlip(f, no)
+                                                  Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                              End Sub, "오전 입고", If(preview, GetType(LightERP.fmPrtPreviewSlipNorravia), Nothing))
+            ' Each line's quantity, unit price and amount; the amounts' total (3,900); our company's phone and owner; the memo.
+            SalesTests.InBothCopies(text, d(3) & "\s+4\s+650\s+2,600", d(3) & "\s+2\s+650\s+1,300", "3,900", "전화:\s*02-000-0000", "홍길동", "오전 입고")
+        Next
     End Sub
 
 End Class

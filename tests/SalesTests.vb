@@ -230,29 +230,39 @@ Public Class SalesTests
         Return text
     End Function
 
-    ''' <summary>The transaction statement, with unit prices, line totals and box counts switched on: preview, then print to the
-    ''' PDF printer; the printed text holds the slip's lines.</summary>
+    ''' <summary>Asserts that each of texts (a regular expression) stands twice in a printed statement: once in each copy.</summary>
+    Friend Shared Sub InBothCopies(printed As String, ParamArray texts() As String)
+        For Each t In texts
+            Assert.True(Text.RegularExpressions.Regex.Matches(printed, t).Count = 2, t & " twice in:" & vbLf & printed)
+        Next
+    End Sub
+
+    ''' <summary>The transaction statement of a two-line slip with a memo, with unit prices, line totals, box counts and the total
+    ''' switched on: printed straight to the PDF printer, then from its preview; each page holds both copies whole.</summary>
     <Fact>
-    Public Sub SalesStatement_PreviewThenPrint()
+    Public Sub SalesStatement_PrintDirectAndFromPreview()
         Dim d = NewClientAndItem("명세")
         Dim no = "P" & d(0).Substring(1)
-        PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자) VALUES (@p0, @p1, '2026-05-06')", no, d(0))
+        PurchaseTests.Sql("INSERT INTO sale ([sale no], 업체code, 일자, output_bill_remark) VALUES (@p0, @p1, '2026-05-06', N'오전 배송')", no, d(0))
         PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 25, 900, N'')", no, d(2))
+        PurchaseTests.Sql("INSERT INTO [sale-sub] ([sale no], code, 수량, 단가, output_remarks) VALUES (@p0, @p1, 3, 1250, N'')", no, d(2))
         Dim f = App.Open(Of LightERP.fmSlipMech)(Sub(m) m.mnuSlipJob_Mech_Click(Nothing, Nothing))
-        Dim text = PrintedText(Sub()
-                                   f.chkPrint단가.Checked = True
-                                   f.chkPrint소계.Checked = True
-                                   f.chkPrint박스인쇄.Checked = True
-                                   f.chkPrint박스잔량인쇄.Checked = True
-                                   f.chkPrintPreview.Checked = True
-                                   f.dtSlipDate.Value = New Date(2026, 5, 6)
-                                   OpenSlip(f, no)
-                                   PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
-                               End Sub, d(3), GetType(LightERP.fmPrtPreviewSlipMech))
-        Assert.Contains(d(3), text)
-        ' 25 pieces at 10 a box print as 2 boxes and 5 over, then the unit price (the line total lies past the paper's edge under
-        ' Mono, see the README).
-        Assert.Matches("2/5\s+900", text)
+        For Each preview In {False, True}
+            Dim text = PrintedText(Sub()
+                                       f.chkPrint단가.Checked = True
+                                       f.chkPrint소계.Checked = True
+                                       f.chkPrint박스인쇄.Checked = True
+                                       f.chkPrint박스잔량인쇄.Checked = True
+                                       f.chkPrint합계별도.Checked = True
+                                       f.chkPrintPreview.Checked = preview
+                                       f.dtSlipDate.Value = New Date(2026, 5, 6)
+                                       OpenSlip(f, no)
+                                       PurchaseTests.Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                   End Sub, "오전 배송", If(preview, GetType(LightERP.fmPrtPreviewSlipMech), Nothing))
+            ' Each line: boxes/pieces over (25 at 10 a box: 2/5), unit price, line total; then the slip's total, our company's
+            ' phone and owner in the header, and the memo.
+            InBothCopies(text, "2/5\s+900\s+22,500", "0/3\s+1,250\s+3,750", "26,250", "전화:\s*02-000-0000", "홍길동", "오전 배송")
+        Next
     End Sub
 
 End Class

@@ -30,6 +30,14 @@ if command -v cupsd >/dev/null; then
   lpoptions -d PDF >/dev/null 2>&1 || true
 fi
 
+# Fonts: 굴림 and 굴림체, which the program names, are links to DejaVu Sans named so by scripts/fonts.conf.
+if ! cmp -s "$ROOT/scripts/fonts.conf" /etc/fonts/conf.d/99-lighterp.conf; then
+  mkdir -p /usr/local/share/fonts/lighterp
+  ln -sf /usr/share/fonts/truetype/dejavu/DejaVuSans.ttf /usr/local/share/fonts/lighterp/gulim.ttf
+  ln -sf /usr/share/fonts/truetype/dejavu/DejaVuSans-Bold.ttf /usr/local/share/fonts/lighterp/gulim-bold.ttf
+  cp "$ROOT/scripts/fonts.conf" /etc/fonts/conf.d/99-lighterp.conf && fc-cache -f >/dev/null 2>&1 || true
+fi
+
 # A display.
 if [ -z "$DISPLAY" ]; then
   export DISPLAY=:77

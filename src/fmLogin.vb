@@ -318,7 +318,7 @@ Public Class fmLogin
 
     End Function
 
-    Private Sub lblDbPath2_DoubleClick(sender As System.Object, e As System.EventArgs) Handles lblDbPath2.DoubleClick, lblDbPath1.DoubleClick
+    Private Sub lblDbPath2_DoubleClick(sender As System.Object, e As System.EventArgs) Handles lblDbPath2.DoubleClick, lblDbPath1.DoubleClick, lbl서버주소.DoubleClick
         Dim OldPath As String = lblDbPath2.Text
         fmChangeDbPath.ShowDialog()
         lblDbPath2.Text = GetDbPathString()

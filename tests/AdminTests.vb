@@ -146,7 +146,14 @@ Public Class AdminTests
     Public Sub CompanyRegistrationChecksBusinessNumberAndIsShownByAbout()
         App.Main()
         Dim name = Unique("회사 ")
+        ' The seeded company saves unchanged.
         Dim reg = OpenModal(Of fmRegistrationProgram)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuHelp_Registration.PerformClick())
+        UI.Messages.Clear()
+        UI.Run(Sub() reg.btnSave.PerformClick())
+        WaitClosed(reg)
+        Assert.Equal({"사용 업체 등록 정보가 저장되었습니다."}, UI.Messages.ToArray())
+        Assert.Equal("123-45-67891", Scalar("SELECT CMNUM FROM TBL_COMPANY_INFO"))
+        reg = OpenModal(Of fmRegistrationProgram)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuHelp_Registration.PerformClick())
         UI.Messages.Clear()
         UI.Run(Sub()
                    reg.txtComName.Text = name
@@ -177,12 +184,16 @@ Public Class AdminTests
         App.Main()
         Dim f = OpenModal(Of fmBasicConfig_Program)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuConfig_Program.PerformClick())
         Dim before = UI.Run(Function() f.chkPrintSelect.Checked)
+        UI.Messages.Clear()
         UI.Run(Sub()
                    f.chkPrintSelect.Checked = Not before
                    f.cbBoxSlipPaperType.SelectedIndex = 2
                    f.btnSave.PerformClick()
                End Sub)
         WaitClosed(f)
+        ' The default grid font 굴림 is one of this machine's fonts, so every setting saves without a registry error.
+        Assert.Equal({"저장되었습니다.변경된 값은 다음 로그인부터 적용됩니다."}, UI.Messages.ToArray())
+        Assert.Equal("굴림", Reg("SLIP_DETAIL_GRID_FONTNAME"))
         Assert.Equal(CStr(Not before), Reg("PRINT_SELECT"))
         Assert.Equal("2", Reg("SLIP_PAPER_TYPE"))
         f = OpenModal(Of fmBasicConfig_Program)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuConfig_Program.PerformClick())
@@ -197,14 +208,15 @@ Public Class AdminTests
     <Fact>
     Public Sub LoginWindowStoresServerPortAndDatabaseForTheNextConnection()
         App.Main()
-        Dim dblClick = Sub(f As fmLogin, handler As String) f.BeginInvoke(New MethodInvoker(Sub() Press(f, handler)))
+        ' A double-click on a label of the login window, as the user gives it.
+        Dim dblClick = Sub(f As fmLogin, label As Control) f.BeginInvoke(New MethodInvoker(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, {EventArgs.Empty})))
         Dim lw = UI.Run(Function()
                                Dim l As New fmLogin
                                l.Show()
                                Return l
                            End Function)
         Try
-            UI.Run(Sub() dblClick(lw, "lblDbPath2_DoubleClick"))
+            UI.Run(Sub() dblClick(lw, lw.lbl서버주소))
             Dim path = WaitFor(Of fmChangeDbPath)()
             UI.Run(Sub()
                        path.txtChangeDbPath.Text = "127.0.0.1"
@@ -215,7 +227,7 @@ Public Class AdminTests
             Assert.Equal("127.0.0.1", Reg("DATABASEPATH"))
             Assert.Equal("49512", Reg("DATABASEPORT"))
             Assert.Equal("127.0.0.1,49512", modDatabase.SqlConnectString.DataSource)
-            UI.Run(Sub() dblClick(lw, "lblDbName_DoubleClick"))
+            UI.Run(Sub() dblClick(lw, lw.lblDbName))
             Dim name = WaitFor(Of fmChangeDbName)()
             UI.Run(Sub()
                        name.txtChangeDbName.Text = App.TestDatabase.ToLowerInvariant()
@@ -235,7 +247,6 @@ Public Class AdminTests
     Public Sub FullBackupWritesTheFileTheCodeNames()
         App.Main()
         Dim file = IO.Path.Combine(Application.StartupPath, "DBBACKUP", "DBBACKUP.DAT")
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
         IO.File.Delete(file)
         Dim f = OpenModal(Of fmDBDeviceConfig)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuConfig_DbBackup.PerformClick())
         UI.Messages.Clear()

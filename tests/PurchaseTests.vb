@@ -345,7 +345,7 @@ Public Class PurchaseTests
                                                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
                                               End Sub, "오전 입고", If(preview, GetType(LightERP.fmPrtPreviewSlipNorravia), Nothing))
             ' Each line's quantity, unit price and amount; the amounts' total (3,900); our company's phone and owner; the memo.
-            SalesTests.InBothCopies(text, d(3) & "\s+4\s+650\s+2,600", d(3) & "\s+2\s+650\s+1,300", "3,900", "전화:\s*02-000-0000", "홍길동", "오전 입고")
+            SalesTests.InBothCopies(text, d(3) & "\s+4\s+650\s+2,600", d(3) & "\s+2\s+650\s+1,300", "3,900", "전화:\s*02-000-0000", CStr(Sql("SELECT CMOWNER FROM TBL_COMPANY_INFO")), "오전 입고")
         Next
     End Sub
 

@@ -287,7 +287,7 @@ Public Class SalesTests
                                    End Sub, "오전 배송", If(preview, GetType(LightERP.fmPrtPreviewSlipMech), Nothing))
             ' Each line: boxes/pieces over (25 at 10 a box: 2/5), unit price, line total; then the slip's total, our company's
             ' phone and owner in the header, and the memo.
-            InBothCopies(text, "2/5\s+900\s+22,500", "0/3\s+1,250\s+3,750", "26,250", "전화:\s*02-000-0000", "홍길동", "오전 배송")
+            InBothCopies(text, "2/5\s+900\s+22,500", "0/3\s+1,250\s+3,750", "26,250", "전화:\s*02-000-0000", CStr(PurchaseTests.Sql("SELECT CMOWNER FROM TBL_COMPANY_INFO")), "오전 배송")
         Next
     End Sub
 

@@ -34,7 +34,7 @@ Partial Class fmPrtPreviewSlipMech
         Me.btnScaleUp = New System.Windows.Forms.Button()
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.prtDoc = New System.Drawing.Printing.PrintDocument()
-        Me.prtPrevewCtrl = New System.Windows.Forms.PrintPreviewControl()
+        Me.prtPrevewCtrl = New MonoPrintPreviewControl()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -185,7 +185,7 @@ Partial Class fmPrtPreviewSlipMech
     Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents prtDoc As System.Drawing.Printing.PrintDocument
-    Friend WithEvents prtPrevewCtrl As System.Windows.Forms.PrintPreviewControl
+    Friend WithEvents prtPrevewCtrl As MonoPrintPreviewControl
     Friend WithEvents btnLast As System.Windows.Forms.Button
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnPrev As System.Windows.Forms.Button

@@ -81,7 +81,7 @@ Partial Public Class fmPrtPreviewSlipNorravia
         Me.xlsBook = New C1.C1Excel.C1XLBook()
         Me.prtDoc = New System.Drawing.Printing.PrintDocument()
         Me.C1Report1 = New C1.C1Report.C1Report()
-        Me.prtPrevewCtrl = New System.Windows.Forms.PrintPreviewControl()
+        Me.prtPrevewCtrl = New MonoPrintPreviewControl()
         Me.Panel1.SuspendLayout()
         CType(Me.C1Report1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -257,7 +257,7 @@ Partial Public Class fmPrtPreviewSlipNorravia
     Friend WithEvents xlsBook As C1.C1Excel.C1XLBook
     Friend WithEvents prtDoc As System.Drawing.Printing.PrintDocument
     Friend WithEvents C1Report1 As C1.C1Report.C1Report
-    Friend WithEvents prtPrevewCtrl As System.Windows.Forms.PrintPreviewControl
+    Friend WithEvents prtPrevewCtrl As MonoPrintPreviewControl
 
     ''' <summary>
     ''' Colour mode draws top lines red and bottom lines dark blue, while black mode uses black for

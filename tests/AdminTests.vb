@@ -205,6 +205,52 @@ Public Class AdminTests
         WaitClosed(f)
     End Sub
 
+    ''' <summary>Dark pixels on the screen in a grid's header row, whose captions are black: none when the row is too low for
+    ''' Mono's grid to draw its text.</summary>
+    Private Shared Function CaptionPixels(g As C1.Win.C1FlexGrid.C1FlexGrid) As Integer
+        Return UI.Run(Function()
+                          g.Refresh()
+                          Using bmp As New Drawing.Bitmap(g.ClientSize.Width - 20, g.Rows.DefaultSize), gr = Drawing.Graphics.FromImage(bmp)
+                              gr.CopyFromScreen(g.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, bmp.Size)
+                              Dim n = 0
+                              For x = 0 To bmp.Width - 1
+                                  For y = 2 To bmp.Height - 3
+                                      Dim c = bmp.GetPixel(x, y)
+                                      If Math.Max(c.R, Math.Max(c.G, c.B)) < 100 Then n += 1
+                                  Next
+                              Next
+                              Return n
+                          End Using
+                      End Function)
+    End Function
+
+    ''' <summary>Grid fonts (issue 27): the report grids' default, 굴림 10, shows its text in the settings dialog's sample grid at
+    ''' once and, saved, in a report's grid; the largest size offered, 25, shows in the slip grids' sample.</summary>
+    <Fact>
+    Public Sub GridFontSizesShowTheirText()
+        App.Main()
+        Dim f = OpenModal(Of fmBasicConfig_Program)(Sub() LightERP.My.MyProject.Forms.fmMain.mnuConfig_Program.PerformClick())
+        Dim sizes = UI.Run(Function() {f.udFontSizeSlipGrid.Value, f.udFontSizeReportGrid.Value})
+        UI.Run(Sub()
+                   f.TabControl1.SelectedTab = f.TabPage4
+                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lbl보고서그리드기본값, {EventArgs.Empty})
+                   f.udFontSizeSlipGrid.Value = 25
+               End Sub)
+        Assert.Equal(10D, UI.Run(Function() f.udFontSizeReportGrid.Value))
+        Assert.True(CaptionPixels(f.fGridFontTest2) > 20)
+        Assert.True(CaptionPixels(f.fGridFontTest) > 20)
+        UI.Run(Sub() f.btnSave.PerformClick())
+        WaitClosed(f)
+        Dim report = App.Open(Of fmSlipResultMechMonth)(Sub(m) m.mnu품목별월간일별매출집계표.PerformClick())
+        UI.Run(Sub() report.btnResult.PerformClick())
+        Assert.Equal(10.0F, UI.Run(Function() report.fGrid.Font.Size))
+        Assert.True(CaptionPixels(report.fGrid) > 20)
+        UI.Run(Sub() report.Close())
+        ' The sizes as they were, for the tests that follow.
+        modGlobalFunction.Reg_Set_Value("SOFTWARE", modGlobalVal.REGKEY_APPNAME, "SLIP_DETAIL_GRID_FONTSIZE", CStr(sizes(0)))
+        modGlobalFunction.Reg_Set_Value("SOFTWARE", modGlobalVal.REGKEY_APPNAME, "REPORT_GRID_FONTSIZE", CStr(sizes(1)))
+    End Sub
+
     <Fact>
     Public Sub LoginWindowStoresServerPortAndDatabaseForTheNextConnection()
         App.Main()

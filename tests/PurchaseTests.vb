@@ -349,4 +349,26 @@ Public Class PurchaseTests
         Next
     End Sub
 
+    ''' <summary>F7 on a purchase slip with none loaded (issue 27): the statement's header query compares 구매일 with '', which the
+    ''' stand-in answers as SQL Server does (no rows); each failure box shows once, and the empty preview closes.</summary>
+    <Fact>
+    Public Sub PurchaseSlip_PrintWithNoSlipShowsEachFailureOnce()
+        Dim f = App.Open(Of LightERP.fmSlipNorravia)(Sub(m) m.mnuSlipJob_Norravia_Click(Nothing, Nothing))
+        UI.Run(Sub()
+                   Click(f, "btnNew")
+                   f.chkPrintPreview.Checked = True
+                   UI.Messages.Clear()
+                   f.BeginInvoke(New MethodInvoker(Sub() Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))))
+               End Sub)
+        Dim p = WaitFor(Of LightERP.fmPrtPreviewSlipNorravia)()
+        For i = 1 To 50
+            If UI.Run(Function() UI.Messages.Count) >= 2 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Threading.Thread.Sleep(2000)
+        UI.Run(Sub() Click(p, "btnExit"))
+        WaitClosed(p)
+        Assert.Equal({"전표 메인 내역 검색이 실패하였습니다.", "전표 상세 내역 검색이 실패하였습니다."}, UI.Messages.ToArray())
+        Assert.True(UI.Run(Function() f.Visible))
+    End Sub
 End Class

@@ -779,6 +779,18 @@ Namespace C1.Win.C1FlexGrid
             _view.DefaultCellStyle.Font = Font
         End Sub
 
+        ''' <summary>A font given outside InitializeComponent sets the row height to fit it, as C1FlexGrid adjusts Rows.DefaultSize
+        ''' (Mono's DataGridView draws no text in a row lower than the font's height plus 6 pixels).</summary>
+        Public Overrides Property Font As Font
+            Get
+                Return MyBase.Font
+            End Get
+            Set(value As Font)
+                MyBase.Font = value
+                If Not _initializing Then _rows.DefaultSize = Font.Height + 6
+            End Set
+        End Property
+
         Protected Overrides Sub OnTabStopChanged(e As EventArgs)
             MyBase.OnTabStopChanged(e)
             _view.TabStop = TabStop

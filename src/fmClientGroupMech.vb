@@ -138,6 +138,7 @@ Public Class fmClientGroupMech
     ''' chkSumPosTop.
     ''' </summary>
     Private Sub SubTotalCalc()
+        fGrid.Subtotal(AggregateEnum.Clear)
         fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
 
         '상단 집계
@@ -267,7 +268,7 @@ Public Class fmClientGroupMech
 
     '닫기
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -52,10 +52,18 @@ Public Class fmClientMisuMonthList
         ' Setting Rows.Count to 1 keeps the header row and drops every data row and total row.
         fGrid.Rows.Count = 1                            '그리드 행 1개 제외 삭제
         fGrid.AutoGenerateColumns = True                '컬럼 자동생성 On
-        bindingSource1.DataSource = GetData(MakeQryStr) 'SQL Query 수행
         Me.Cursor = Cursors.WaitCursor
         GroupBox1.Enabled = False
         btnSaveXls.Enabled = False
+        Try
+            bindingSource1.DataSource = GetData(MakeQryStr) 'SQL Query 수행
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Me.Cursor = Cursors.Default
+            GroupBox1.Enabled = True
+            btnSaveXls.Enabled = True
+            Exit Sub
+        End Try
         fGrid.DataSource = bindingSource1               '그리드에 데이터 소스 대입
         SetDecFormat()                                  '소숫점 없애기
         SubTotalCalc()
@@ -88,6 +96,7 @@ Public Class fmClientMisuMonthList
     Private Sub SubTotalCalc()
 
         '소계
+        fGrid.Subtotal(AggregateEnum.Clear)
         fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         If chkSumPosTop.Checked Then
             fGrid.SubtotalPosition = SubtotalPositionEnum.AboveData

@@ -277,6 +277,8 @@ Public Class fmCustomConditionReport
             Me.grdResult.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        Me.grdResult.Subtotal(AggregateEnum.Clear)
+
         Dim ThisColumn As Column
         For Each ThisColumn In grdResult.Cols
             Try
@@ -853,11 +855,10 @@ Public Class fmCustomConditionReport
                                 SQL = SQL & "  " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " NOT LIKE '%" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "%' "
                             End If
                         Case Else
-                            ' Numeric values are written without quotes, e.g. "[수량] >= 10".
-                            ' Anything else becomes a quoted literal with single quotes doubled,
-                            ' e.g. "[품명] = 'O''Ring'".
+                            ' Every value is written as a quoted literal, e.g. "[수량] >= '10'",
+                            ' with single quotes doubled, e.g. "[품명] = 'O''Ring'".
                             If IsNumeric(grdCondition.Item(lp, "조건값")) Then
-                                SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " " & grdCondition.Item(lp, "조건값")
+                                SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " '" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "'"
                             Else
                                 SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " '" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "'"
                             End If
@@ -957,7 +958,7 @@ Public Class fmCustomConditionReport
             Case Keys.Enter
 
             Case Keys.Delete
-                grdCondition.Clear(1, grdCondition.Selection.r1, 0, grdCondition.Selection.r2, grdCondition.Cols.Count - 1)
+                grdCondition.Clear(C1.Win.C1FlexGrid.ClearFlags.Content, grdCondition.Selection.r1, 0, grdCondition.Selection.r2, grdCondition.Cols.Count - 1)
                 e.Handled = True
             Case Keys.F12
 
@@ -1088,14 +1089,14 @@ Public Class fmCustomConditionReport
     End Sub
 
     ''' <summary>
-    ''' Row 0 is the header, and row 1 is refused as well; with the total above the data, row 1 is
-    ''' the total row. The three shared values are assigned before the menu handler is called, and
+    ''' Row 0 is the header, and the total row is refused as well, whether above or below the
+    ''' data. The three shared values are assigned before the menu handler is called, and
     ''' that order must stay. Column names read here must exist in that job's SELECT; e.g. 생산완료 uses
     ''' 생산일.
     ''' </summary>
     Private Sub grdResult_DoubleClick(sender As Object, e As EventArgs) Handles grdResult.DoubleClick
         If grdResult.Rows.Count <= 1 Then Exit Sub
-        If grdResult.RowSel <= 1 Then Exit Sub
+        If grdResult.RowSel < grdResult.Rows.Fixed OrElse grdResult.Rows(grdResult.RowSel).IsNode Then Exit Sub
 
         Select Case cboSelectJob.SelectedValue.ToString
             Case "생산의뢰"

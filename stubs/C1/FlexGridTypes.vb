@@ -504,7 +504,7 @@ Namespace C1.Win.C1FlexGrid
     Public Class Row
         Friend Grid As C1FlexGrid
         Friend DataItem As Object                ' the bound record, Nothing for an unbound row
-        Friend IsNode As Boolean                 ' a subtotal row
+        Public Property IsNode As Boolean        ' a subtotal row
         Friend Filtered As Boolean               ' hidden by a column filter
         Friend ReadOnly Values As New Dictionary(Of Column, Object)
         Private _visible As Boolean = True

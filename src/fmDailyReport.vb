@@ -66,7 +66,7 @@ Public Class fmDailyReport
         ' gets 4. The first report of a day gets 1, because MAX returns NULL.
         sSQL = sSQL & "               ISNULL( MAX(DAYREPORT_ID) + 1 , 1 )                        " & vbCrLf
         sSQL = sSQL & "           FROM                                                           " & vbCrLf
-        sSQL = sSQL & "               TBL_DAYREPORT                                              " & vbCrLf
+        sSQL = sSQL & "               TBL_DAYREPORT WITH (UPDLOCK, HOLDLOCK)                     " & vbCrLf
         sSQL = sSQL & "           WHERE                                                          " & vbCrLf
         sSQL = sSQL & "               DAYREPORT_DATE = @NEW_SLIP_DATE                            " & vbCrLf
         sSQL = sSQL & "       );                                                                 " & vbCrLf

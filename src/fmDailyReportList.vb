@@ -54,7 +54,7 @@ Public Class fmDailyReportList
                         ' the grid always ends with one empty row after the data.
                         Me.fGrid.SetData(Me.fGrid.Rows.Count - 1, "DAYREPORT_DATE", OleRdr.Item("DAYREPORT_DATE"))
                         Me.fGrid.SetData(Me.fGrid.Rows.Count - 1, "DAYREPORT_ID", OleRdr.Item("DAYREPORT_ID"))
-                        Me.fGrid.SetData(Me.fGrid.Rows.Count - 1, "EMP_NAME", Trim(OleRdr.Item("EMP_NAME")))
+                        Me.fGrid.SetData(Me.fGrid.Rows.Count - 1, "EMP_NAME", Trim(OleRdr.Item("EMP_NAME").ToString()))
                         Me.fGrid.SetData(Me.fGrid.Rows.Count - 1, "DAYREPORT_TITLE", Trim(OleRdr.Item("DAYREPORT_TITLE")))
                         ' The time shows the AM/PM marker first, e.g. 15:05:09 shows as "PM
                         ' 3:05:09" under an English culture.

@@ -125,6 +125,7 @@ Public Class fmFindOrderByClientNo
                     End With
                 Case -1
                     OleRdr.Close()
+                    fGridSlipDetail.Rows.Count = 1
                     Exit Sub
                 Case Else
                     OleRdr.Close()
@@ -132,6 +133,7 @@ Public Class fmFindOrderByClientNo
             End Select
         Catch ex As Exception
             Debug.Print(ex.Message)
+            fGridSlipDetail.Rows.Count = 1
         End Try
 
     End Sub

@@ -89,6 +89,7 @@ Public Class fmFindSite
                     InitGrid()
                     While OleRdr.Read()
 
+                        fGrid.Rows.Add()
                         With fGrid
                             .SetData(.Rows.Count - 1, "현장코드", OleRdr("현장코드"))
                             .SetData(.Rows.Count - 1, "현장명", OleRdr("현장명"))
@@ -96,7 +97,6 @@ Public Class fmFindSite
                         End With
 
 
-                        fGrid.Rows.Add()
                     End While
                     OleRdr.Close()
                     fGrid.Focus()

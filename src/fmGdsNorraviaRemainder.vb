@@ -48,6 +48,7 @@ Public Class fmGdsNorraviaRemainder
         Me.GroupBox1.Enabled = False
         Me.btnSaveXls.Enabled = False
 
+        Try
         Me.구매발주잔량리스트TableAdapter.Fill(Me.LightERPDataSet.구매발주잔량리스트, txtFindKey.Text.Trim)
         fGrid.AutoResize = True
         ' Widths are recalculated after each fill because the new rows can be wider or narrower
@@ -61,10 +62,12 @@ Public Class fmGdsNorraviaRemainder
         fGrid.Cols.Frozen = 3
         Call GridNumbering(fGrid)
 
+        Finally
         Me.Cursor = Cursors.Default
 
         Me.GroupBox1.Enabled = True
         Me.btnSaveXls.Enabled = True
+        End Try
         txtFindKey.Focus()
     End Sub
 
@@ -272,9 +275,9 @@ Public Class fmGdsNorraviaRemainder
                     Exit Sub
                 End If
             Else
-                ' With subtotals below the data, the last row is skipped. This happens even when
-                ' no subtotal row exists, so the last data row is never highlighted.
-                If (e.Row = (Me.fGrid.Rows.Count - 1)) Then
+                ' With subtotals below the data, the last row is skipped when it is a subtotal
+                ' row, so a last data row is still highlighted.
+                If (e.Row = (Me.fGrid.Rows.Count - 1)) AndAlso Me.fGrid.Rows(e.Row).IsNode Then
                     Exit Sub
                 End If
             End If
@@ -362,11 +365,11 @@ Public Class fmGdsNorraviaRemainder
                 currentTextBox.Text = currentTextBox.Text.Trim
 
                 Try
-                    ' Any exception from the search is discarded here, so pressing Enter on a
-                    ' failed search shows no message.
+                    ' Any exception from the search is shown to the user in a message box.
                     btnResult_Click(sender, e)
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
 

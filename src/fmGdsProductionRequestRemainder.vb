@@ -320,13 +320,16 @@ Public Class fmGdsProductionRequestRemainder
         Select Case e.KeyCode
             Case Keys.Enter
                 oCtl.SelectAll()
-                ' The text is trimmed before the search runs, and any exception from the search is
-                ' swallowed, so pressing Enter never shows an error.
+                ' The text is trimmed before the search runs. If the search throws, the controls and
+                ' cursor are restored and the error message is shown.
                 oCtl.Text = oCtl.Text.Trim
                 Try
                     btnResult_Click(sender, e)
                 Catch ex As Exception
-
+                    Cursor = Cursors.Default
+                    GroupBox1.Enabled = True
+                    btnSaveXls.Enabled = True
+                    MessageBox.Show("조회 실패 : " & ex.Message)
                 End Try
         End Select
     End Sub

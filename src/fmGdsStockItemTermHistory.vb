@@ -192,6 +192,7 @@ Public Class fmGdsStockItemTermHistory
     End Sub
 
     Private Sub SubTotalCalc()
+        fGrid.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Clear)
         fGrid.SubtotalPosition = C1.Win.C1FlexGrid.SubtotalPositionEnum.BelowData
         If chkSumPosTop.Checked Then
             fGrid.SubtotalPosition = C1.Win.C1FlexGrid.SubtotalPositionEnum.AboveData
@@ -407,12 +408,16 @@ Public Class fmGdsStockItemTermHistory
             Dim result As DialogResult = .ShowDialog
             Dim SaveFileName As String
             SaveFileName = "품목_" & udResultYear.Value.ToString _
-                            & "년" & cbResultMonth.SelectedItem.ToString & "월_수불추적" _
+                            & "년" & cbResultMonth.SelectedItem.ToString & "_수불추적" _
                             & "(" & lblGdsName.Text.ToString & ")" & ".XLSX"
 
             If result = DialogResult.OK Then
                 Try
-                    Dim strFileName As String = .SelectedPath & "\" & SaveFileName.Trim
+                    Dim strSafeName As String = Replace(SaveFileName.Trim, "*", "x")
+                    For Each ch As Char In System.IO.Path.GetInvalidFileNameChars()
+                        strSafeName = strSafeName.Replace(ch, "_"c)
+                    Next
+                    Dim strFileName As String = .SelectedPath & "\" & strSafeName
                     ' An asterisk cannot appear in a Windows file name. The item name in the label
                     ' may contain one.
                     strFileName = Replace(strFileName, "*", "x")
@@ -573,7 +578,7 @@ Public Class fmGdsStockItemTermHistory
 
     Private Sub fGrid_DoubleClick(sender As Object, e As EventArgs) Handles fGrid.DoubleClick
         ' Rows whose 전표번호 cell is Nothing are ignored.
-        If fGrid.Rows.Count > 1 And Not IsNothing(fGrid.Item(fGrid.Row, "전표번호")) Then
+        If fGrid.Rows.Count > 1 AndAlso Not IsNothing(fGrid.Item(fGrid.Row, "전표번호")) Then
             formSendSlipNo = fGrid.Item(fGrid.Row, "전표번호").ToString
             formSendSlipDate = fGrid.Item(fGrid.Row, "일자").ToString
             formSendSlipSubKey = ""

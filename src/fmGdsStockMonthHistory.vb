@@ -98,6 +98,7 @@ Public Class fmGdsStockMonthHistory
 
     Private Sub SubTotalCalc()
 
+        fGrid.Subtotal(AggregateEnum.Clear)
         fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         If chkSumPosTop.Checked = True Then
             fGrid.SubtotalPosition = SubtotalPositionEnum.AboveData
@@ -480,7 +481,7 @@ Public Class fmGdsStockMonthHistory
 
     Private Sub fGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles fGrid.DoubleClick
         ' Rows without a 품목코드 value are skipped, so the per-item history opens only for item rows.
-        If fGrid.Rows.Count > 1 And Not IsNothing(fGrid.Item(fGrid.Row, "품목코드")) Then
+        If fGrid.Rows.Count > 1 AndAlso Not IsNothing(fGrid.Item(fGrid.Row, "품목코드")) Then
             InitSendValue()
             SendValue1 = udResultYear.Value
             ' SendValue2 is the zero-based month index (0 for 1월), not the month number that

@@ -321,6 +321,7 @@ Public Class fmInfoBaseGdsStock
     Private Sub fGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fGrid.KeyDown
         Select Case e.KeyCode
             Case Keys.Delete
+                If Me.fGrid.Row < Me.fGrid.Rows.Fixed Then Exit Sub
                 ' Cancel is the default here as well, so the row is only reset on an explicit OK.
                 If Not MessageBox.Show("현재 줄을 변경전 값으로 초기하 하시겠습니까?", "현재줄 초기화", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then Exit Sub
                 RestoreRow(Me.fGrid.Row)

@@ -239,6 +239,7 @@ Public Class fmInfoBaseMisu
     Private Sub fGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles fGrid.KeyDown
         Select Case e.KeyCode
             Case Keys.Delete
+                If fGrid.Row < fGrid.Rows.Fixed Then Exit Sub
                 If MessageBox.Show("현재 줄을 변경전 값으로 초기하 하시겠습니까?", "현재줄 초기화", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
                     Call RestoreRow(fGrid.Row)
                 End If

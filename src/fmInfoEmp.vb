@@ -178,7 +178,7 @@ Public Class fmInfoEmp
                     strSql = strSql & "       ,EMP_TEL_EXTENSION = '" & Replace(txtUserTelExtension.Text, "'", "''") & "'   " & vbCrLf
                     strSql = strSql & "       ,EMP_STATUS        =  " & grpBox.Tag & "                  " & vbCrLf
                     strSql = strSql & "WHERE                                                            " & vbCrLf
-                    strSql = strSql & "    EMP_ID    = '" & Replace(txtUserID.Text, "'", "''") & "'                         " & vbCrLf
+                    strSql = strSql & "    EMP_ID    = '" & Replace(Trim(txtUserID.Text), "'", "''") & "'                         " & vbCrLf
                     Try
                         Select Case RunQryUpdate(strSql)
                             Case -1

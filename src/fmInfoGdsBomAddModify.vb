@@ -203,8 +203,8 @@ Public Class fmInfoGdsBomAddModify
                     OleRdr.Close()
                 Case 1
                     OleRdr.Read()
-                    ReciveValue1 = OleRdr("품목코드")
-                    ReciveValue2 = OleRdr("품명")
+                    ReciveValue1 = OleRdr("품목코드").ToString
+                    ReciveValue2 = OleRdr("품명").ToString
                     ReciveValue4 = OleRdr("계정")
                     OleRdr.Close()
                 Case -1
@@ -237,7 +237,7 @@ Public Class fmInfoGdsBomAddModify
                 Catch ex As IndexOutOfRangeException
                     ' A row without a material code keeps the cursor on 자재명. Otherwise the cursor
                     ' moves to the next row, and a row is added when there is none.
-                    If IsNothing(fGridDetail(fGridDetail.Row, "자재코드")) Or fGridDetail(fGridDetail.Row, "자재코드").ToString = "" Then
+                    If IsNothing(fGridDetail(fGridDetail.Row, "자재코드")) OrElse fGridDetail(fGridDetail.Row, "자재코드").ToString = "" Then
                         fGridDetail.Col = fGridDetail.Cols("자재명").Index
                     Else
                         Try

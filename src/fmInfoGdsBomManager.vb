@@ -24,6 +24,8 @@ Public Class fmInfoGdsBomManager
             SubTotalCalc()
         Catch ex As Exception
             Debug.Print(ex.Message)
+            Me.LightERPDataSet.BOM자재코드리스트.Clear()
+            MessageBox.Show(ex.Message, "조회 오류", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -102,6 +104,7 @@ Public Class fmInfoGdsBomManager
                     '
                 Else
                     lastfindstring = findto
+                    lastdrpos = 0
                     Dim i, r As Integer
                     r = 0
                     i = r
@@ -111,7 +114,7 @@ Public Class fmInfoGdsBomManager
                     '
                     ' 특수문자 제거1
                     '
-                    findto = Replace(findto, "%", "[%]")
+                    findto = EscapeLikeText(findto)
                     '
                     ' 특수문자 제거2
                     '
@@ -168,17 +171,33 @@ Public Class fmInfoGdsBomManager
         End Select
     End Sub
 
+    Private Function EscapeLikeText(ByVal text As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each ch As Char In text
+            Select Case ch
+                Case "%"c, "*"c, "["c, "]"c
+                    sb.Append("["c).Append(ch).Append("]"c)
+                Case Else
+                    sb.Append(ch)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
+
     Private Sub txtFindList1_TextChanged(sender As Object, e As EventArgs) Handles txtFindGds.TextChanged
 
     End Sub
 
     Private Sub btn상단새로고침_Click(sender As Object, e As EventArgs) Handles btn상단새로고침.Click
         Try
+            lastfindstring = ""
+            lastdrpos = 0
+            DR = Nothing
             Me.BOM품목코드리스트TableAdapter.Fill(Me.LightERPDataSet.BOM품목코드리스트)
             GridNumbering(fGrid)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "조회 오류", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -312,6 +312,10 @@ Public Class fmLogin
         Catch ex As Exception
             MessageBox.Show("검색이 실패하였습니다.", "로그인 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
+            If OleRdr IsNot Nothing Then
+                OleRdr.Close()
+                OleRdr = Nothing
+            End If
             LoginTry = False
             Exit Function
         End Try

@@ -219,7 +219,7 @@ Public Class fmMisuMiji
                            , OleRdr("CLIENT_CURRENT_STATUS") _
                            , OleRdr("CLIENT_TEL_OFFICE") _
                            , OleRdr("CLIENT_TEL_MOBILE") _
-                           , OleRdr("CLIENT_ADDR") + IIf(OleRdr("CLIENT_ADDR_DETAIL") = "", "", " " + OleRdr("CLIENT_ADDR_DETAIL")) _
+                           , OleRdr("CLIENT_ADDR").ToString() + IIf(OleRdr("CLIENT_ADDR_DETAIL").ToString() = "", "", " " + OleRdr("CLIENT_ADDR_DETAIL").ToString()) _
                                         })
                         lpCnt = lpCnt + 1
                     Loop
@@ -240,6 +240,7 @@ Public Class fmMisuMiji
         Catch ex As Exception
             MessageBox.Show("검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
         End Try
         Return Reval
     End Function

@@ -208,6 +208,7 @@ Public Class fmPartsStockItemTermHistory
         Next
     End Sub
     Private Sub SubTotalCalc()
+        fGrid.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Clear)
         fGrid.SubtotalPosition = C1.Win.C1FlexGrid.SubtotalPositionEnum.BelowData
         If chkSumPosTop.Checked = True Then
             fGrid.SubtotalPosition = C1.Win.C1FlexGrid.SubtotalPositionEnum.AboveData
@@ -418,11 +419,15 @@ Public Class fmPartsStockItemTermHistory
 
             Dim result As DialogResult = objfolder.ShowDialog()
             Dim strDefaultFName As String = ""
-            strDefaultFName = "자재_" & udResultYear.Value.ToString & "년" & cbResultMonth.SelectedItem.ToString & "월_수불추적(" & lblGdsName.Text.ToString & ")" & ".XLSX"
+            strDefaultFName = "자재_" & udResultYear.Value.ToString & "년" & cbResultMonth.SelectedItem.ToString & "_수불추적(" & lblGdsName.Text.ToString & ")" & ".XLSX"
 
             If result = DialogResult.OK Then
                 Try
-                    Dim saveName As String = objfolder.SelectedPath & "\" & strDefaultFName.Trim
+                    Dim strSafeName As String = Replace(strDefaultFName.Trim, "*", "x")
+                    For Each ch As Char In System.IO.Path.GetInvalidFileNameChars()
+                        strSafeName = strSafeName.Replace(ch, "_"c)
+                    Next
+                    Dim saveName As String = objfolder.SelectedPath & "\" & strSafeName
                     ' '*' is not allowed in Windows file names and may come from the part name.
                     saveName = Replace(saveName, "*", "x")
                     ' Hidden columns are left out of the file and the header row is written.
@@ -438,7 +443,7 @@ Public Class fmPartsStockItemTermHistory
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' btnExit is also the form's CancelButton, so Esc comes here too.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub chkViewMoneyOnly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -116,6 +116,8 @@ Public Class fmPartsStockMonthHistory
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(AggregateEnum.Clear)
+
         For Each col As Column In fGrid.Cols
             Try
                 If InStr(col.Name, "재고금액", CompareMethod.Text) <> 0 Then

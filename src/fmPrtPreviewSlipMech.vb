@@ -251,7 +251,7 @@ Public Class fmPrtPreviewSlipMech
         modDatabase.RunQrySelect(QryStr, Rdr)
 
         Try
-            If IsDBNull(Rdr) Then
+            If IsNothing(Rdr) Then
                 Return Nothing
             End If
 
@@ -659,7 +659,7 @@ Public Class fmPrtPreviewSlipMech
 
     Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
         ' StartPage is zero-based, so the last page is MaxPage - 1.
-        Me.prtPrevewCtrl.StartPage = MaxPage - 1
+        Me.prtPrevewCtrl.StartPage = Math.Max(0, MaxPage - 1)
     End Sub
 
     Private Sub fmPrtPreviewSlipMech_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseWheel
@@ -987,12 +987,12 @@ Public Class fmPrtPreviewSlipMech
                     If PrtRdr.HasRows Then
                         PrtRdr.Read()
 
-                        SlipDetail.품명 = PrtRdr("품명")
+                        SlipDetail.품명 = PrtRdr("품명").ToString()
                         SlipDetail.박스수량 = PrtRdr("박스수량")
                         SlipDetail.낱개수량 = PrtRdr("낱개수량")
                         SlipDetail.단가 = PrtRdr("단가")
                         SlipDetail.소계 = PrtRdr("소계")
-                        SlipDetail.품목비고 = PrtRdr("품목비고")
+                        SlipDetail.품목비고 = PrtRdr("품목비고").ToString()
 
                         ' SlipDetail is one shared field. Each row overwrites all six members
                         ' before drawing.

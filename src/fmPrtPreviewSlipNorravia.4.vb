@@ -238,6 +238,7 @@ Partial Public Class fmPrtPreviewSlipNorravia
         Catch ex As Exception
             ' Exceptions from the name, amount and memo drawing, which have no Try of their own,
             ' also end up here. Any fields already drawn stay on the page.
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
             MessageBox.Show("전표 메인 내역 검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
             Return

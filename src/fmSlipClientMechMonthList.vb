@@ -55,6 +55,7 @@ Public Class fmSlipClientMechMonthList
         GroupBox1.Enabled = False
         btnSaveXls.Enabled = False
 
+        Try
         ' The month index plus one is padded to two digits, so index 2 gives "03". The first and
         ' last day of that month bound the query.
         Dim ReturnValue As String = DateFirstDayOfString(udResultYear.Value & "-" & Format(cbResultMonth.SelectedIndex + 1, "0#") & "-01")
@@ -74,9 +75,11 @@ Public Class fmSlipClientMechMonthList
         ' This keeps the first four columns in place while scrolling horizontally.
         fGrid.Cols.Frozen = 4
 
+        Finally
         Me.Cursor = Cursors.Default
         GroupBox1.Enabled = True
         btnSaveXls.Enabled = True
+        End Try
 
     End Sub
 
@@ -106,6 +109,8 @@ Public Class fmSlipClientMechMonthList
         Else
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
+
+        fGrid.Subtotal(AggregateEnum.Clear)
 
         For Each ColumnData As Column In fGrid.Cols
             Try

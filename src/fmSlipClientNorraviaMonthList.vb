@@ -57,6 +57,8 @@ Public Class fmSlipClientNorraviaMonthList
         GroupBox1.Enabled = False
         btnSaveXls.Enabled = False
 
+        Try
+
         ' The month is SelectedIndex + 1, padded to two digits: index 2 gives "2024-03-01".
         DateFirst = DateFirstDayOfString(CStr(udResultYear.Value) & "-" & Format(cbResultMonth.SelectedIndex + 1, "0#") & "-" & "01")
         ' 입력된 날짜의 마지막달 구함
@@ -77,9 +79,11 @@ Public Class fmSlipClientNorraviaMonthList
         ' Keeps the first four columns in view while scrolling sideways.
         fGrid.Cols.Frozen = 4
 
+        Finally
         Cursor = Cursors.Default
         GroupBox1.Enabled = True
         btnSaveXls.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -114,6 +118,8 @@ Public Class fmSlipClientNorraviaMonthList
         Else
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
+
+        fGrid.Subtotal(AggregateEnum.Clear)
 
 
         For Each col As C1.Win.C1FlexGrid.Column In fGrid.Cols

@@ -241,7 +241,8 @@ Public Class fmSlipFindAllClientMech
                 Exit Sub
             End If
         Catch ex As Exception
-
+            InitReciveValue()
+            MessageBox.Show(ex.Message, "선택 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' The dialog closes even when copying the values throws.

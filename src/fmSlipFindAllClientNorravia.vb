@@ -145,19 +145,19 @@ Public Class fmSlipFindAllClientNorravia
         ' Values are cleared first so nothing from an earlier lookup survives. An empty cell is
         ' passed back as an empty string.
         Call InitReciveValue()
-        ReciveValue1 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "업체코드")) = True, "", fGrid.GetData(fGrid.RowSel, "업체코드"))
-        ReciveValue2 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "업체명")) = True, "", fGrid.GetData(fGrid.RowSel, "업체명"))
-        ReciveValue3 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "사업자번호")) = True, "", fGrid.GetData(fGrid.RowSel, "사업자번호"))
-        ReciveValue4 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "주소")) = True, "", fGrid.GetData(fGrid.RowSel, "주소"))
-        ReciveValue5 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "대표자")) = True, "", fGrid.GetData(fGrid.RowSel, "대표자"))
-        ReciveValue6 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "담당자")) = True, "", fGrid.GetData(fGrid.RowSel, "담당자"))
-        ReciveValue7 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "전화번호")) = True, "", fGrid.GetData(fGrid.RowSel, "전화번호"))
-        ReciveValue8 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "FAX")) = True, "", fGrid.GetData(fGrid.RowSel, "FAX"))
-        ReciveValue9 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "결제코드")) = True, "", fGrid.GetData(fGrid.RowSel, "결제코드"))
-        ReciveValueA = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "결제일자")) = True, "", fGrid.GetData(fGrid.RowSel, "결제일자"))
-        ReciveValueB = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "부가세")) = True, "", fGrid.GetData(fGrid.RowSel, "부가세"))
-        ReciveValueC = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "계속거래")) = True, "", fGrid.GetData(fGrid.RowSel, "계속거래"))
-        ReciveValueD = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "더존코드")) = True, "", fGrid.GetData(fGrid.RowSel, "더존코드"))
+        ReciveValue1 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "업체코드")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "업체코드")), "", fGrid.GetData(fGrid.RowSel, "업체코드"))
+        ReciveValue2 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "업체명")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "업체명")), "", fGrid.GetData(fGrid.RowSel, "업체명"))
+        ReciveValue3 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "사업자번호")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "사업자번호")), "", fGrid.GetData(fGrid.RowSel, "사업자번호"))
+        ReciveValue4 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "주소")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "주소")), "", fGrid.GetData(fGrid.RowSel, "주소"))
+        ReciveValue5 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "대표자")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "대표자")), "", fGrid.GetData(fGrid.RowSel, "대표자"))
+        ReciveValue6 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "담당자")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "담당자")), "", fGrid.GetData(fGrid.RowSel, "담당자"))
+        ReciveValue7 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "전화번호")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "전화번호")), "", fGrid.GetData(fGrid.RowSel, "전화번호"))
+        ReciveValue8 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "FAX")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "FAX")), "", fGrid.GetData(fGrid.RowSel, "FAX"))
+        ReciveValue9 = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "결제코드")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "결제코드")), "", fGrid.GetData(fGrid.RowSel, "결제코드"))
+        ReciveValueA = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "결제일자")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "결제일자")), "", fGrid.GetData(fGrid.RowSel, "결제일자"))
+        ReciveValueB = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "부가세")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "부가세")), "", fGrid.GetData(fGrid.RowSel, "부가세"))
+        ReciveValueC = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "계속거래")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "계속거래")), "", fGrid.GetData(fGrid.RowSel, "계속거래"))
+        ReciveValueD = IIf(IsNothing(fGrid.GetData(fGrid.RowSel, "더존코드")) = True OrElse IsDBNull(fGrid.GetData(fGrid.RowSel, "더존코드")), "", fGrid.GetData(fGrid.RowSel, "더존코드"))
 
     End Sub
 
@@ -205,7 +205,8 @@ Public Class fmSlipFindAllClientNorravia
             If fGrid.RowSel < 1 Then Exit Sub
             Call SetReciveValue()
         Catch ex As Exception
-
+            Call InitReciveValue()
+            MessageBox.Show(ex.Message)
         End Try
 
         Me.Dispose()

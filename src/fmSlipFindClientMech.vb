@@ -224,6 +224,9 @@ Public Class fmSlipFindClientMech
             If fGrid.RowSel < 1 Then Exit Sub
             Call SetReciveValue()
         Catch ex As Exception
+            Call InitReciveValue()
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         Me.Dispose()
     End Sub

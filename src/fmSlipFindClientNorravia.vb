@@ -224,10 +224,13 @@ Public Class fmSlipFindClientNorravia
 
             Call SetReciveValue()
         Catch ex As Exception
+            Call InitReciveValue()
+            MessageBox.Show(ex.Message, "선택 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
-        ' Runs even if SetReciveValue threw, which closes the dialog with the values as they
-        ' stood.
+        ' Runs only when SetReciveValue completed; on an error the values are cleared and the
+        ' dialog stays open.
         Me.Dispose()
     End Sub
 

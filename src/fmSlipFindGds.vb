@@ -94,7 +94,7 @@ Public Class fmSlipFindGds
         strQry = strQry & "FROM                                                        " & vbCrLf
         strQry = strQry & "     품목코드                                               " & vbCrLf
         strQry = strQry & "WHERE                                                       " & vbCrLf
-        strQry = strQry & "      ( 품목코드 LIKE '%" & findGdsKey & "%' )              " & vbCrLf
+        strQry = strQry & "      ( ( 품목코드 LIKE '%" & findGdsKey & "%' )            " & vbCrLf
         strQry = strQry & "      OR                                                    " & vbCrLf
         strQry = strQry & "      (                                                     " & vbCrLf
 
@@ -107,10 +107,12 @@ Public Class fmSlipFindGds
             End If
         Next i
 
+        strQry = strQry & "      )                                                     " & vbCrLf
+
         ' 단종 품목만 제외...
 
         If Reg_Get_Value("SOFTWARE", REGKEY_APPNAME, "FIND_GDS_HIDE_DANJONG", "True") = "True" Then
-            strQry = strQry & "         AND                                        " & vbCrLf
+            strQry = strQry & "      ) AND (                                        " & vbCrLf
             strQry = strQry & "         단종여부 IS NULL                           " & vbCrLf
         End If
 

@@ -281,6 +281,9 @@ Partial Public Class fmSlipMech
             End If
         Catch ex As Exception
             Debug.Print(ex.Message)
+            Me.LightERPDataSet.일매출리스트.Clear()
+            Call SlipInit()
+            MessageBox.Show("매출전표 목록 검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Numbering runs even when the fill fails.
             Call GridNumbering(fGridDayList)

@@ -66,9 +66,9 @@ Partial Public Class fmSlipMech
                         fGrid(fGrid.Rows.Count - 1, "수량") = OleRdr.Item("수량")
                         fGrid(fGrid.Rows.Count - 1, "UP") = OleRdr.Item("단가")
                         ' 할인단가.
-                        fGrid(fGrid.Rows.Count - 1, "기본할인단가") = CalcDcRateToMoney(IIf(IsDBNull(OleRdr.Item("단가")), 0, OleRdr.Item("단가")), CDbl(lblDcRate.Text))
+                        fGrid(fGrid.Rows.Count - 1, "기본할인단가") = CalcDcRateToMoney(IIf(IsDBNull(OleRdr.Item("단가")), 0, OleRdr.Item("단가")), CDbl(IIf(lblDcRate.Text = "", 0, lblDcRate.Text)))
                         ' 특가
-                        fGrid(fGrid.Rows.Count - 1, "단가") = CalcDcRateToMoney(IIf(IsDBNull(OleRdr.Item("단가")), 0, OleRdr.Item("단가")), CDbl(lblDcRate.Text))
+                        fGrid(fGrid.Rows.Count - 1, "단가") = CalcDcRateToMoney(IIf(IsDBNull(OleRdr.Item("단가")), 0, OleRdr.Item("단가")), CDbl(IIf(lblDcRate.Text = "", 0, lblDcRate.Text)))
                         '
                         Call IIf(lblDcRate.Text = "", 0, lblDcRate.Text)
                         '
@@ -91,9 +91,10 @@ Partial Public Class fmSlipMech
                     OleRdr.Close()
             End Select
         Catch ex As Exception
-            ' Exceptions are only printed to the debug output. Rows already written stay in the
+            ' Exceptions are printed to the debug output and the reader is closed. Rows already written stay in the
             ' grid, but the caller still gets "".
             Debug.Print(ex.Message)
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
         End Try
         '
     End Function
@@ -158,7 +159,7 @@ Partial Public Class fmSlipMech
                 Try
                     ' Log failures are swallowed so they never undo or block a move that has
                     ' already been saved.
-                    Call Add_Emp_His(Uid, "매출전표_날짜이동", "sale", "전표번호 ( " & lblSlipCode.Text & " ) 날짜이동 성공")
+                    Call Add_Emp_His(Uid, "매출전표_날짜이동", "sale", "전표번호 ( " & formSendSlipNo & " ) 날짜이동 성공")
                 Catch ex As Exception
                 End Try
             Else

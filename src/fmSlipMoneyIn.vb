@@ -539,12 +539,12 @@ Public Class fmSlipMoneyIn
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim st As EnumSaveType
 
+        ' Moving focus to the button ends any open grid or text-box edit before InputDataOK checks
+        ' and SaveSlip builds the SQL from the grid.
+        btnSave.Focus()
         ' Input is checked before permission, so a user without rights still sees input errors
         ' first.
         If Not InputDataOK() Then Exit Sub
-        ' Moving focus to the button ends any open grid or text-box edit before SaveSlip builds
-        ' the SQL from the grid.
-        btnSave.Focus()
 
         ' A slip number on screen means an existing slip, so the save is an update and needs MOD
         ' permission. Otherwise it is a new slip and needs ADD.
@@ -1057,9 +1057,12 @@ Public Class fmSlipMoneyIn
 
                 sqlStr = sqlStr + "SET  @종류ID          =  '" + SqlText(fGrid.Item(i, "금종명")) + "';  " + vbCrLf
                 sqlStr = sqlStr + "SET  @금액            =   " & SqlNumber(fGrid.Item(i, "입금액")) & ";   " & vbCrLf
-                ' Unlike MakeSqlNew, an empty due date is sent here as the literal '' instead of
-                ' getdate().
-                sqlStr = sqlStr + "SET  @만기일          =  '" + SqlText(fGrid.Item(i, "만기일")) + "';  " + vbCrLf
+                ' As in MakeSqlNew, a line without a due date gets the server's current date.
+                If SqlText(fGrid.Item(i, "만기일")) = "" Then
+                    sqlStr = sqlStr + "SET  @만기일          =  getdate();                            " + vbCrLf
+                Else
+                    sqlStr = sqlStr + "SET  @만기일          =  '" + SqlText(fGrid.Item(i, "만기일")) + "';  " + vbCrLf
+                End If
                 sqlStr = sqlStr + "SET  @은행            =  '" + SqlText(fGrid.Item(i, "은행")) + "';  " + vbCrLf
                 sqlStr = sqlStr + "SET  @지점            =  '" + SqlText(fGrid.Item(i, "지점")) + "';  " + vbCrLf
                 sqlStr = sqlStr + "SET  @발행자          =  '" + SqlText(fGrid.Item(i, "발행자")) + "';  " + vbCrLf
@@ -1154,9 +1157,9 @@ Public Class fmSlipMoneyIn
             sqlStr = sqlStr + "-- 위에서 사용한 지역변수는 아직 살아 있음 , GO 명령을 사용하면 변수들을 사용할 수 없음   " + vbCrLf
             sqlStr = sqlStr + "-- 입금마스터 테이블에서 삭제 처리 쿼리                                                   " + vbCrLf
             sqlStr = sqlStr + "-----------------------------------------------------------------------                   " + vbCrLf
-            ' @SlipNo holds the last value the cursor fetched. If the slip has no detail rows, it
-            ' stays NULL, this DELETE matches nothing, and the master row remains.
-            sqlStr = sqlStr + "DELETE FROM [col-main]  WHERE [Col No] = @SlipNo                                               " + vbCrLf
+            ' The master row is matched by the slip number itself, so a slip with no detail rows
+            ' is deleted as well.
+            sqlStr = sqlStr + "DELETE FROM [col-main]  WHERE [Col No] = '" + SqlText(lblSlipCode.Text.Trim) + "'                                               " + vbCrLf
             sqlStr = sqlStr + "-----------------------------------------------------------------------                   " + vbCrLf
             sqlStr = sqlStr + "PRINT @SlipNo + ' 입금 전표 삭제됨..'                                                     " + vbCrLf
             sqlStr = sqlStr + "-----------------------------------------------------------------------                   " + vbCrLf

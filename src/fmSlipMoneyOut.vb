@@ -238,7 +238,7 @@ Public Class fmSlipMoneyOut
         '######################################################################################
 
         ' 이번 편집전의 데이타 저장.
-        StartEditValue = CStr(fGrid.GetData(e.Row, e.Col))
+        StartEditValue = If(IsDBNull(fGrid.GetData(e.Row, e.Col)), "", CStr(fGrid.GetData(e.Row, e.Col)))
 
         ' CStr of an empty cell gives Nothing, and ToString on that throws. The Try keeps the
         ' exception inside this event.
@@ -474,6 +474,7 @@ Public Class fmSlipMoneyOut
 
                 Catch ex As Exception
                 End Try
+                StartEditValue = txtClientName.Text.Trim
 
             Case "txtSlipMemo1"
                 '# 수정전과 변함 없으면 나가기
@@ -1182,6 +1183,7 @@ Public Class fmSlipMoneyOut
             strSQL = strSQL & "-----------------------------------------------------------------------                   " & vbCrLf
             strSQL = strSQL & "DECLARE @SlipNo     nvarchar(50)                                                          " & vbCrLf
             strSQL = strSQL & "DECLARE @SlipSubNo  int                                                                   " & vbCrLf
+            strSQL = strSQL & "SET @SlipNo = '" & SqlQuote(lblSlipCode.Text.Trim()) & "'" & vbCrLf
             strSQL = strSQL & "-- 변수 선언 끝                                                                           " & vbCrLf
             strSQL = strSQL & "-----------------------------------------------------------------------                   " & vbCrLf
             strSQL = strSQL & "-- 커서 선언 및 사용테이블 정의                                                           " & vbCrLf
@@ -1210,7 +1212,7 @@ Public Class fmSlipMoneyOut
             strSQL = strSQL & "-- 위에서 사용한 지역변수는 아직 살아 있음 , GO 명령을 사용하면 변수들을 사용할 수 없음   " & vbCrLf
             strSQL = strSQL & "-- 출금마스터 테이블에서 삭제 처리 쿼리                                                   " & vbCrLf
             strSQL = strSQL & "-----------------------------------------------------------------------                   " & vbCrLf
-            ' @SlipNo here holds the value from the last FETCH of the cursor above.
+            ' @SlipNo here holds the slip number, set before the cursor and kept by its FETCHes.
             strSQL = strSQL & "DELETE FROM [pay-main]  WHERE [Pay No] = @SlipNo                                               " & vbCrLf
             strSQL = strSQL & "-----------------------------------------------------------------------                   " & vbCrLf
             strSQL = strSQL & "PRINT @SlipNo + ' 출금 전표 삭제됨..'                                                     " & vbCrLf
@@ -1367,6 +1369,7 @@ Public Class fmSlipMoneyOut
 
                 Catch ex As Exception
                 End Try
+                StartEditValue = txtClientName.Text.Trim
 
             Case "txtProductionRequest"
 

@@ -400,7 +400,7 @@ Public Class fmSlipNorravia
             ' An empty ReciveValue1 means the search was cancelled. The old text is put back and
             ' the edit stays open.
             If ReciveValue1 = "" Then
-                fGrid.Editor.Text = StartEditValue
+                fGrid.Editor.Text = "" & fGrid(e.Row, e.Col)
                 e.Cancel = True
             Else
                 ' The row is reset first so values from a previous item on this line do not
@@ -1443,7 +1443,7 @@ Public Class fmSlipNorravia
                         ' Changing the date reloads the day list through dtSlipDate_ValueChanged.
                         dtSlipDate.Value = ReciveValue1
                         Try
-                            Add_Emp_His(Uid, "매입전표_날짜이동", "buy", "전표번호 ( " & lblSlipCode.Text & " ) 날짜이동 성공")
+                            Add_Emp_His(Uid, "매입전표_날짜이동", "buy", "전표번호 ( " & formSendSlipNo & " ) 날짜이동 성공")
                         Catch ex As Exception
 
                         End Try

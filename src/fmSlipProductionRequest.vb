@@ -38,10 +38,12 @@ Public Class fmSlipProductionRequest
         End If
 
         Try
-            ' And does not short-circuit, so row 1 is read even when the grid has fewer rows; the
-            ' Try below absorbs that. Rows.Count = 2 is the layout SlipInit leaves: a header plus
-            ' one blank data row.
-            If fGrid.Rows.Count = 2 And IsNothing(fGrid.Item(1, "품목코드")) Then
+            ' Every data row is scanned, so a grid holding only rows without an item code, however
+            ' many, counts as having no items.
+            For i = 1 To fGrid.Rows.Count - 1
+                If Not IsNothing(fGrid.Item(i, "품목코드")) Then result = True
+            Next i
+            If result = False Then
                 InputDataOK = False
                 MessageBox.Show("의뢰내역이 없습니다. 최소 한개 이상의 품목을 선택하세요." & vbNewLine & vbNewLine & _
                                 "품목을 선택하지 않고 전표를 저장할 수 없습니다.", "내역 에러", _
@@ -457,8 +459,9 @@ Public Class fmSlipProductionRequest
             lblClientCode.Text = formSendKey
             txtClientName.Text = formSendName
             txtClientName.Focus()
-            ' Focusing the box first records the preset name as StartEditValue. Leaving it then
-            ' finds no change, so the client search is skipped.
+            StartEditValue = txtClientName.Text.Trim
+            ' The preset name is recorded as StartEditValue. Leaving the box then finds no change,
+            ' so the client search is skipped.
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
             '-----------------------------------------------------------------------------
         ElseIf formSendSlipNo <> "" Then
@@ -637,9 +640,9 @@ Public Class fmSlipProductionRequest
     Private Sub btnSave_Click(sender As Object, e As System.EventArgs) Handles btnSave.Click
         '-------------------------------------------------------------------------------------------------------------------
 
-        If InputDataOK() = False Then Exit Sub
         ' Moving focus off the current input first ends any open grid edit or text box validation.
         btnSave.Focus()
+        If InputDataOK() = False Then Exit Sub
         '-------------------------------------------------------------------------------------------------------------------
         If lblSlipCode.Text.Trim <> "" Then
             '-------------------------------------------------------------------------------------------------------------------
@@ -1112,9 +1115,9 @@ Public Class fmSlipProductionRequest
             ' are :mi:ss. For example, 14:05:09 is stored as '오후 02:05:09'; hour 12 becomes 오후 00
             ' and hour 0 becomes 오전 00.
             strSql += "                 WHEN  SUBSTRING( CONVERT(NVARCHAR, @CURDATETIME,120) ,12 , 2 ) >= 12 THEN        " & vbNewLine
-            strSql += "                     '오후 ' + RIGHT( '0' +  ( CONVERT( INT,  SUBSTRING( CONVERT(NVARCHAR, @CURDATETIME,120) ,12 , 2 ) ) - 12  ) , 2)  + RIGHT( CONVERT(NVARCHAR, @CURDATETIME,120) , 6 )  " & vbNewLine
+            strSql += "                     '오후 ' + RIGHT( '0' + CONVERT( NVARCHAR, ( CONVERT( INT,  SUBSTRING( CONVERT(NVARCHAR, @CURDATETIME,120) ,12 , 2 ) ) - 12  ) ) , 2)  + RIGHT( CONVERT(NVARCHAR, @CURDATETIME,120) , 6 )  " & vbNewLine
             strSql += "                 ELSE                                                                                                                                                                      " & vbNewLine
-            strSql += "                     '오전 ' + RIGHT( '0' +  ( CONVERT( INT,  SUBSTRING( CONVERT(NVARCHAR, @CURDATETIME,120) ,12 , 2 ) ) ) , 2)  + RIGHT( CONVERT(NVARCHAR, @CURDATETIME,120) , 6 )        " & vbNewLine
+            strSql += "                     '오전 ' + RIGHT( '0' + CONVERT( NVARCHAR, ( CONVERT( INT,  SUBSTRING( CONVERT(NVARCHAR, @CURDATETIME,120) ,12 , 2 ) ) ) ) , 2)  + RIGHT( CONVERT(NVARCHAR, @CURDATETIME,120) , 6 )        " & vbNewLine
             strSql += "             END                                                -- 작성일시                       " & vbNewLine
             strSql += "           ,'" & SqlQuote(lblClientCode.Text.Trim) & "'                   -- 업체코드     " & vbNewLine
             strSql += "           ,'" & SqlQuote(txtSiteName.Text.Trim) & "'                     -- 현장명       " & vbNewLine

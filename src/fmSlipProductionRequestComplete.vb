@@ -1250,6 +1250,8 @@ Public Class fmSlipProductionRequestComplete
                         fGrid.Rows.Count = 1          '--헤더를 제외한 나머지 행 삭제..                                
                         fGrid.Clear(ClearFlags.Content)
                         fGrid.Rows.Add()
+                    ElseIf Not IsNothing(fGrid.Item(fGrid.Rows.Count - 1, "품목코드")) Then
+                        fGrid.Rows.Add()
                     End If
                     Do While OleRdr.Read
                         fGrid.Item(fGrid.Rows.Count - 1, "품목코드") = OleRdr.Item("품목코드")

@@ -281,7 +281,7 @@ Public Class fmSlipResultClientGdsMechMonth
         Dim sendFileStr As String
 
         Dim res As DialogResult = fsave.ShowDialog()
-        sendFileStr = "매출거래처(" & lblClientName.Text & ")의_품목별_" & Me.udResultYear.Value.ToString & "월간_일별매출집계표.XLSX"
+        sendFileStr = "매출거래처(" & lblClientName.Text & ")의_품목별_" & Me.udResultYear.Value.ToString & "년" & cbResultMonth.SelectedItem.ToString & "월간_일별매출집계표.XLSX"
         If res = Windows.Forms.DialogResult.OK Then
 
             Try

@@ -37,6 +37,7 @@ Public Class fmSlipResultClientGdsMechYear
     End Sub
 
     Private Sub SubTotalCalc()
+        fGrid.Subtotal(AggregateEnum.Clear)
         If chkSumPosTop.Checked = True Then
             fGrid.SubtotalPosition = SubtotalPositionEnum.AboveData
         Else

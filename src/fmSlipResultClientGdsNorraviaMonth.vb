@@ -105,6 +105,7 @@ Public Class fmSlipResultClientGdsNorraviaMonth
     ''' column. Its position follows the checkbox.
     ''' </summary>
     Private Sub SubTotalCalc()
+        fGrid.Subtotal(AggregateEnum.Clear)
         If chkSumPosTop.Checked = True Then
             fGrid.SubtotalPosition = SubtotalPositionEnum.AboveData
         Else

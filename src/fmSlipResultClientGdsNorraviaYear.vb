@@ -44,6 +44,8 @@ Public Class fmSlipResultClientGdsNorraviaYear
         End If
 
 
+        fGrid.Subtotal(AggregateEnum.Clear)
+
         For Each col As Column In fGrid.Cols
             Try
                 ' InStr returns the match position, so any nonzero result counts as True. Only
@@ -120,8 +122,11 @@ Public Class fmSlipResultClientGdsNorraviaYear
             Catch ex As Exception
                 MessageBox.Show("파일저장실패 : " & ex.Message)
             Finally
+                dlgSaveFile.Dispose()
                 dlgSaveFile = Nothing
             End Try
+        Else
+            dlgSaveFile.Dispose()
         End If
     End Sub
 

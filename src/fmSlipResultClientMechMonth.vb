@@ -98,6 +98,8 @@ Public Class fmSlipResultClientMechMonth
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(AggregateEnum.Clear)
+
 
         For Each cCol As Column In fGrid.Cols
             Try

@@ -20,6 +20,7 @@ Public Class fmSlipResultClientMechYear
             업체별년간월별매출집계표TableAdapter.Fill(LightERPDataSet.업체별년간월별매출집계표, udResultYear.Value.ToString())
         Catch ex As Exception
             Debug.Print(ex.Message)
+            MessageBox.Show("조회 실패 : " + ex.Message, "오류", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         fGrid.AutoResize = True
@@ -34,6 +35,8 @@ Public Class fmSlipResultClientMechYear
         Else
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
+
+        fGrid.Subtotal(AggregateEnum.Clear)
 
         For Each c As C1.Win.C1FlexGrid.Column In fGrid.Cols
             Try
@@ -96,8 +99,11 @@ Public Class fmSlipResultClientMechYear
             Catch ex As Exception
                 MessageBox.Show("파일저장실패 : " + ex.Message)
             Finally
+                fDialog.Dispose()
                 fDialog = Nothing
             End Try
+        Else
+            fDialog.Dispose()
         End If
     End Sub
 

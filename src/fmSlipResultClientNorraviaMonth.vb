@@ -106,6 +106,8 @@ Public Class fmSlipResultClientNorraviaMonth
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(AggregateEnum.Clear)
+
         Dim col As Column
         For Each col In fGrid.Cols
             Try

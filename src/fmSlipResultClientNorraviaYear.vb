@@ -20,7 +20,8 @@ Public Class fmSlipResultClientNorraviaYear
         Try
             업체별년간월별매입집계표TableAdapter.Fill(LightERPDataSet.업체별년간월별매입집계표, udResultYear.Value.ToString)
         Catch ex As Exception
-
+            MessageBox.Show("조회 실패 : " & ex.Message)
+            Exit Sub
         End Try
         fGrid.AutoResize = True
         fGrid.AutoSizeCols()
@@ -34,6 +35,7 @@ Public Class fmSlipResultClientNorraviaYear
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Clear)
         For Each clm As C1.Win.C1FlexGrid.Column In fGrid.Cols
             Try
                 If InStr(clm.Name, "구매액") <> 0 Then

@@ -60,12 +60,11 @@ Public Class fmSlipResultMechMonth
         '//  row count 리셋
         fGrid.Rows.Count = 1
         fGrid.AutoGenerateColumns = True
-        ' The query runs here. The inputs are disabled and the wait cursor shown only after it
-        ' returns.
-        bindingSource1.DataSource = GetData(MakeQryStr)
+        ' The inputs are disabled and the wait cursor shown before the query runs.
         Cursor = Cursors.WaitCursor
         GroupBox1.Enabled = False
         btnSaveXls.Enabled = False
+        bindingSource1.DataSource = GetData(MakeQryStr)
 
         ' Number format, totals and column visibility can only be set once the columns exist after
         ' binding.
@@ -121,6 +120,7 @@ Public Class fmSlipResultMechMonth
 
         '/////////////////////////////////////////////////////////
 
+        fGrid.Subtotal(AggregateEnum.Clear)
         Dim objCol As Column
         For Each objCol In fGrid.Cols
             Try

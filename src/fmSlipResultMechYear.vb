@@ -105,6 +105,7 @@ Public Class fmSlipResultMechYear
             fGrid.SubtotalPosition = C1.Win.C1FlexGrid.SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Clear)
         For Each c As C1.Win.C1FlexGrid.Column In fGrid.Cols
             Try
                 If InStr(c.Name, "판매액", CompareMethod.Text) <> 0 Then

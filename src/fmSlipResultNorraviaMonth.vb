@@ -382,6 +382,7 @@ Public Class fmSlipResultNorraviaMonth
 
         ' The position has to be set before Subtotal is called so the total row is placed
         ' accordingly.
+        fGrid.Subtotal(AggregateEnum.Clear)
         If chkSumPosTop.Checked = True Then
             fGrid.SubtotalPosition = SubtotalPositionEnum.AboveData
         Else

@@ -31,6 +31,7 @@ Public Class fmSlipResultNorraviaYear
             fGrid.SubtotalPosition = SubtotalPositionEnum.BelowData
         End If
 
+        fGrid.Subtotal(AggregateEnum.Clear)
         For Each ACol In fGrid.Cols
             Try
                 ' Only columns whose name contains 구매액 are summed, and Option Compare Text makes
@@ -100,8 +101,11 @@ Public Class fmSlipResultNorraviaYear
             Catch ex As Exception
                 MessageBox.Show("파일저장실패 : " & ex.Message)
             Finally
+                dlgFolder.Dispose()
                 dlgFolder = Nothing
             End Try
+        Else
+            dlgFolder.Dispose()
         End If
     End Sub
 

@@ -192,9 +192,9 @@ Public Class fmSlipResultProductionRequest
         If e.Row < fGrid.Rows.Fixed OrElse e.Col < fGrid.Cols.Fixed Then Return
 
         Try
-            If fGrid.Cols(e.Col).Name = "GDS_CNT" Then
+            If fGrid.Cols(e.Col).Name = "GDS_REQUEST_CNT" OrElse fGrid.Cols(e.Col).Name = "GDS_COMPLETE_CNT" Then
 
-                If fGrid.Item(e.Row, "GDS_CNT") < 0 Then
+                If fGrid.Item(e.Row, e.Col) < 0 Then
                     e.Style = fGrid.Styles("CRITICAL1")
                 End If
             End If

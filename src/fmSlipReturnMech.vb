@@ -455,9 +455,9 @@ Public Class fmSlipReturnMech
             btnNew_Click(sender, e)
             Me.lblClientCode.Text = formSendKey
             Me.txtClientName.Text = formSendName
-            ' The text is set before the focus, so GotFocus records formSendName in StartEditValue
-            ' and moving on does not open the client lookup.
+            ' StartEditValue records formSendName, so moving on does not open the client lookup.
             Me.txtClientName.Focus()
+            StartEditValue = Me.txtClientName.Text
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
         ElseIf formSendSlipNo <> "" Then
             ' Setting the date fires ValueChanged, which refills the day list before FindRow
@@ -562,13 +562,13 @@ Public Class fmSlipReturnMech
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ' Taking focus away from the current control raises its Validating before the data is
+        ' checked and the SQL is built.
+        btnSave.Focus()
+
         If Not InputDataOK() Then
             Exit Sub
         End If
-
-        ' Taking focus away from the current control raises its Validating before the SQL is
-        ' built.
-        btnSave.Focus()
 
         ' A slip code means the slip was loaded from the list, so it is updated and needs MOD
         ' permission. Otherwise it is new and needs ADD.

@@ -180,6 +180,7 @@ Public Class fmSlipStorageOUT
                 ActionBtn = True
             End If
         Catch ex As Exception
+            MessageBox.Show("출고 전표 검색이 실패하였습니다." & vbNewLine & ex.Message, "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -372,7 +373,7 @@ Public Class fmSlipStorageOUT
                     OleRdr.Close()
             End Select
         Catch ex As Exception
-
+            MessageBox.Show("부서 목록을 불러오지 못했습니다." & vbNewLine & ex.Message, "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

@@ -58,7 +58,7 @@ Public Class fmUpdateHistory
             Me.rtxtBox.LoadFile(Application.StartupPath & "\new.rtf")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Me.Dispose()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
         End Try
     End Sub
 

@@ -299,7 +299,7 @@ Public Class fmInfoBaseGdsPartsStock
             Case Keys.Delete '현재 줄의 내용을 원래 내용으로 변환
                 If MessageBox.Show("현재 줄을 변경전 값으로 초기하 하시겠습니까?", "현재줄 초기화", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
                     MessageBoxDefaultButton.Button2) = DialogResult.OK Then
-                    Call RestoreRow(fGrid.Row)
+                    If fGrid.Row >= fGrid.Rows.Fixed Then Call RestoreRow(fGrid.Row)
                 End If
         End Select
     End Sub

@@ -89,6 +89,7 @@ Friend Module modDatabase
         Catch ex As Exception
         End Try
 
+        If OleCon Is Nothing Then OleCon = New OleDbConnection
         '기존 접속이 있을경우 접속을해제..
         If OleCon.State = ConnectionState.Open Then
             OleCon.Close()
@@ -173,6 +174,14 @@ Friend Module modDatabase
 
         End Try
 
+    End Sub
+
+    Private Sub RollbackOleTrans()
+        Try
+            If OleTrans IsNot Nothing Then OleTrans.Rollback()
+        Catch ex As Exception
+            Debug.Print(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -271,7 +280,7 @@ Friend Module modDatabase
             'ExecuteScalar()메소드는 첫번째 행의 첫번째 열에서 값을 구해서 리턴
             'ExecuteScalar()는 데이터 갱신, 스칼라 값 액세스(집계함수 같은거사용)
         Catch ex As OleDbException
-            OleTrans.Rollback()
+            RollbackOleTrans()
 
             Select Case ex.ErrorCode
                 Case -2147217873
@@ -283,7 +292,7 @@ Friend Module modDatabase
             End Select
 
         Catch ex As Exception
-            OleTrans.Rollback()
+            RollbackOleTrans()
             System.Diagnostics.Debug.Print(ex.Message)
             MessageBox.Show("에러 :" & ex.Message)
         End Try
@@ -335,7 +344,7 @@ Friend Module modDatabase
             'ExecuteScalar()는 데이터 갱신, 스칼라 값 액세스(집계함수 같은거사용)
             RunQryInsert = 0
         Catch ex As OleDbException
-            OleTrans.Rollback()
+            RollbackOleTrans()
 
             Select Case ex.ErrorCode
                 Case -2147217873
@@ -349,7 +358,7 @@ Friend Module modDatabase
             End Select
 
         Catch ex As Exception
-            OleTrans.Rollback()
+            RollbackOleTrans()
             Debug.Print(ex.Message)
             MessageBox.Show("에러 :" & ex.Message)
             RunQryInsert = -1
@@ -389,7 +398,7 @@ Friend Module modDatabase
             OleTrans.Commit()
             RunQryDelete = 1
         Catch ex As Exception
-            OleTrans.Rollback()
+            RollbackOleTrans()
             MessageBox.Show("삭제작업이 실패하였습니다.", "삭제 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
             RunQryDelete = -1
@@ -426,7 +435,7 @@ Friend Module modDatabase
             OleTrans.Commit()
             RunQryUpdate = 0
         Catch ex As OleDbException
-            OleTrans.Rollback()
+            RollbackOleTrans()
             Select Case ex.ErrorCode
                 ' No message is shown for this code, so the caller has to tell the user.
                 Case -2147217833
@@ -437,7 +446,7 @@ Friend Module modDatabase
                     RunQryUpdate = -1
             End Select
         Catch ex As Exception
-            OleTrans.Rollback()
+            RollbackOleTrans()
             MessageBox.Show("갱신작업이 실패하였습니다.", "갱신 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
             RunQryUpdate = -1
@@ -475,7 +484,7 @@ Friend Module modDatabase
             OleTrans.Commit()
             RunQueryExecute = 0
         Catch ex As OleDbException
-            OleTrans.Rollback()
+            RollbackOleTrans()
 
             Select Case ex.ErrorCode
                 Case -2147217873
@@ -491,7 +500,7 @@ Friend Module modDatabase
                     RunQueryExecute = -1
             End Select
         Catch ex As Exception
-            OleTrans.Rollback()
+            RollbackOleTrans()
             MessageBox.Show("데이터베이스 작업이 실패하였습니다.", "OLEDB 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
             RunQueryExecute = -1

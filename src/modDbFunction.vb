@@ -33,6 +33,7 @@ Module modDbFunction
         Catch ex As Exception
             MessageBox.Show("미수금 검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
         End Try
         ' Cleared outside the Try so that even a failed lookup leaves no parameter for the next
         ' command.
@@ -65,6 +66,7 @@ Module modDbFunction
         Catch ex As Exception
             MessageBox.Show("미지급 검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
         End Try
         OleCmd.Parameters.Clear()
 

@@ -17,6 +17,7 @@ Module modDrawFunc
 
             End If
             e.Graphics.DrawLine(vPen, xyArrayPos1.X, xyArrayPos1.Y, xyArrayPos2.X, xyArrayPos1.Y)
+            vPen.Dispose()
         Catch ex As Exception
 
         End Try
@@ -49,6 +50,7 @@ Module modDrawFunc
             If tVisibleBottom = True Then ' 아래쪽 라인 
                 e.Graphics.DrawLine(vPen, xyArrayPos1.X, xyArrayPos2.Y, xyArrayPos2.X, xyArrayPos2.Y)   ' 인쇄영역 아래
             End If
+            vPen.Dispose()
         Catch ex As Exception
 
         End Try
@@ -84,9 +86,13 @@ Module modDrawFunc
             Dim height As Integer = xyPos2.Y - (posY + 2)
 
             Dim rImageRect As New Rectangle(PosX, posY, width, height)
-            e.Graphics.DrawImage(vBarCode.Image, rImageRect)
+            Using barImage As Image = vBarCode.Image
+                e.Graphics.DrawImage(barImage, rImageRect)
+            End Using
         Catch ex As Exception
 
+        Finally
+            vBarCode.Dispose()
         End Try
     End Sub
 
@@ -134,11 +140,14 @@ Module modDrawFunc
         ' Empty or null text stops here, after the border, so blank cells still get their box.
         If String.IsNullOrEmpty(txtStr) Then Exit Sub
 
+        Dim itemFont As Font = Nothing
+        Dim TextBoxBrush As SolidBrush = Nothing
+        Dim sf As StringFormat = Nothing
         Try
-            Dim itemFont As Font = New Font(txtFontName, txtFontSize, txtFontStyle)
-            Dim TextBoxBrush As New SolidBrush(txtFontColor)
+            itemFont = New Font(txtFontName, txtFontSize, txtFontStyle)
+            TextBoxBrush = New SolidBrush(txtFontColor)
             Dim txtBound As Rectangle = New Rectangle(New Point(xyArrayPos1.X, xyArrayPos1.Y), New Size(xyArrayPos2.X - xyArrayPos1.X, xyArrayPos2.Y - xyArrayPos1.Y))
-            Dim sf As New StringFormat(StringFormatFlags.NoClip)
+            sf = New StringFormat(StringFormatFlags.NoClip)
 
             '"Vertical Writing"
             If txtDrawVertial = True Then
@@ -153,6 +162,7 @@ Module modDrawFunc
             ' of 3 or less makes the Font constructor throw, so the text is skipped.
             vStringSize = e.Graphics.MeasureString(txtStr, itemFont)
             If vStringSize.Width > txtBound.Width Then
+                itemFont.Dispose()
                 itemFont = Nothing
                 itemFont = New Drawing.Font(txtFontName, txtFontSize - 3, txtFontStyle)
             End If
@@ -193,6 +203,10 @@ Module modDrawFunc
 
         Catch ex As Exception
 
+        Finally
+            If itemFont IsNot Nothing Then itemFont.Dispose()
+            If TextBoxBrush IsNot Nothing Then TextBoxBrush.Dispose()
+            If sf IsNot Nothing Then sf.Dispose()
         End Try
 
     End Sub

@@ -17,6 +17,7 @@ Namespace C1.Win.C1BarCode
     End Enum
 
     Public Class C1BarCode
+        Inherits System.ComponentModel.Component
         Public Property Text As String = ""
         Public Property CodeType As CodeTypeEnum = CodeTypeEnum.Code128
         ''' <summary>Prints the encoded text under the bars.</summary>

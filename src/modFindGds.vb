@@ -49,6 +49,7 @@ Module modFindGds
                     OleRdr.Close()
             End Select
         Catch ex As Exception
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
             MessageBox.Show("검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
         End Try
@@ -107,6 +108,7 @@ Module modFindGds
                     OleRdr.Close()
             End Select
         Catch ex As Exception
+            If OleRdr IsNot Nothing AndAlso Not OleRdr.IsClosed Then OleRdr.Close()
             MessageBox.Show("검색이 실패하였습니다.", "검색 실패", MessageBoxButtons.OK, MessageBoxIcon.Error)
             MessageBox.Show(ex.Message)
         End Try

@@ -110,9 +110,8 @@ Module modFormFunction
             Dim v1 As Date
             v1 = DateAdd(DateInterval.Month, 1, v)
             v1 = DateAdd(DateInterval.Day, -1, CDate(v1.ToString("yyyy-MM-01")))
-            ' The short date format follows the current culture, so the result may not match
-            ' the yyyy-MM-dd form of the default.
-            DateLastDayOfString = v1.ToShortDateString
+            ' The result uses the yyyy-MM-dd form of the default, whatever the current culture.
+            DateLastDayOfString = v1.ToString("yyyy-MM-dd")
         Catch ex As Exception
             Debug.Print(ex.Message.ToString)
         End Try
@@ -142,7 +141,10 @@ Module modFormFunction
         fmRemindUnitPrice.ShowDialog()
     End Sub
     Public Sub ClipboardSet(ByVal txt As String)
-        ' SetText throws on an empty string, so whitespace-only text fails after Trim.
+        ' SetText throws on an empty string, so empty or whitespace-only text is not copied.
+        If txt.Trim = "" Then
+            Exit Sub
+        End If
         My.Computer.Clipboard.SetText(txt.Trim, TextDataFormat.Text)
     End Sub
     Public Function ClipboardGet() As String

@@ -7,9 +7,9 @@ Module modGlobalFunction
     ''' </summary>
     Function InStringCount(ByVal str As String, ByVal pattern As String) As Integer
         Dim rtn As Integer = 0
-        Debug.Print(System.Text.RegularExpressions.Regex.Matches(str, pattern).Count)
         Try
             rtn = System.Text.RegularExpressions.Regex.Matches(str, pattern).Count
+            Debug.Print(rtn)
         Catch ex As Exception
             GoTo ERROR1
         End Try
@@ -99,7 +99,11 @@ ERROR1:
     Function Reg_Get_Value(rKey1 As String, rKey2 As String, sVal As String, dVal As String) As String
         Dim rtn As String
         Try
-            rtn = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(rKey1).OpenSubKey(rKey2).GetValue(sVal)
+            Using rk1 As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(rKey1)
+                Using rk2 As Microsoft.Win32.RegistryKey = rk1.OpenSubKey(rKey2)
+                    rtn = rk2.GetValue(sVal)
+                End Using
+            End Using
             ' The subkey exists but the value is missing, so the default is stored before it is
             ' returned.
             If IsNothing(rtn) = True Then
@@ -118,9 +122,13 @@ ERROR1:
     Sub Reg_Set_Value(rKey1 As String, rKey2 As String, sVal As String, dVal As String)
         Dim rk_ As Microsoft.Win32.RegistryKey
         Try
-            rk_ = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(rKey1).CreateSubKey(rKey2)
-            rk_.SetValue(sVal, dVal)
-            rk_.Close()
+            Using rk1 As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(rKey1)
+                rk_ = rk1.CreateSubKey(rKey2)
+            End Using
+            Using rk_
+                rk_.SetValue(sVal, dVal)
+                rk_.Close()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, "레지스트리 오류 / 사용함수:Reg_Set_Value")
         End Try
@@ -557,7 +565,7 @@ ERROR1:
         ' No extension is appended, so a name typed without .xlsx is saved exactly as typed.
         myFile.AddExtension = False
         myFile.DefaultExt = "xlsx"
-        myFile.Filter = "xlsx files (*.xlsx)|"
+        myFile.Filter = "xlsx files (*.xlsx)|*.xlsx"
         myFile.FilterIndex = 1
         myFile.RestoreDirectory = True
         myFile.FileName = fname

@@ -433,7 +433,9 @@ Public Class BaseDataTests
                                Dim g = CType(c("fGrid"), C1.Win.C1FlexGrid.C1FlexGrid)
                                CType(c(If(TypeOf f Is fmFindSite, "txtFindName", "txtClientName")), Control).Text = text
                                CType(c("btnFind"), Button).PerformClick()
-                               ' The lists fill from row 0 (under the header) on and pick only from row 1, so each search has two hits.
+                               ' Each search has two hits, listed under the header, which keeps its caption.
+                               Assert.Equal(3, g.Rows.Count)
+                               Assert.DoesNotContain(text, Convert.ToString(g(0, If(TypeOf f Is fmFindSite, "현장명", "업체명"))))
                                g.Row = 1
                                Dim name = Convert.ToString(g(1, If(TypeOf f Is fmFindSite, "현장명", "업체명")))
                                CType(c("btnSelect"), Button).PerformClick()

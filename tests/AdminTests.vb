@@ -1,6 +1,6 @@
 Imports LightERP
 
-''' <summary>Admin, settings and help jobs (issue 15): users and permissions, password, registration, settings, database, reports, help.</summary>
+''' <summary>Admin, settings and help jobs: users and permissions, password, registration, settings, database, reports, help.</summary>
 Public Class AdminTests
 
     Private Const AdminId As String = "user"
@@ -224,7 +224,7 @@ Public Class AdminTests
                       End Function)
     End Function
 
-    ''' <summary>Grid fonts (issue 27): the report grids' default, 굴림 10, shows its text in the settings dialog's sample grid at
+    ''' <summary>Grid fonts: the report grids' default, 굴림 10, shows its text in the settings dialog's sample grid at
     ''' once and, saved, in a report's grid; the largest size offered, 25, shows in the slip grids' sample.</summary>
     <Fact>
     Public Sub GridFontSizesShowTheirText()

@@ -82,7 +82,7 @@ Friend Module Screens
     End Sub
 End Module
 
-''' <summary>Base data jobs (issue 14): items, BOM, suppliers, opening balances, bulk input and the lookup dialogs.</summary>
+''' <summary>Base data jobs: items, BOM, suppliers, opening balances, bulk input and the lookup dialogs.</summary>
 Public Class BaseDataTests
 
     Private Shared Function NewItem(name As String, Optional danjong As Boolean = False, Optional up As Integer = 0, Optional account As String = "제품") As String

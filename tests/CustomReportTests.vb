@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 16's conditional report (fmCustomConditionReport) and receivables/payables per company (fmMisuMiji), on the tests' own rows
+''' The conditional report (fmCustomConditionReport) and receivables/payables per company (fmMisuMiji), on the tests' own rows
 ''' with the figures worked out by hand.
 ''' </summary>
 Public Class CustomReportTests

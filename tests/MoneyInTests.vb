@@ -1,4 +1,4 @@
-''' <summary>Receipts (issue 11): fmSlipMoneyIn, money received from a sales client.</summary>
+''' <summary>Receipts: fmSlipMoneyIn, money received from a sales client.</summary>
 Public Class MoneyInTests
 
     ''' <summary>A receipt of cash and a bill (due date, bank): new, save, reopen from the day list, modify, delete.</summary>

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Production jobs (issue 13): production requests and their print, completions, request remainders.</summary>
+''' <summary>Production jobs: production requests and their print, completions, request remainders.</summary>
 Public Class ProductionTests
     Private Shared ReadOnly Handler As Action(Of Object, String, Object()) = Sub(f, n, a) PurchaseTests.Handler(f, n, a)
 

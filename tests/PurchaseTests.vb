@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-''' <summary>Purchase jobs (issue 12): purchase orders, purchase slips and their print, payments, order remainders.</summary>
+''' <summary>Purchase jobs: purchase orders, purchase slips and their print, payments, order remainders.</summary>
 Public Class PurchaseTests
 
     ''' <summary>Runs a form's own (private) handler, as the key or control event would.</summary>
@@ -349,7 +349,7 @@ Public Class PurchaseTests
         Next
     End Sub
 
-    ''' <summary>F7 on a purchase slip with none loaded (issue 27): the statement's header query compares 구매일 with '', which the
+    ''' <summary>F7 on a purchase slip with none loaded: the statement's header query compares 구매일 with '', which the
     ''' stand-in answers as SQL Server does (no rows); each failure box shows once, and the empty preview closes.</summary>
     <Fact>
     Public Sub PurchaseSlip_PrintWithNoSlipShowsEachFailureOnce()

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports C1.Win.C1FlexGrid
 
 ''' <summary>
-''' Report jobs (issue 16) on slips of May and July of a year from 1901 on, made by the tests' own INSERTs, with the figures worked out by hand:
+''' Report jobs on slips of May and July of a year from 1901 on, made by the tests' own INSERTs, with the figures worked out by hand:
 ''' sales 5/3 client A: product G1 3 x 1000, goods G2 2 x 500; 5/28 client B: G1 5 x 1000; 7/2 A: G2 4 x 500;
 ''' return 5/21 A: G1 1 x 1000; receipt 5/25 A: 2000; purchases 5/10 supplier: G1 10 x 400, part P1 20 x 100; 7/8: P1 5 x 100;
 ''' production 5/15: G1 6 made, P1 4 used; May opening: G1 7, P1 3 in stock, A owes 1000.

@@ -1,4 +1,4 @@
-''' <summary>Sales returns (issue 11): the return slip (fmSlipReturnMech).</summary>
+''' <summary>Sales returns: the return slip (fmSlipReturnMech).</summary>
 Public Class SalesReturnTests
 
     Private Shared Function Sql(q As String, ParamArray ps() As Object) As Object

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
 
-''' <summary>Sales jobs (issue 11): sales slips and their statement, sales returns, receipts.</summary>
+''' <summary>Sales jobs: sales slips and their statement, sales returns, receipts.</summary>
 Public Class SalesTests
 
     ''' <summary>What the test's user picks in the next modal windows, by window type name.</summary>

@@ -857,11 +857,7 @@ Public Class fmCustomConditionReport
                         Case Else
                             ' Every value is written as a quoted literal, e.g. "[수량] >= '10'",
                             ' with single quotes doubled, e.g. "[품명] = 'O''Ring'".
-                            If IsNumeric(grdCondition.Item(lp, "조건값")) Then
-                                SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " '" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "'"
-                            Else
-                                SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " '" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "'"
-                            End If
+                            SQL = SQL & "    " & QuoteFieldName(CStr(grdCondition.Item(lp, "필드"))) & " " & grdCondition.Item(lp, "조건") & " '" & Replace(grdCondition.Item(lp, "조건값"), "'", "''") & "'"
                     End Select
 
                 End If

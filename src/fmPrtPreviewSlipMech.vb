@@ -964,7 +964,7 @@ Public Class fmPrtPreviewSlipMech
         Dim g As Graphics = e.Graphics
         ' Mono's printer graphics (not its preview) ignore PageScale and set text in points whatever
         ' the page unit; there, points scaled by 0.72 stand for the 1/100 inch the page is laid out in.
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not prtDoc.PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point : g.ScaleTransform(0.72F, 0.72F)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not prtDoc.PrintController.IsPreview Then g.PageUnit = GraphicsUnit.Point : g.ResetTransform() : g.ScaleTransform(0.72F, 0.72F)
         ' Incremented before drawing so the label shows 1-based pages. It must be 0 before each
         ' print pass, or the page label and the HasMorePages test go off.
         CurrentPage += 1

@@ -13,6 +13,7 @@ Partial Public Class fmPrtPreviewSlipNorravia
     Private Sub DrawSlipSubInfoHalf(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim SqlStr As String
         Dim i As Integer
+        Dim n As Integer
         Dim GDS_SALE_PRICE_TOTAL_SUM As Decimal
         Dim GDS_SALE_PRICE_TAX_TOTAL_SUM As Decimal
 
@@ -61,24 +62,29 @@ Partial Public Class fmPrtPreviewSlipNorravia
                     Qr2DBarCodeString = ""
 
                     While OleRdr.Read()
+                        ' Page rCnt lists rows ListLineCnt * (rCnt - 1) + 1 to ListLineCnt * rCnt; a
+                        ' row after them sends the rest to the next page. Every row adds to the totals.
+                        n = n + 1
+                        If n > ListLineCnt * rCnt Then isMorePages = True
+                        If n > ListLineCnt * (rCnt - 1) And Not isMorePages Then
+                            ' i starts at 0 and is raised before drawing, so the first item lands on
+                            ' row 1.
+                            i = i + 1
 
-                        ' i starts at 0 and is raised before drawing, so the first item lands on
-                        ' row 1.
-                        i = i + 1
+                            ' Item i goes in grid row s1LIne + 39 + LineHeight * i and is one
+                            ' LineHeight tall. The columns are name 15–82, quantity 82–95, unit price
+                            ' 95–112 and amount 112–135. The next four calls repeat the same columns
+                            ' at s2Line for the second copy.
+                            DrawTextString(e, xyArray(15 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(82 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), CStr(OleRdr("GDS_NAME")), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleLeft, False, LineColorTop, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(82 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(95 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_CNT"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(95 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(112 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_UNIT_PRICE"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(112 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(135 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_SALE_PRICE_TOTAL"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
 
-                        ' Item i goes in grid row s1LIne + 39 + LineHeight * i and is one
-                        ' LineHeight tall. The columns are name 15–82, quantity 82–95, unit price
-                        ' 95–112 and amount 112–135. The next four calls repeat the same columns
-                        ' at s2Line for the second copy.
-                        DrawTextString(e, xyArray(15 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(82 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), CStr(OleRdr("GDS_NAME")), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleLeft, False, LineColorTop, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(82 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(95 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_CNT"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(95 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(112 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_UNIT_PRICE"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(112 + leftMargen, s1LIne + 39 + LineHeight * i), xyArray(135 + leftMargen, s1LIne + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_SALE_PRICE_TOTAL"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorTop, 1, False, True, True, True, True, False)
-
-                        DrawTextString(e, xyArray(15 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(82 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), CStr(OleRdr("GDS_NAME")), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleLeft, False, LineColorBottom, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(82 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(95 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_CNT"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(95 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(112 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_UNIT_PRICE"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
-                        DrawTextString(e, xyArray(112 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(135 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_SALE_PRICE_TOTAL"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(15 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(82 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), CStr(OleRdr("GDS_NAME")), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleLeft, False, LineColorBottom, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(82 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(95 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_CNT"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(95 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(112 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_UNIT_PRICE"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
+                            DrawTextString(e, xyArray(112 + leftMargen, s2Line + 39 + LineHeight * i), xyArray(135 + leftMargen, s2Line + 39 + LineHeight + LineHeight * i), Format(OleRdr("GDS_SALE_PRICE_TOTAL"), "#,##0"), "굴림체", TextColor, 9, FontStyle.Regular, ContentAlignment.MiddleRight, False, LineColorBottom, 1, False, True, True, True, True, False)
+                        End If
 
                         GDS_SALE_PRICE_TOTAL_SUM = GDS_SALE_PRICE_TOTAL_SUM + OleRdr("GDS_SALE_PRICE_TOTAL")
                         ' The query selects GDS_SALE_PRICE_TAX_TOTAL as the constant 0, so this
@@ -148,7 +154,7 @@ Partial Public Class fmPrtPreviewSlipNorravia
     Private Sub prtDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDoc.PrintPage
         ' Mono's printer graphics (not its preview) ignore PageScale and set text in points whatever
         ' the page unit; there, points scaled by 0.72 stand for the 1/100 inch the page is laid out in.
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not prtDoc.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not prtDoc.PrintController.IsPreview Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ResetTransform() : e.Graphics.ScaleTransform(0.72F, 0.72F)
         Try
             ' Colors are set first because every draw call below takes them.
             Call initColor(True)
@@ -162,14 +168,16 @@ Partial Public Class fmPrtPreviewSlipNorravia
             '꼬리 정보( 공급자 정보 )
             Call DrawSupplyCompanyInformationHalf(sender, e)
 
-            ' rCnt is set to 1 in Load and btnPrint, so after rendering this is the last page
-            ' index that btnLast and btnNext use.
+            ' rCnt is the page being drawn (1 in Load and btnPrint, and again after the last page),
+            ' so after rendering this is the last page index that btnLast and btnNext use.
             PageCnt = rCnt
             prtPrevewCtrl.StartPage = 0
 
-            ' While isMorePages is False, the document ends after this one sheet, which carries
-            ' both copies.
+            ' Each sheet carries both copies; while isMorePages is False, the document ends after
+            ' this one.
             e.HasMorePages = isMorePages
+            rCnt = IIf(isMorePages, rCnt + 1, 1)
+            isMorePages = False
         Catch ex As Exception
             MessageBox.Show("에러 : " & ex.Message, "출력 에러", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try

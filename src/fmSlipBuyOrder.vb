@@ -533,10 +533,10 @@ Public Class fmSlipBuyOrder
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' 전표 저장 메뉴 클릭...
-        If Not InputDataOK() Then Exit Sub
         ' Moving focus to the button lets the control being left run its Validating handler before
-        ' the SQL is built.
+        ' the input is checked and the SQL is built.
         btnSave.Focus()
+        If Not InputDataOK() Then Exit Sub
 
         ' A slip code means the slip was loaded from the list, so it is updated. Without one,
         ' MakeSqlNew makes a new number. Each path checks its own permission.

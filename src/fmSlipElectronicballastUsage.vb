@@ -1201,6 +1201,8 @@ NextRow:
                         fGrid.Rows.Count = 1
                         fGrid.Clear(C1.Win.C1FlexGrid.ClearFlags.Content)
                         fGrid.Rows.Add()
+                    ElseIf Not IsNothing(fGrid(fGrid.Rows.Count - 1, "품목코드")) Then
+                        fGrid.Rows.Add()
                     End If
 
                     Do While (OleRdr.Read = True)

@@ -4,9 +4,9 @@ Partial Public Class fmSlipMech
     '★★★★ 날짜목록 크기 조절 ★★★★
 
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
-        If Not InputDataOK() Then Exit Sub
-        ' This moves focus off any control still being edited before the save reads the form.
+        ' This moves focus off any control still being edited before the save checks and reads the form.
         btnSave.Focus()
+        If Not InputDataOK() Then Exit Sub
         ' An empty slip code means a new slip and needs ADD permission. Otherwise the slip is
         ' edited and needs MOD permission.
         If Trim(lblSlipCode.Text) <> "" Then 'Edit

@@ -54,6 +54,8 @@ Partial Public Class fmSlipMech
                         fGrid.Clear(ClearFlags.UserData)
                         'Blank Rows.
                         fGrid.Rows.Add()
+                    ElseIf Not IsNothing(fGrid(fGrid.Rows.Count - 1, "품목코드")) Then
+                        fGrid.Rows.Add()
                     End If
                     '
                     '

@@ -631,8 +631,8 @@ Public Class fmSlipMoneyOut
     Private Sub btnSave_Click(sender As Object, e As System.EventArgs) Handles btnSave.Click
         ' InputDataOK also trims the supplier code and note and refreshes the total label. The SQL
         ' is then built from those values.
-        If InputDataOK() = False Then Exit Sub
         btnSave.Focus()
+        If InputDataOK() = False Then Exit Sub
 
         '######################################################################################
         '# 현재 작성된 전표가 새로운건지 타당한지 에대한 검증

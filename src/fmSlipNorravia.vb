@@ -661,8 +661,8 @@ Public Class fmSlipNorravia
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        If Not InputDataOK() Then Exit Sub
         btnSave.Focus()
+        If Not InputDataOK() Then Exit Sub
         If lblSlipCode.Text.Trim <> "" Then
             '업데이트쿼리
             If Not UserPermission.P_SLIP_매입_MOD Then
@@ -1319,7 +1319,7 @@ Public Class fmSlipNorravia
     ''' <summary>
     ''' Copies order lines into the grid and returns the order number, or "" when nothing was
     ''' loaded; the caller writes the result into txtOrderNo. An empty ReciveValue2 takes every line
-    ''' of the order. Otherwise only lines whose subkey text occurs in ReciveValue2 are taken.
+    ''' of the order. Otherwise only lines whose subkey is one of its tab-separated keys are taken.
     ''' </summary>
     Private Function AddLoadOrderSlip(ByVal OrdSlipNo As String, ByVal OrdSlipSubKeys As String, ByVal LoadType As SlipListAddType) As String
         AddLoadOrderSlip = ""
@@ -1360,6 +1360,7 @@ Public Class fmSlipNorravia
                         fGrid.Rows.Add()
                         tmpRow = 1
                     Else
+                        If Not IsNothing(fGrid(fGrid.Rows.Count - 1, "품목코드")) Then fGrid.Rows.Add()
                         tmpRow = fGrid.Rows.Count - 1
                     End If
                     While (OleRdr.Read())
@@ -1379,7 +1380,7 @@ Public Class fmSlipNorravia
                             fGrid.Rows.Add()
 
                         Else
-                            If InStr(ReciveValue2, OleRdr("subkey")) Then
+                            If InStr(ReciveValue2 & vbTab, vbTab & OleRdr("subkey") & vbTab) Then
                                 txtSiteMemo.Text = OleRdr("현장명")
                                 fGrid(fGrid.Rows.Count - 1, "품목코드") = OleRdr("품목코드")
                                 fGrid(fGrid.Rows.Count - 1, "품명") = OleRdr("품명")

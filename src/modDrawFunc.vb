@@ -16,7 +16,7 @@ Module modDrawFunc
                 vPen.DashStyle = Drawing2D.DashStyle.Dot
 
             End If
-            e.Graphics.DrawLine(vPen, xyArrayPos1.X, xyArrayPos1.Y, xyArrayPos2.X, xyArrayPos1.Y)
+            e.Graphics.DrawLine(vPen, xyArrayPos1.X, xyArrayPos1.Y, xyArrayPos2.X, xyArrayPos2.Y)
             vPen.Dispose()
         Catch ex As Exception
 

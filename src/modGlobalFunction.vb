@@ -496,9 +496,8 @@ ERROR1:
                                 + "발생함수 : CalcCol" + vbCrLf _
                                 + "---------------------------------" + vbCrLf _
                                 + ex.Message)
-                ' A cell that cannot be added shows a message and restarts the running total at 0.
-                ' Later rows still add to it.
-                mysum = 0
+                ' A cell that cannot be added shows a message and is left out; the other rows still
+                ' add up.
             End Try
         Next
         rtn = mysum

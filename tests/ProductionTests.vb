@@ -191,6 +191,17 @@ Public Class ProductionTests
                    Handler(f, "fmSlipProductionRequestComplete_KeyDown", {f, New KeyEventArgs(Keys.F6)})
                    Assert.Equal(d(2), f.fGrid(1, "품목코드"))
                    f.fGrid(1, "생산량") = 2
+                   ' With the blank last line deleted, appending the request again (Yes) adds below the line, which keeps its 생산량.
+                   f.fGrid.Row = 2
+                   UI.Answers.Enqueue("OK")
+                   Handler(f, "fGrid_KeyDown", {f.fGrid, New KeyEventArgs(Keys.Delete)})
+                   UI.Answers.Enqueue("Yes")
+                   Handler(f, "fmSlipProductionRequestComplete_KeyDown", {f, New KeyEventArgs(Keys.F6)})
+                   Assert.Equal(2, CInt(f.fGrid(1, "생산량")))
+                   Assert.Equal(d(2), f.fGrid(2, "품목코드"))
+                   f.fGrid.Row = 2
+                   UI.Answers.Enqueue("OK")
+                   Handler(f, "fGrid_KeyDown", {f.fGrid, New KeyEventArgs(Keys.Delete)})
                    PurchaseTests.Click(f, "btnSave")
                End Sub)
         Dim no = CStr(Sql("SELECT [Serial No] FROM 생산 WHERE 생산의뢰전표번호=@p0", req))

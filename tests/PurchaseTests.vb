@@ -117,6 +117,23 @@ Public Class PurchaseTests
                End Sub)
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM [구매발주-sub] WHERE 주문번호=@p0", no)))
         Assert.Null(Sql("SELECT 주문번호 FROM 구매발주 WHERE 주문번호=@p0", no))
+        ' F5 while a newly typed supplier name is still in its box: the search runs before the check, and cancelling it saves nothing.
+        UI.Run(Sub()
+                   Click(f, "btnNew")
+                   PickSupplier(f, d(1), d(0))
+                   f.fGrid(1, "품목코드") = d(2) : f.fGrid(1, "품명") = d(3) : f.fGrid(1, "수량") = 3
+                   f.txtClientName.Focus()
+                   f.txtClientName.Text = d(1).Remove(d(1).Length - 1)
+                   Answer(Function(dlg)
+                              If TypeOf dlg IsNot LightERP.fmSlipFindClientNorravia Then Return False
+                              CType(dlg, LightERP.fmSlipFindClientNorravia).btnExit.PerformClick()
+                              Return True
+                          End Function)
+                   UI.Messages.Clear()
+                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F5))
+               End Sub)
+        Assert.Equal({"거래처가 선택되지 않았습니다."}, UI.Messages.ToArray())
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM 구매발주 WHERE 업체코드='' OR 업체코드 IS NULL")))
     End Sub
 
     ''' <summary>Answers the one-off remark InputBox (Mono's form of it) with text, and closes a report preview.</summary>
@@ -263,6 +280,40 @@ Public Class PurchaseTests
                End Sub)
         Assert.Null(Sql("SELECT [Serial No] FROM buy WHERE [Serial No]=@p0", no))
         Assert.Equal(10, CInt(Remainder(order)))
+        ' Two more lines, with subkeys k and k0: ticking only k0 loads it alone (No). With the blank last line deleted,
+        ' loading k (Yes) adds it below.
+        Dim k = CLng(Sql("INSERT INTO [구매발주-sub] (주문번호, code, 수량) VALUES (@p0, @p1, 1); SELECT SCOPE_IDENTITY()", order, d(2)))
+        Sql("DBCC CHECKIDENT ('[구매발주-sub]', RESEED, @p0)", k * 10 - 1)
+        Sql("INSERT INTO [구매발주-sub] (주문번호, code, 수량) VALUES (@p0, @p1, 2)", order, d(2))
+        Dim tick = Sub(key As Long)
+                       Answer(Function(dlg)
+                                  Dim o = TryCast(dlg, LightERP.fmFindOrderByClientNo)
+                                  If o Is Nothing Then Return False
+                                  o.fGridDayList.Row = o.fGridDayList.FindRow(order, 1, o.fGridDayList.Cols("주문번호").Index, True, True, True)
+                                  For r = 1 To o.fGridSlipDetail.Rows.Count - 1
+                                      o.fGridSlipDetail(r, "선택") = CLng(o.fGridSlipDetail(r, "subkey")) = key
+                                  Next
+                                  o.btnSelect.PerformClick()
+                                  Return True
+                              End Function)
+                   End Sub
+        UI.Run(Sub()
+                   Click(f, "btnNew")
+                   PickSupplier(f, d(1), d(0))
+                   tick(k * 10)
+                   UI.Answers.Enqueue("No")
+                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F6))
+                   Assert.Equal(3, f.fGrid.Rows.Count)
+                   Assert.Equal(2, CInt(f.fGrid(1, "수량")))
+                   f.fGrid.Row = 2
+                   UI.Answers.Enqueue("OK")
+                   Handler(f, "fGrid_KeyDown", f.fGrid, New KeyEventArgs(Keys.Delete))
+                   tick(k)
+                   UI.Answers.Enqueue("Yes")
+                   Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F6))
+                   Assert.Equal(2, CInt(f.fGrid(1, "수량")))
+                   Assert.Equal(1, CInt(f.fGrid(2, "수량")))
+               End Sub)
     End Sub
 
     ''' <summary>A payment to a supplier: new, save, reopen, modify, delete.</summary>
@@ -347,6 +398,17 @@ Public Class PurchaseTests
             ' Each line's quantity, unit price and amount; the amounts' total (3,900); our company's phone and owner; the memo.
             SalesTests.InBothCopies(text, d(3) & "\s+4\s+650\s+2,600", d(3) & "\s+2\s+650\s+1,300", "3,900", "전화:\s*02-000-0000", CStr(Sql("SELECT CMOWNER FROM TBL_COMPANY_INFO")), "오전 입고")
         Next
+        ' Ten lines (quantities 4, 2, 13 to 20) fill a sheet's nine lines a copy; the tenth goes to a second sheet with the total.
+        For q = 13 To 20
+            Sql("INSERT INTO [buy-sub] ([Serial No], 품목코드, 구입량, 구입단가, Remark) VALUES (@p0, @p1, @p2, 650, N'')", no, d(2), q)
+        Next
+        Dim pages = SalesTests.PrintedText(Sub()
+                                               f.chkPrintPreview.Checked = False
+                                               SalesTests.OpenSlip(f, no)
+                                               Handler(f, "fmSlipMech_KeyDown", f, New KeyEventArgs(Keys.F7))
+                                           End Sub, "13,000").Split(ChrW(12))
+        SalesTests.InBothCopies(pages(0), d(3) & "\s+19\s+650\s+12,350", "89,700")
+        SalesTests.InBothCopies(pages(1), d(3) & "\s+20\s+650\s+13,000", "89,700")
     End Sub
 
     ''' <summary>F7 on a purchase slip with none loaded: the statement's header query compares 구매일 with '', which the
